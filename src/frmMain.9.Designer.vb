@@ -1,0 +1,62 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbPTT_Pol_Hi As System.Windows.Forms.RadioButton
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents cmdTX_RX As System.Windows.Forms.Button
+    Friend WithEvents cmdMonitor As System.Windows.Forms.Button
+    Friend WithEvents cmdCommitROM As System.Windows.Forms.Button
+    Friend WithEvents cmdClone As System.Windows.Forms.Button
+    Friend WithEvents cmdReadRadio As System.Windows.Forms.Button
+    Friend WithEvents tpFrequency As System.Windows.Forms.TabPage
+    Friend WithEvents ChangePassword As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents gbAudioInput As System.Windows.Forms.GroupBox
+    Friend WithEvents rbUnmute As System.Windows.Forms.RadioButton
+    Friend WithEvents rbMute As System.Windows.Forms.RadioButton
+    Friend WithEvents gbMicGain As System.Windows.Forms.GroupBox
+    Friend WithEvents rbMicGainLo As System.Windows.Forms.RadioButton
+    Friend WithEvents rbMicGainHi As System.Windows.Forms.RadioButton
+    Friend WithEvents gbAudioPA As System.Windows.Forms.GroupBox
+    Friend WithEvents rbAudioPAOff As System.Windows.Forms.RadioButton
+    Friend WithEvents rbAudioPAOn As System.Windows.Forms.RadioButton
+    Friend WithEvents gbMonitorPol As System.Windows.Forms.GroupBox
+    Friend WithEvents rbMonInputPolLo As System.Windows.Forms.RadioButton
+    Friend WithEvents rbMonInputPolHi As System.Windows.Forms.RadioButton
+    Friend WithEvents rbRXData As System.Windows.Forms.RadioButton
+    Friend WithEvents rbTestPinModePacket As System.Windows.Forms.RadioButton
+    Friend WithEvents rbLowLatPro As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSQUARE_GEN As System.Windows.Forms.RadioButton
+    Friend WithEvents rtbMODBALCh2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbMODBALCh1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbDevCh2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbDevCh1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents tlpDevBal As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents hsPwrTblPot As System.Windows.Forms.HScrollBar
+    Friend WithEvents cmbPwrTblPwrLvl As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbPwrTblFreq As System.Windows.Forms.ComboBox
+    Friend WithEvents rtbPwrTblPot As System.Windows.Forms.RichTextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents tpAnalog As System.Windows.Forms.TabPage
+    Friend WithEvents gbRXGN As System.Windows.Forms.GroupBox
+    Friend WithEvents hsRXGN As System.Windows.Forms.HScrollBar
+    Friend WithEvents lblRXGN As System.Windows.Forms.Label
+    Friend WithEvents rtbRXGN As System.Windows.Forms.RichTextBox
+    Friend WithEvents gbLoSqSet As System.Windows.Forms.GroupBox
+    Friend WithEvents hsLoSqSet As System.Windows.Forms.HScrollBar
+    Friend WithEvents lbLoSq As System.Windows.Forms.Label
+    Friend WithEvents rtbLoSqSet As System.Windows.Forms.RichTextBox
+    Friend WithEvents gbTXGN As System.Windows.Forms.GroupBox
+    Friend WithEvents lblTXGN As System.Windows.Forms.Label
+    Friend WithEvents hsTXGN As System.Windows.Forms.HScrollBar
+    Friend WithEvents rtbTXGN As System.Windows.Forms.RichTextBox
+    Friend WithEvents gbHiSq As System.Windows.Forms.GroupBox
+
+End Class
