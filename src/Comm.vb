@@ -1092,10 +1092,10 @@ L1:
             Looper = Looper + 1
             frmMain.SerialPort1.Write(Out)
             ' Timer counts seconds, so WaitTime is in seconds, not milliseconds.
-            timer1 = Timer
+            timer1 = DateAndTime.Timer
             Do
                 iCount = frmMain.SerialPort1.BytesToRead
-                timer2 = Timer
+                timer2 = DateAndTime.Timer
             Loop Until iCount >= Count Or timer2 > timer1 + WaitTime
             ' ReDim port(iCount) makes iCount + 1 elements and only iCount are filled, so Echo
             ' always ends with one extra Chr(0). Offsets counted from the end of Echo include that

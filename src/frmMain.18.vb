@@ -31,7 +31,7 @@ Partial Public Class frmMain
         'F27
         If e.KeyChar = " "c Then
             e.KeyChar = ControlChars.NullChar
-        ElseIf e.KeyChar = ControlChars.Esc Then
+        ElseIf e.KeyChar = Chr(27) Then
             ' Esc is consumed and the field returns to the text it had on entry or at the last
             ' accepted value.
             e.KeyChar = ControlChars.NullChar
@@ -105,7 +105,7 @@ Partial Public Class frmMain
         'F26
         If e.KeyChar = " "c Then
             e.KeyChar = ControlChars.NullChar
-        ElseIf e.KeyChar = ControlChars.Esc Then
+        ElseIf e.KeyChar = Chr(27) Then
             e.KeyChar = ControlChars.NullChar
             sender.Text = Globals.OldValue
         Else
@@ -159,7 +159,7 @@ Partial Public Class frmMain
         'F26
         If e.KeyChar = " "c Then
             e.KeyChar = ControlChars.NullChar
-        ElseIf e.KeyChar = ControlChars.Esc Then
+        ElseIf e.KeyChar = Chr(27) Then
             e.KeyChar = ControlChars.NullChar
             sender.Text = Globals.OldValue
         Else
@@ -216,7 +216,7 @@ Partial Public Class frmMain
         'F26
         If e.KeyChar = " "c Then
             e.KeyChar = ControlChars.NullChar
-        ElseIf e.KeyChar = ControlChars.Esc Then
+        ElseIf e.KeyChar = Chr(27) Then
             e.KeyChar = ControlChars.NullChar
             sender.Text = Globals.OldValue
         Else

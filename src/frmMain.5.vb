@@ -342,7 +342,7 @@ Partial Public Class frmMain
                 ComSpeed = RTrim(IniData.ComSpeed)
 
                 iniCfg1 = IniData.iniCfg1
-                iniCfg1 = IniData.iniCfg2
+                iniCfg2 = IniData.iniCfg2
 
                 ' A stored port must be 1 to 256.
                 If CurrComPort = 0 Or CurrComPort > 256 Then
