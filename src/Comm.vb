@@ -1101,7 +1101,7 @@ L1:
             ' always ends with one extra Chr(0). Offsets counted from the end of Echo include that
             ' character, and a reply of zero bytes leaves Echo as the single Chr(0).
             ReDim port(iCount)
-            frmMain.SerialPort1.Read(port, 0, iCount)
+            If iCount > 0 Then frmMain.SerialPort1.Read(port, 0, iCount)
             Echo = Chr(port(0))
             For i = 1 To iCount
                 Echo = Echo & Chr(port(i))
@@ -1145,7 +1145,7 @@ L1:
         If waittime > 0 Then Sleep(waittime)
         iCount = frmMain.SerialPort1.BytesToRead
         ReDim port(iCount)
-        frmMain.SerialPort1.Read(port, 0, iCount)
+        If iCount > 0 Then frmMain.SerialPort1.Read(port, 0, iCount)
         ' Same layout as SendCmd: Echo gets one trailing Chr(0) beyond the bytes actually read.
         Echo = Chr(port(0))
         For i = 1 To iCount
