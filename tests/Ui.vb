@@ -92,6 +92,22 @@ Public Module Ui
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Types into a box as a user does: the box is entered, its text replaced, and Enter pressed
+    ''' (KeyDown, then KeyPress). Run it on the UI thread.
+    ''' </summary>
+    Public Sub Type(ByVal box As Control, ByVal text As String)
+        Raise(box, "OnEnter", EventArgs.Empty)
+        box.Text = text
+        Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Raise(box, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+    End Sub
+
+    ''' <summary>Raises one of a control's events through its protected On... method.</summary>
+    Public Sub Raise(ByVal c As Object, ByVal method As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
     ''' <summary>Queues an answer: the button with this caption in the next dialog.</summary>
     Public Sub Answer(ByVal button As String)
         Answers.Enqueue(Function(f) Click(f, button))
