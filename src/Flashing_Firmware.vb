@@ -39,7 +39,7 @@ Module Flashing_Firmware
         xByte = 0
         i = 0
         FileName = UCase(File_name)
-        srecReader = My.Computer.FileSystem.OpenTextFileReader(FileName)
+        srecReader = My.Computer.FileSystem.OpenTextFileReader(File_name)
 
         Dim n, offset, lineNumber, dataCount As Integer
         Dim lineAddress As Integer
@@ -371,7 +371,8 @@ Module Flashing_Firmware
         Using sw As StreamWriter = New StreamWriter(MyPath & Convert.ToString("\Srec_image.txt"))
             xByte = 0
             Srec_image_string = ""
-            For i = Start_of_App To LastRecord
+            ' Runs on to the end of the block that holds LastRecord (FF-filled), so the CRC patch is sent.
+            For i = Start_of_App To LastRecord + 23
 
                 If xByte = 0 Then Srec_image_string = "S31D" & Right("00000" & Hex(i), 8)
                 Srec_image_string &= Right("00" & Hex(Srec_image(i)), 2)
