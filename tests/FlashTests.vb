@@ -74,4 +74,24 @@ Public Class FlashTests
         Assert.Equal("Sending Data to Radio...", [Get](Function() Main.lblStatus2.Text))
     End Sub
 
+    <Fact>
+    Public Sub ReadRadioOffersTheReflashWhenTheRadioIsInItsBootloader()
+        StartAndRead()
+        Dim n = RadioLog().Length
+        Run(Sub() Main.SerialPort1.Write("*77" & vbCr))
+        fwrev = 0
+        Answer("Yes")
+        AnswerFile(Open_FW_FileDialog, MakeSrec("boot.srec", "RADIOTYPE=DTXMNX"))
+        Run(Sub() Main.cmdReadRadio.PerformClick())
+        Assert.StartsWith("Firmware in the radio is corrupt.", Seen(0))
+        Assert.Equal("Upgrade firmware complete. Cycle the power on the radio" & vbCrLf & "and wait 3 seconds before continuing.", Seen(2))
+        Dim sent = RadioLog().Skip(n).ToArray()
+        Dim image = File.ReadAllLines(MyPath & "\Srec_image.txt")
+        Assert.Equal({"*77", "*00", "*06", "?"}, sent.Take(4))
+        Assert.Equal(image, sent.Skip(4).Take(image.Length))
+        Assert.Equal("*06", sent(4 + image.Length))
+        Assert.Equal(1.05F, fwrev)
+        Assert.Equal("Model: IXVIRIO-460-GBN3D-NXNS", [Get](Function() Main.lblModel.Text))
+    End Sub
+
 End Class
