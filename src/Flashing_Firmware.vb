@@ -653,7 +653,9 @@ Re_Process:
 
             endloop = (DateAndTime.Timer)
             Do
-                Echo = frmMain.SerialPort1.ReadExisting()
+                ' Under Mono ReadExisting with nothing waiting blocks until a byte comes, so a silent radio hung here.
+                Echo = ""
+                If frmMain.SerialPort1.BytesToRead > 0 Then Echo = frmMain.SerialPort1.ReadExisting()
                 endtime = (DateAndTime.Timer)
             Loop Until Echo = "?" Or endtime > endloop + 0.5
             If Echo = "?" Then _
@@ -681,7 +683,8 @@ Re_Process:
             Thread.Sleep(20)
             endloop = (DateAndTime.Timer)
             Do
-                Echo = frmMain.SerialPort1.ReadExisting()
+                Echo = ""
+                If frmMain.SerialPort1.BytesToRead > 0 Then Echo = frmMain.SerialPort1.ReadExisting()
                 endtime = (DateAndTime.Timer)
                 Application.DoEvents()
             Loop Until Echo <> "" Or endtime > endloop + 1

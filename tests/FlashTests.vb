@@ -34,10 +34,10 @@ Public Class FlashTests
         Return Not c
     End Function
 
-    ''' <summary>What the stand-in's bootloader was sent, as an image from 0x8000.</summary>
-    Private Function Flashed() As Byte()
+    ''' <summary>The records sent to the stand-in's bootloader, as an image from 0x8000.</summary>
+    Private Function Flashed(ByVal sent As String()) As Byte()
         Dim img = Enumerable.Repeat(CByte(255), 96).ToArray()
-        For Each l In RadioLog().Where(Function(s) s.StartsWith("S3"))
+        For Each l In sent.Where(Function(s) s.StartsWith("S3"))
             Dim a = Convert.ToInt32(l.Substring(4, 8), 16) - &H8000
             For i = 0 To (l.Length - 14) \ 2 - 1
                 img(a + i) = Convert.ToByte(l.Substring(12 + 2 * i, 2), 16)
@@ -64,7 +64,7 @@ Public Class FlashTests
         Assert.Equal({"*0202BD00", "*06", "*77", "?"}, sent.Take(4))
         Assert.Equal(image, sent.Skip(4))
         Assert.Equal("S70500001FFDDE", image.Last())
-        Dim img = Flashed()
+        Dim img = Flashed(sent)
         Assert.Equal(&H100UI, Crc32(img.Take(60)))
         Assert.Equal({0, 0, &H80, 0, 0, 0, 1, 0}, img.Skip(44).Take(8).Select(Function(b) CInt(b)))
         Assert.Equal(Data.Take(44), img.Take(44))
@@ -72,6 +72,11 @@ Public Class FlashTests
         Assert.True([Get](Function() Main.SerialPort1.IsOpen))
         Assert.False([Get](Function() Main.ProgressBar1.Visible))
         Assert.Equal("Sending Data to Radio...", [Get](Function() Main.lblStatus2.Text))
+
+        Seen.Clear()
+        AnswerFile(Open_FW_FileDialog, MakeSrec("bad.srec", "RADIOTYPE=DTXMNX", "S30700008040010236"))
+        Run(Sub() Main.UpgradeFirmwareToolStripMenuItem.PerformClick())
+        Assert.Equal("Failed Checksum at line = 6. Address =0x8040", Seen(1))
     End Sub
 
     <Fact>
@@ -92,6 +97,23 @@ Public Class FlashTests
         Assert.Equal("*06", sent(4 + image.Length))
         Assert.Equal(1.05F, fwrev)
         Assert.Equal("Model: IXVIRIO-460-GBN3D-NXNS", [Get](Function() Main.lblModel.Text))
+    End Sub
+
+    <Fact>
+    Public Sub ASilentBootloaderGivesTheRetryQuestion()
+        StartAndRead()
+        Run(Sub() Main.SerialPort1.Write("*77" & vbCr))
+        Answer("Yes")
+        Dim path = MakeSrec("boot.srec", "RADIOTYPE=DTXMNX")
+        Answer(Function(f)
+                   Silence(True)
+                   AnswerFile(Open_FW_FileDialog, path)
+                   Return Answers.Dequeue()(f)
+               End Function)
+        Run(Sub() Main.cmdReadRadio.PerformClick())
+        Silence(False)
+        BootInProcess = False
+        Assert.Equal("Error updating firmware. Do you want to retry? (Do not power down radio until you are finished retrying.)", Seen(2))
     End Sub
 
 End Class
