@@ -100,13 +100,12 @@ Inherits System.Windows.Forms.Form
 #Region "Align"
     ''' <summary>
     ''' ChanIndex is 1-based. FreqCh is in Hz and is shown in MHz: 151250000 gives "151.250000".
-    ''' Remove and insert keep the item's position.
+    ''' The item is replaced in place, which keeps its position.
     ''' </summary>
     Private Sub UpdateChanCmbo()
-        cmbSelectChan.Items.RemoveAt(ChanIndex - 1)
-        cmbSelectChan.Items.Insert(ChanIndex - 1, "Channel " & ChanIndex & _
+        cmbSelectChan.Items(ChanIndex - 1) = "Channel " & ChanIndex & _
                                    "    TX:   " & Format(FreqCh(ChanIndex - 1, 0) / 1000000, "000.000000") & " MHz," & _
-                                   "    RX:  " & Format(FreqCh(ChanIndex - 1, 1) / 1000000, "000.000000") & " MHz")
+                                   "    RX:  " & Format(FreqCh(ChanIndex - 1, 1) / 1000000, "000.000000") & " MHz"
     End Sub
 
     Private Sub cmbSelectChan_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbSelectChan.SelectedIndexChanged

@@ -359,10 +359,8 @@ rtbRXRAN.KeyDown, rtbRXGroup.KeyDown, rtbGenUnitID.KeyDown, rtbDataTXDelay.KeyDo
 
         'update the alignment data structure
         myHex = 100 * Val(rtbCOMNHIPWR.Text)
-        ' COMNHIPWR keeps the high byte in (0) and the low byte in (1). This is the reverse of
-        ' COMNLOPWR, so anything reading these arrays must follow each order separately.
-        currAlignmentData.COMNHIPWR(1) = (Int(myHex And 255)) 'LSB
-        currAlignmentData.COMNHIPWR(0) = (Int(myHex / 2 ^ 8)) 'MSB
+        currAlignmentData.COMNHIPWR(0) = (Int(myHex And 255)) 'LSB
+        currAlignmentData.COMNHIPWR(1) = (Int(myHex / 2 ^ 8)) 'MSB
     End Sub
 
 #Region "Data_RX_Gain"
