@@ -58,6 +58,7 @@ Public Class EditTests
         Assert.Equal("455125000", Text(ram, 216))
         Assert.Equal({&H12, 1, 0, 4, 0}, {ram(1), ram(4), ram(5), ram(6), ram(7)})
         Assert.Equal({120, 0}, {ram(22), ram(23)})
+        Assert.Equal("120 s", [Get](Function() Main.lblTXTimer.Text))
         Assert.Equal({150, 0, 250, 0}, ram.Skip(652).Take(4).Select(Function(b) CInt(b)))
         Assert.Equal(1, ram(717))
         ' What a saved configuration writes at 654, low byte first.
