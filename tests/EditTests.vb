@@ -1,10 +1,8 @@
-Imports System.Text
-
 ''' <summary>Edits on the Frequency, General and Modem tabs, and Update Radio.</summary>
 Public Class EditTests
 
     Private Shared Function Text(ByVal image As Byte(), ByVal at As Integer) As String
-        Return Encoding.ASCII.GetString(image, at, 9)
+        Return System.Text.Encoding.ASCII.GetString(image, at, 9)
     End Function
 
     Private Shared Sub Tab(ByVal index As Integer)
