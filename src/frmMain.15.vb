@@ -98,10 +98,10 @@ Partial Public Class frmMain
             sender.MaxLength = MyLength
             e.KeyChar = Chr(0)
             OldValue = sender.Text
-            ' The command is "*17", then a four-character value of the text times 100, then the
+            ' The command is "*18", then a four-character value of the text times 100, then the
             ' channel digit ("0" here, "1" for channel 2), then CR. The stored bytes below are
             ' computed separately with Val.
-            SendCmd("*17" + formattedString(sender.Text * 100, 4) + "0" + Chr(13), 1, 2, 1)
+            SendCmd("*18" + formattedString(sender.Text * 100, 4) + "0" + Chr(13), 1, 2, 1)
             ChangesMade = ChangesMade Or &H200
             Dim value As Integer
             ' The power is kept as hundredths split into two bytes, with index 1 as the high byte
@@ -129,7 +129,7 @@ Partial Public Class frmMain
             e.KeyChar = Chr(0)
             sender.MaxLength = MyLength
             OldValue = sender.Text
-            SendCmd("*17" + formattedString(sender.Text * 100, 4) + "1" + Chr(13), 1, 2, 1)
+            SendCmd("*18" + formattedString(sender.Text * 100, 4) + "1" + Chr(13), 1, 2, 1)
             ChangesMade = ChangesMade Or &H200
             Dim value As Integer
             value = 100.0 * Val(rtbPWRLCh2.Text)
@@ -154,7 +154,7 @@ Partial Public Class frmMain
             e.KeyChar = Chr(0)
             sender.MaxLength = MyLength
             OldValue = sender.Text
-            SendCmd("*18" + formattedString(sender.Text * 100, 4) + "0" + Chr(13), 1, 2, 1)
+            SendCmd("*17" + formattedString(sender.Text * 100, 4) + "0" + Chr(13), 1, 2, 1)
             ChangesMade = ChangesMade Or &H200
             Dim value As Integer
             value = 100.0 * Val(rtbPWRHCh1.Text)
@@ -179,7 +179,7 @@ Partial Public Class frmMain
             e.KeyChar = Chr(0)
             sender.MaxLength = MyLength
             OldValue = sender.Text
-            SendCmd("*18" + formattedString(sender.Text * 100, 4) + "1" + Chr(13), 1, 2, 1)
+            SendCmd("*17" + formattedString(sender.Text * 100, 4) + "1" + Chr(13), 1, 2, 1)
             ChangesMade = ChangesMade Or &H200
             Dim value As Integer
             value = 100.0 * Val(rtbPWRHCh2.Text)

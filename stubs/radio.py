@@ -134,9 +134,9 @@ class Radio:
             v = num(a)
             self.put({"*24": 54, "*26": 58, "*27": 60, "*29": 64}[c], v, 2)
             off = 52 if c in ("*24", "*26") else 54
-            for b in CH:
-                if not r[b + off + 1] & 0x80:
-                    r[b + off] = min(v, 255)
+            for b in CH:                       # every channel; the program rewrites its custom ones
+                r[b + off] = min(v, 255)
+                r[b + off + 1] &= 0x7F
             return b"\r\n%02X00 %02X00\r\n" % (r[CH[0] + off], r[CH[1] + off])
         elif c in ("*41", "*42"):              # LED modes
             self.put(4 if c == "*41" else 6, num(a), 2)
