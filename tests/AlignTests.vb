@@ -1,0 +1,123 @@
+''' <summary>Job 15 (Alignment tab) and job 23 (transmit button) against the stand-in.</summary>
+Public Class AlignTests
+
+    Private Function Sent(ByVal from As Integer) As String()
+        Return RadioLog().Skip(from).ToArray()
+    End Function
+
+    Private Sub Pick(ByVal index As Integer)
+        Run(Sub() Main.cmbSelectChan.SelectedIndex = index)
+    End Sub
+
+    <Fact>
+    Public Sub BandEdgesRetuneAndAskToKeepOrDropACustomDeviation()
+        ' Channel 1 keeps a custom deviation (flag bit 7) and channel 2 has no frequency.
+        Dim image = IO.Path.Combine(Work, "custom.txt")
+        File.WriteAllText(image, File.ReadAllText(IO.Path.Combine(Root, "stubs", "radio-image.txt")) & vbLf & "191: 80" & vbLf & "216: ""000000000000000000""" & vbLf)
+        ' A fresh program has no channel frequencies; Read Radio leaves an empty channel's as it was.
+        Run(Sub() Array.Clear(FreqCh, 0, FreqCh.Length))
+        StartAndRead("--image " & image)
+        Run(Sub() Main.tcMain.SelectedTab = Main.tpAlignment)
+
+        Dim n = RadioLog().Length
+        Pick(1)
+        Assert.Equal({"The selected channel does not have frequency data."}, Seen)
+        Answer("Cancel")
+        Pick(3)
+        Assert.Equal(2, [Get](Function() Main.cmbSelectChan.SelectedIndex))
+        Assert.Empty(Sent(n))
+        Threading.Thread.Sleep(300) ' the harness forgets the closed dialog on its next tick
+
+        Answer("OK")
+        Pick(3)
+        Assert.Equal({"*21", "*09450000000t", "*09450000000r"}, Sent(n))
+        Assert.True([Get](Function() Main.gbAALBE.Enabled AndAlso Not Main.gbAAUBE.Enabled))
+        n = RadioLog().Length
+        Pick(2)
+        Assert.Equal("*01", Sent(n)(0))
+        Dim ram = Memory("RAM")
+        Assert.Equal({&H70, &H80}, {ram(190), ram(191)})
+        Assert.Equal(&H70, ram(270))
+
+        Answer(Function(f)
+                   CType(f.Controls("chkDevCh1"), CheckBox).Checked = False
+                   Return Click(f, "OK")
+               End Function)
+        n = RadioLog().Length
+        Pick(4)
+        Assert.Equal({"*290106", "*21", "*09470000000t", "*09470000000r"}, Sent(n))
+        Assert.True([Get](Function() Main.gbAAUBE.Enabled AndAlso Not Main.gbAALBE.Enabled))
+        ram = Memory("RAM")
+        Assert.Equal({106, 0}, {ram(190), ram(191)})
+        Assert.Equal("106", [Get](Function() Main.rtbDevCh1.Text))
+
+        n = RadioLog().Length
+        Pick(0)
+        Assert.Equal({"*09451000000t", "*09451000000r"}, Sent(n).Take(2))
+        Assert.Equal(New String() {"The selected channel does not have frequency data.", "Custom Balance and Deviation", "Custom Balance and Deviation", "Custom Balance and Deviation"}, Seen)
+    End Sub
+
+    <Fact>
+    Public Sub ChannelDeviationAndPowerLandInTheirOwnFields()
+        StartAndRead()
+        Run(Sub() Main.tcMain.SelectedTab = Main.tpAlignment)
+        Run(Sub()
+                Type(Main.rtbDevCh2, "95")
+                Type(Main.rtbPWRLCh1, "2")
+                Type(Main.rtbPWRHCh2, "4")
+            End Sub)
+        Dim ram = Memory("RAM")
+        Assert.Equal({95, &H80}, {ram(270), ram(271) And &H80})
+        Assert.Equal(&H70, ram(190))
+        Assert.Equal({200, 0, 44, 1}, {ram(202), ram(203), ram(204), ram(205)})
+        Assert.Equal({100, 0, 144, 1}, {ram(282), ram(283), ram(284), ram(285)})
+        Assert.Empty(Seen)
+    End Sub
+
+    <Fact>
+    Public Sub PowerTableIsWrittenAndReadBack()
+        StartAndRead()
+        Assert.Equal("460000000:82 123 164", [Get](Function() Main.dgvPwrPot.Rows(1).HeaderCell.Value & ":" & Trim(String.Join(" ", Main.dgvPwrPot.Rows(1).Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value)))))
+        Run(Sub() Main.tcMain.SelectedTab = Main.tpAlignment)
+        Run(Sub() Main.tcAlign.SelectedIndex = 1)
+        Dim n = RadioLog().Length
+        Run(Sub()
+                Main.cmbPwrTblFreq.SelectedIndex = 1
+                Main.cmbPwrTblPwrLvl.SelectedIndex = 1
+                Main.cmdTX_RX.PerformClick()
+                Raise(Main.hsPwrTblPot, "OnScroll", New ScrollEventArgs(ScrollEventType.ThumbPosition, &H7B, &H90))
+                Main.cmdTX_RX.PerformClick()
+            End Sub)
+        Assert.Equal({"*21", "*09460000000t", "*6001", "*21", "*09460000000t", "*13", "*467B", "*4690", "*14"}, Sent(n))
+
+        Run(Sub()
+                Type(Main.cmbPwrTblPwrLvl, "2.5")
+                Type(Main.cmbPwrTblFreq, "465000000")
+            End Sub)
+        Dim ee = Memory("EE")
+        Assert.Equal(New Short() {100, 250, 300, 0}, Enumerable.Range(0, 4).Select(Function(i) BitConverter.ToInt16(ee, 538 + 2 * i)))
+        Assert.Equal(New Integer() {450000000, 460000000, 465000000, 470000000, 0}, Enumerable.Range(0, 5).Select(Function(i) BitConverter.ToInt32(ee, 632 + 4 * i)))
+        Assert.Equal({&H52, &H90, &HA4}, ee.Skip(577).Take(3).Select(Function(b) CInt(b)))
+        Assert.Equal("465000000", [Get](Function() CStr(Main.dgvPwrPot.Rows(2).HeaderCell.Value)))
+        Assert.Empty(Seen)
+    End Sub
+
+    <Fact>
+    Public Sub TransmitButtonKeysAndUnkeys()
+        StartAndRead()
+        Run(Sub() Main.tcMain.SelectedTab = Main.tpAlignment)
+        Run(Sub() Main.cmdTX_RX.PerformClick())
+        Assert.Equal("Transmitting", [Get](Function() Main.cmdTX_RX.Text))
+        Assert.Contains("TX 1", File.ReadAllText(IO.Path.Combine(Work, "radio.state")))
+        Run(Sub() Main.cmdTX_RX.PerformClick())
+        Assert.Equal("Receiving", [Get](Function() Main.cmdTX_RX.Text))
+        Assert.Contains("TX 0", File.ReadAllText(IO.Path.Combine(Work, "radio.state")))
+        Assert.Equal({"*13", "*14"}, RadioLog().Skip(RadioLog().Length - 2))
+        ' On the power table page it keys only with a frequency and a level chosen.
+        Run(Sub() Main.tcAlign.SelectedIndex = 1)
+        Run(Sub() Main.cmdTX_RX.PerformClick())
+        Assert.Equal({"No Frequency or Power Level Selected!"}, Seen)
+        Assert.Equal("Receiving", [Get](Function() Main.cmdTX_RX.Text))
+    End Sub
+
+End Class
