@@ -176,7 +176,7 @@ Partial Public Class frmMain
             LastPower = LastPower - 1
             For Index = PwrTblPwrLvlIndex To 12
                 PwrTblPwrLvl(Index) = PwrTblPwrLvl(Index + 1)
-                For Index3 = 0 To 3
+                For Index3 = 0 To 4
                     PwrTblPot(Index3, Index) = PwrTblPot(Index3, Index + 1)
                 Next
             Next

@@ -76,29 +76,37 @@ Public Class AlignTests
 
     <Fact>
     Public Sub PowerTableIsWrittenAndReadBack()
-        StartAndRead()
-        Assert.Equal("460000000:82 123 164", [Get](Function() Main.dgvPwrPot.Rows(1).HeaderCell.Value & ":" & Trim(String.Join(" ", Main.dgvPwrPot.Rows(1).Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value)))))
+        ' Four frequencies (450, 455, 460, 470 MHz), so an added one fills the fifth row.
+        Dim image = IO.Path.Combine(Work, "table.txt")
+        File.WriteAllText(image, File.ReadAllText(IO.Path.Combine(Root, "stubs", "radio-image.txt")) & vbLf &
+                          "632: 80 74 D2 1A C0 BF 1E 1B 00 0B 6B 1B 80 A1 03 1C" & vbLf & "577: 51 79 A1" & vbLf & "590: 52 7B A4" & vbLf & "603: 55 7F A9" & vbLf)
+        StartAndRead("--image " & image)
+        Assert.Equal("460000000:82 123 164", [Get](Function() Main.dgvPwrPot.Rows(2).HeaderCell.Value & ":" & Trim(String.Join(" ", Main.dgvPwrPot.Rows(2).Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value)))))
         Run(Sub() Main.tcMain.SelectedTab = Main.tpAlignment)
         Run(Sub() Main.tcAlign.SelectedIndex = 1)
         Dim n = RadioLog().Length
         Run(Sub()
-                Main.cmbPwrTblFreq.SelectedIndex = 1
+                Main.cmbPwrTblFreq.SelectedIndex = 2
                 Main.cmbPwrTblPwrLvl.SelectedIndex = 1
                 Main.cmdTX_RX.PerformClick()
                 Raise(Main.hsPwrTblPot, "OnScroll", New ScrollEventArgs(ScrollEventType.ThumbPosition, &H7B, &H90))
                 Main.cmdTX_RX.PerformClick()
             End Sub)
-        Assert.Equal({"*21", "*09460000000t", "*6001", "*21", "*09460000000t", "*13", "*467B", "*4690", "*14"}, Sent(n))
+        Assert.Equal({"*21", "*09460000000t", "*6002", "*21", "*09460000000t", "*13", "*467B", "*4690", "*14"}, Sent(n))
 
+        ' A frequency is added, then the 2 W level is deleted from every row.
         Run(Sub()
-                Type(Main.cmbPwrTblPwrLvl, "2.5")
+                Main.cmbPwrTblFreq.SelectedIndex = 4
                 Type(Main.cmbPwrTblFreq, "465000000")
+                Main.cmbPwrTblPwrLvl.SelectedIndex = 1
+                Type(Main.cmbPwrTblPwrLvl, "0")
             End Sub)
         Dim ee = Memory("EE")
-        Assert.Equal(New Short() {100, 250, 300, 0}, Enumerable.Range(0, 4).Select(Function(i) BitConverter.ToInt16(ee, 538 + 2 * i)))
-        Assert.Equal(New Integer() {450000000, 460000000, 465000000, 470000000, 0}, Enumerable.Range(0, 5).Select(Function(i) BitConverter.ToInt32(ee, 632 + 4 * i)))
-        Assert.Equal({&H52, &H90, &HA4}, ee.Skip(577).Take(3).Select(Function(b) CInt(b)))
-        Assert.Equal("465000000", [Get](Function() CStr(Main.dgvPwrPot.Rows(2).HeaderCell.Value)))
+        Assert.Equal(New Short() {100, 300, 0}, Enumerable.Range(0, 3).Select(Function(i) BitConverter.ToInt16(ee, 538 + 2 * i)))
+        Assert.Equal(New Integer() {450000000, 455000000, 460000000, 465000000, 470000000}, Enumerable.Range(0, 5).Select(Function(i) BitConverter.ToInt32(ee, 632 + 4 * i)))
+        Assert.Equal({&H52, &HA4, 0}, ee.Skip(590).Take(3).Select(Function(b) CInt(b)))
+        Assert.Equal({&H55, &HA9, 0}, ee.Skip(616).Take(3).Select(Function(b) CInt(b)))
+        Assert.Equal("465000000", [Get](Function() CStr(Main.dgvPwrPot.Rows(3).HeaderCell.Value)))
         Assert.Empty(Seen)
     End Sub
 
