@@ -162,7 +162,7 @@ Module Comm
 
         RadioData.ModemPrefs.Protocol = inbuf(700)
         RadioData.ModemPrefs.ModemBaudRate = inbuf(701)
-        RadioData.ModemPrefs.ProgBaudRate = inbuf(701)
+        RadioData.ModemPrefs.ProgBaudRate = inbuf(702)
         RadioData.ModemPrefs.OTABaudRate = inbuf(703)
         RadioData.ModemPrefs.PacketSize = inbuf(704)
         RadioData.ModemPrefs.PreambleSize = inbuf(705)
@@ -274,12 +274,12 @@ L0:
         NXDNDataToOutbuf = True
         On Error GoTo L0
         outBuf(748) = RadioData.NXDNPrefs.SUID And &HFF
-        outBuf(748 + 1) = (RadioData.NXDNPrefs.SUID And &HFF00) \ 255
+        outBuf(748 + 1) = (RadioData.NXDNPrefs.SUID And &HFF00) \ 256
 
         For i = 0 To 0
             Dim Chan_Base As Integer = i * 10
             outBuf(747 + Chan_Base) = RadioData.NXDNPrefs.PreAmblelength(i)
-            outBuf(750 + Chan_Base) = formattedHex(RadioData.NXDNPrefs.SQType(SP), 1) & formattedHex(RadioData.NXDNPrefs.CallType(SP), 1)
+            outBuf(750 + Chan_Base) = hex2num(formattedHex(RadioData.NXDNPrefs.SQType(SP), 1) & formattedHex(RadioData.NXDNPrefs.CallType(SP), 1))
             outBuf(751 + Chan_Base) = RadioData.NXDNPrefs.RXRAN(i)
             outBuf(752 + Chan_Base) = RadioData.NXDNPrefs.TXRAN(i)
             outBuf(753 + Chan_Base) = RadioData.NXDNPrefs.DataTXDelayTime(i)
@@ -298,7 +298,7 @@ L0:
     ''' handler can name it in SaveDataErrorCheck. A failing statement is skipped, each section is
     ''' listed only once, and the result is True only when nothing failed.
     ''' </summary>
-    Public Function RadioDataToOutbuf(ByVal RadioData As t_Radio, ByVal RadioType As Byte, ByVal ModelName As String, ByVal fwrev As Single, ByVal MemMapId As Integer) As String
+    Public Function RadioDataToOutbuf(ByVal RadioData As t_Radio, ByVal RadioType As Byte, ByVal ModelName As String, ByVal fwrev As Single, ByVal MemMapId As Integer) As Boolean
         Dim Ch As Integer
         Dim Ch2 As Integer = 0
         On Error GoTo L0
@@ -392,7 +392,7 @@ L0:
 
         Ch2 = 8
         outBuf(700) = RadioData.ModemPrefs.Protocol
-        outBuf(702) = RadioData.ModemPrefs.ModemBaudRate
+        outBuf(701) = RadioData.ModemPrefs.ModemBaudRate
         outBuf(702) = RadioData.ModemPrefs.ProgBaudRate
         outBuf(703) = RadioData.ModemPrefs.OTABaudRate
         outBuf(704) = RadioData.ModemPrefs.PacketSize
