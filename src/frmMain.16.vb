@@ -291,14 +291,12 @@ Partial Public Class frmMain
         Dim tmpStr As String
 
         ' ****** Flags register 1 ************************************************
-        EEFlag1_0 = outBuf(1)
-        ' The two flag bytes are stored swapped: EEFlag1_0 comes from outBuf(1) and EEFlag1_1 from
-        ' outBuf(0).
+        EEFlag1_0 = outBuf(0)
         RNET_Enabled = IIf((EEFlag1_0 And 1) <> 0, True, False)
         CTSPol = IIf((EEFlag1_0 And 8) <> 0, True, False)
         RXDef_En = IIf((EEFlag1_0 And 16) <> 0, True, False)
 
-        EEFlag1_1 = outBuf(0)
+        EEFlag1_1 = outBuf(1)
         TX_PreEmph_En = IIf((EEFlag1_1 And 1) <> 0, True, False)
         RX_SQ_En = IIf((EEFlag1_1 And 2) <> 0, True, False)
         ' This flag and the two mute flags are inverted: a set bit means disabled.
@@ -316,7 +314,7 @@ Partial Public Class frmMain
         ProgressBar1.Refresh()
 
         ' ****** RSSI Slope *******************************************************
-        tmpStr = CStr(outBuf(4) * 256 + outBuf(5))
+        tmpStr = CStr(outBuf(5) * 256 + outBuf(4))
         SendCmd("*4" + "1" + tmpStr + vbCr, 1, 2, 1)
 
         ProgressBar1.Value += ProgBar1Num
@@ -396,30 +394,28 @@ Partial Public Class frmMain
         If full_restore Then
             ' ****** Rx Scan Time ****************************************************
             For i = 0 To 1
-                ' Record bytes 68 and 69 are joined high byte first, e.g. 0x01 and 0xF4 give
+                ' Record bytes 68 (low) and 69 (high) are joined high first, e.g. 0xF4 and 0x01 give
                 ' "01F4", which is 500.
-                tmpStr = CStr(hex2num(formattedHex(outBuf(i * 80 + 136 + 68), 2) + formattedHex(outBuf(i * 80 + 136 + 68 + 1), 2)))
+                tmpStr = CStr(hex2num(formattedHex(outBuf(i * 80 + 136 + 68 + 1), 2) + formattedHex(outBuf(i * 80 + 136 + 68), 2)))
                 SendCmd("*17" + formattedString(tmpStr, 4) + CStr(i) + vbCr, 2, 2, 1)
                 ProgressBar1.Value += ProgBar1Num
                 ProgressBar1.Refresh()
             Next i
 
-            ' The byte at 655 is placed first, so the pair at 654 and 655 goes out high address
-            ' first.
-            tmpStr = formattedHex(outBuf(655), 2) + formattedHex(outBuf(654), 2)
+            tmpStr = formattedHex(outBuf(654), 2) + formattedHex(outBuf(655), 2)
             SendCmd("*02" + formattedHexint(654, 4) + tmpStr + vbCr, 1, 2, 1)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
 
             ' ****** Tx Scan Time ****************************************************
             For i = 0 To 1
-                tmpStr = CStr(hex2num(formattedHex(outBuf(i * 80 + 136 + 66), 2) + formattedHex(outBuf(i * 80 + 136 + 66 + 1), 2)))
+                tmpStr = CStr(hex2num(formattedHex(outBuf(i * 80 + 136 + 66 + 1), 2) + formattedHex(outBuf(i * 80 + 136 + 66), 2)))
                 SendCmd("*18" + formattedString(tmpStr, 4) + CStr(i) + vbCr, 2, 2, 1)
                 ProgressBar1.Value += ProgBar1Num
                 ProgressBar1.Refresh()
             Next i
 
-            tmpStr = formattedHex(outBuf(653), 2) + formattedHex(outBuf(652), 2)
+            tmpStr = formattedHex(outBuf(652), 2) + formattedHex(outBuf(653), 2)
             SendCmd("*02" + formattedHexint(652, 4) + tmpStr + vbCr, 1, 2, 1)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
