@@ -22,8 +22,21 @@ Public Class CfgTests
         rb.PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' As Ui.AnswerFile, but answers only the file dialog: a message box coming first is taken
+    ''' as unexpected, and the file dialog is then cancelled, rather than left open.
+    ''' </summary>
+    Private Sub AnswerFileOnly(ByVal dialog As FileDialog, ByVal path As String)
+        Dim box = CType(GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog), ComboBox)
+        Answer(Function(f)
+                   If box.FindForm() IsNot f Then Return False
+                   box.Text = path
+                   Return Ui.Click(f, If(TypeOf dialog Is SaveFileDialog, "Save", "Open"))
+               End Function)
+    End Sub
+
     Private Sub Restore(ByVal rb As RadioButton, ByVal path As String)
-        AnswerFile(OpenFileDialog1, path)
+        AnswerFileOnly(OpenFileDialog1, path)
         Run(Sub()
                 Main.OpenFileToolStripMenuItem.PerformClick()
                 Click(rb)
@@ -33,16 +46,22 @@ Public Class CfgTests
     <Fact>
     Public Sub SaveWritesTheRadioImageWithTheEditsMade()
         StartAndRead()
+        ' Modem baud 19200 read back from the radio, then 9600 set since: bytes 701 and 702 differ.
+        Answer("Yes")
+        Run(Sub()
+                Click(Main.rbUart19200)
+                Main.cmdReadRadio.PerformClick()
+            End Sub)
         Answer("Yes")
         Run(Sub()
                 Type(Main.rtbGenUnitID, "65300")
                 Main.cmbSQType.SelectedIndex = 2
                 Type(Main.rtbPWRHCh1, "2.5")
-                Click(Main.rbUart19200)
+                Click(Main.rbUart9600)
             End Sub)
         Dim path = IO.Path.Combine(Work, "saved.cfg")
         Seen.Clear()
-        AnswerFile(SaveFileDialog1, path)
+        AnswerFileOnly(SaveFileDialog1, path)
         Run(Sub() Main.SaveFileToolStripMenuItem.PerformClick())
         Assert.Equal(1, Seen.Count)
         Dim lines = File.ReadAllLines(path)
@@ -58,7 +77,7 @@ Public Class CfgTests
             If i < 202 Or i > 205 Then Assert.True(ram(i) = saved(i), "byte " & i)
         Next
         Assert.Equal({&H14, &HFF, &H21}, saved.Skip(748).Take(3).Select(Function(b) CInt(b)))
-        Assert.Equal(1, saved(701))
+        Assert.Equal({2, 0}, saved.Skip(701).Take(2).Select(Function(b) CInt(b)))
     End Sub
 
     <Fact>
