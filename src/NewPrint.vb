@@ -69,6 +69,9 @@ Module NewPrint
         PrintDialog1.Document = PrintDocument1
         ' Prints only when the user confirms. Cancel leaves the text in PBox unprinted.
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
+            ' Mono's print dialog wraps the controller the document holds, which after a preview is
+            ' the preview's, and its preview keeps a wrapped controller: a plain one prints to paper.
+            PrintDocument1.PrintController = New StandardPrintController
             PrintDocument1.Print()
         End If
 
