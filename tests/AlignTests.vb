@@ -26,7 +26,6 @@ Public Class AlignTests
         Pick(3)
         Assert.Equal(2, [Get](Function() Main.cmbSelectChan.SelectedIndex))
         Assert.Empty(Sent(n))
-        Threading.Thread.Sleep(300) ' the harness forgets the closed dialog on its next tick
 
         Answer("OK")
         Pick(3)

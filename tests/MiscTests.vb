@@ -93,7 +93,6 @@ Public Class MiscTests
         Assert.True([Get](Function() form.Visible))
 
         Seen.Clear()
-        Thread.Sleep(300) ' the harness sees the exit dialog closed before it comes up again
         Answer("Exit")
         Run(Sub() form.Close())
         Assert.Equal({"Normal Program Exit"}, Seen)

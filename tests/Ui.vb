@@ -82,6 +82,7 @@ Public Module Ui
 
     ''' <summary>Closes the program's windows and starts it again, as a user restarts it.</summary>
     Public Sub Restart()
+        Answers.Clear()
         Run(Sub()
                 OBVOBEX.My.MyProject.Forms.frmMain = Nothing
                 OBVOBEX.My.MyProject.Forms.diaProgCfg = Nothing
@@ -149,16 +150,22 @@ Public Module Ui
     End Function
 
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
-        Handled.RemoveAll(Function(f) Not f.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Modal OrElse Not f.Visible OrElse Handled.Contains(f) Then Continue For
             Handled.Add(f)
+            AddHandler f.VisibleChanged, AddressOf Forget
             Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Seen.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
             If Answers.Count = 0 OrElse Not Answers.Dequeue()(f) Then
                 If Not Click(f, "Cancel") AndAlso Not Click(f, "No") AndAlso Not Click(f, "OK") Then f.Close()
             End If
         Next
+    End Sub
+
+    ''' <summary>A dialog that is hidden may come up again, and is then answered again.</summary>
+    Private Sub Forget(ByVal sender As Object, ByVal e As EventArgs)
+        Handled.Remove(CType(sender, Form))
+        RemoveHandler CType(sender, Form).VisibleChanged, AddressOf Forget
     End Sub
 
     ''' <summary>Starts the radio stand-in on COM7 in the work folder, from its own image or a file.</summary>
@@ -200,16 +207,15 @@ Public Module Ui
     End Function
 
     ''' <summary>
-    ''' The program started against a fresh stand-in, configured once through Programmer
-    ''' Configuration, and the radio read from the splash's Read Radio button.
+    ''' The program started for the first time against a fresh stand-in, configured through
+    ''' Programmer Configuration, and the radio read from the splash's Read Radio button.
     ''' </summary>
     Public Sub StartAndRead(Optional ByVal radioArgs As String = "")
         StartRadio(radioArgs)
+        File.Delete(IniFile())
         Restart()
-        If Not [Get](Function() Main.cmdProgRadio.Enabled) Then
-            Answer(Function(f) Configure(f) <> "" AndAlso Click(f, "OK"))
-            Run(Sub() Main.cmdProgCfg.PerformClick())
-        End If
+        Answer(Function(f) Configure(f) <> "" AndAlso Click(f, "OK"))
+        Run(Sub() Main.cmdProgCfg.PerformClick())
         Run(Sub() Main.cmdProgRadio.PerformClick())
         Seen.Clear()
     End Sub
