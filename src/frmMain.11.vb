@@ -185,6 +185,7 @@ Partial Public Class frmMain
         ' hold the current state, not just the one that changed.
         EEFlag1_0 = 0
         If RNET_Enabled = True Then EEFlag1_0 = EEFlag1_0 Or &H1
+        If CTSPol = True Then EEFlag1_0 = EEFlag1_0 Or &H8
         If RXDef_En = True Then EEFlag1_0 = EEFlag1_0 Or &H10
         'now the second register
         EEFlag1_1 = 0

@@ -85,7 +85,7 @@ Public Class CfgTests
         StartAndRead()
         Dim old = Memory("EE")
         Dim cfg = old.ToArray()
-        cfg(0) = &H11 : cfg(1) = &H12                  ' RNET + RX default / squelch + PTT polarity
+        cfg(0) = &H19 : cfg(1) = &H12                  ' RNET + CTS polarity + RX default / squelch + PTT
         cfg(4) = 2 : cfg(6) = 3 : cfg(22) = 30         ' red and green LED, TX timeout
         Text.Encoding.ASCII.GetBytes("455125000").CopyTo(cfg, 136)
         Text.Encoding.ASCII.GetBytes("460000000").CopyTo(cfg, 225)
