@@ -1,11 +1,5 @@
 Public Class CfgTests
 
-    ''' <summary>The bytes of a .cfg file's third line.</summary>
-    Private Function Image(ByVal path As String) As Byte()
-        Dim hex = File.ReadAllLines(path)(2)
-        Return Enumerable.Range(0, hex.Length \ 2).Select(Function(i) Convert.ToByte(hex.Substring(2 * i, 2), 16)).ToArray()
-    End Function
-
     Private Function WriteCfg(ByVal name As String, ByVal first As String, ByVal model As String, ByVal bytes() As Byte) As String
         Dim path = IO.Path.Combine(Work, name)
         File.WriteAllLines(path, {first, model, String.Concat(bytes.Concat(New Byte(6144 - bytes.Length) {}).Select(Function(b) b.ToString("X2")))})
@@ -22,21 +16,8 @@ Public Class CfgTests
         rb.PerformClick()
     End Sub
 
-    ''' <summary>
-    ''' As Ui.AnswerFile, but answers only the file dialog: a message box coming first is taken
-    ''' as unexpected, and the file dialog is then cancelled, rather than left open.
-    ''' </summary>
-    Private Sub AnswerFileOnly(ByVal dialog As FileDialog, ByVal path As String)
-        Dim box = CType(GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog), ComboBox)
-        Answer(Function(f)
-                   If box.FindForm() IsNot f Then Return False
-                   box.Text = path
-                   Return Ui.Click(f, If(TypeOf dialog Is SaveFileDialog, "Save", "Open"))
-               End Function)
-    End Sub
-
     Private Sub Restore(ByVal rb As RadioButton, ByVal path As String)
-        AnswerFileOnly(OpenFileDialog1, path)
+        AnswerFile(OpenFileDialog1, path)
         Run(Sub()
                 Main.OpenFileToolStripMenuItem.PerformClick()
                 Click(rb)
@@ -61,7 +42,7 @@ Public Class CfgTests
             End Sub)
         Dim path = IO.Path.Combine(Work, "saved.cfg")
         Seen.Clear()
-        AnswerFileOnly(SaveFileDialog1, path)
+        AnswerFile(SaveFileDialog1, path)
         Run(Sub() Main.SaveFileToolStripMenuItem.PerformClick())
         Assert.Equal(1, Seen.Count)
         Dim lines = File.ReadAllLines(path)
@@ -69,7 +50,7 @@ Public Class CfgTests
         Assert.Equal("rrcp2", lines(0))
         Assert.Equal("IXVIRIO-4", lines(1))
         Assert.Equal(12290, lines(2).Length)
-        Dim saved = Image(path)
+        Dim saved = Bytes(File.ReadAllLines(path)(2))
         Dim ram = Memory("RAM")
         ' The per-channel power box sends its own command; the file keeps what was typed.
         Assert.Equal({&HFA, 0}, saved.Skip(204).Take(2).Select(Function(b) CInt(b)))

@@ -118,10 +118,15 @@ Public Module Ui
         Answers.Enqueue(action)
     End Sub
 
-    ''' <summary>Queues a file name for the next file dialog, which the program owns.</summary>
+    ''' <summary>
+    ''' Queues a file name for the next dialog, which must be this file dialog of the program's: a
+    ''' message box coming first is taken as unexpected, and the file dialog is then cancelled.
+    ''' </summary>
     Public Sub AnswerFile(ByVal dialog As FileDialog, ByVal name As String)
         Answers.Enqueue(Function(f)
-                            Field(Of ComboBox)(dialog, "fileNameComboBox").Text = name
+                            Dim box = Field(Of ComboBox)(dialog, "fileNameComboBox")
+                            If box.FindForm() IsNot f Then Return False
+                            box.Text = name
                             Field(Of Button)(dialog, "openSaveButton").PerformClick()
                             Return True
                         End Function)
@@ -194,7 +199,10 @@ Public Module Ui
     ''' <summary>The stand-in's RAM ("RAM") or EEPROM ("EE") image.</summary>
     Public Function Memory(ByVal which As String) As Byte()
         Dim line = File.ReadAllLines(IO.Path.Combine(Work, "radio.state")).First(Function(l) l.StartsWith(which & " "))
-        Dim hex = line.Substring(which.Length + 1)
+        Return Bytes(line.Substring(which.Length + 1))
+    End Function
+
+    Public Function Bytes(ByVal hex As String) As Byte()
         Return Enumerable.Range(0, hex.Length \ 2).Select(Function(i) Convert.ToByte(hex.Substring(2 * i, 2), 16)).ToArray()
     End Function
 
