@@ -93,6 +93,8 @@ Inherits System.Windows.Forms.Form
                 e.KeyChar = Chr(Keys.None)
             End If 'Keychar
         End With
+        ' A failed Enter is dropped here, so it does not replace the restored, selected value.
+        If Not EnterKeypress Then e.KeyChar = Chr(0)
     End Function
 #End Region
 

@@ -154,7 +154,7 @@ Partial Public Class frmMain
             Else
                 TX_TimeOut = CType(rtbTXTimeOut.Text, UInt16)
                 OldValue = CStr(TX_TimeOut)
-                lblTXTimer.Text = rtbTXTimeOut.Text & " s"
+                lblTXTimer.Text = TX_TimeOut & " s"
 
                 Me.Cursor = Cursors.WaitCursor
                 ' The value must fit in a Byte here, even though TX_TimeOut is a UInt16.

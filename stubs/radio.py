@@ -32,7 +32,7 @@ def load_image(path):
 
 
 def load_cfg(path):
-    with open(path, encoding="latin-1") as f:
+    with open(path, encoding="utf-8-sig") as f:
         lines = f.read().splitlines()
     if len(lines) < 3 or lines[0].strip() != "rrcp2":
         sys.exit("radio.py: %s is not an rrcp2 .cfg file" % path)

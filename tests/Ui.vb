@@ -95,13 +95,15 @@ Public Module Ui
 
     ''' <summary>
     ''' Types into a box as a user does: the box is entered, its text replaced, and Enter pressed
-    ''' (KeyDown, then KeyPress). Run it on the UI thread.
+    ''' as the messages a keyboard sends (key down, then the character), so the box itself gets
+    ''' whatever Enter its handlers leave. Run it on the UI thread.
     ''' </summary>
     Public Sub Type(ByVal box As Control, ByVal text As String)
         Raise(box, "OnEnter", EventArgs.Empty)
         box.Text = text
-        Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-        Raise(box, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+        For Each m In {Message.Create(box.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero), Message.Create(box.Handle, &H102, New IntPtr(13), IntPtr.Zero)}
+            box.GetType().GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {m})
+        Next
     End Sub
 
     ''' <summary>Raises one of a control's events through its protected On... method.</summary>
