@@ -141,6 +141,9 @@ Partial Public Class frmMain
             ' not send commands to the radio.
             Reading = True : Load_PwrTbl() : Load_dgvPwrPot() : Reading = False
             Cursor = Cursors.Default
+            ' The status panel is hidden again, and the Enter is handled here, so the list's own
+            ' text box does not take it and drop the selection that Load_PwrTbl set.
+            gbStatus.Visible = False : e.Handled = True
 
         Else : If InStr("0123456789", e.KeyChar) <= 0 Then e.KeyChar = ControlChars.NullChar
         End If
@@ -161,8 +164,12 @@ Partial Public Class frmMain
         SendCmd("*09" & PwrTblFreq(cmbPwrTblFreq.SelectedIndex) & "t" & vbCr, 1, 2, 1)
         SendCmd("*60" & formattedHexint(cmbPwrTblFreq.SelectedIndex, 2) & vbCr, 1, 2, 1)
         ' Indexes past LastFreq are the empty slot for a new frequency, so that grid row is not
-        ' highlighted.
-        If cmbPwrTblFreq.SelectedIndex > LastFreq Then dgvPwrPot.Rows(cmbPwrTblFreq.SelectedIndex).Selected = False Else dgvPwrPot.Rows(cmbPwrTblFreq.SelectedIndex).Selected = True
+        ' highlighted. With five frequencies the slot is index 5, past the grid's last row.
+        If cmbPwrTblFreq.SelectedIndex <= LastFreq Then
+            dgvPwrPot.Rows(cmbPwrTblFreq.SelectedIndex).Selected = True
+        ElseIf cmbPwrTblFreq.SelectedIndex < dgvPwrPot.RowCount Then
+            dgvPwrPot.Rows(cmbPwrTblFreq.SelectedIndex).Selected = False
+        End If
         Cursor = Cursors.Default
     End Sub
 #End Region
@@ -228,6 +235,7 @@ Partial Public Class frmMain
             SendChar("*04" & vbCr, 500)
             Reading = False
             Cursor = Cursors.Default
+            gbStatus.Visible = False : e.Handled = True
         Else
             If InStr("0123456789.", e.KeyChar) <= 0 Then e.KeyChar = ControlChars.NullChar
         End If

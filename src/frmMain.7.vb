@@ -543,6 +543,9 @@ Partial Public Class frmMain
                 Next
             Next
         End With
+        ' The designer's auto-size modes are applied here, to the columns and headers made above.
+        dgvPwrPot.AutoResizeColumns()
+        dgvPwrPot.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
 
     End Sub
 

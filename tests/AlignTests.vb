@@ -106,6 +106,14 @@ Public Class AlignTests
         Assert.Equal({&H52, &HA4, 0}, ee.Skip(590).Take(3).Select(Function(b) CInt(b)))
         Assert.Equal({&H55, &HA9, 0}, ee.Skip(616).Take(3).Select(Function(b) CInt(b)))
         Assert.Equal("465000000", [Get](Function() CStr(Main.dgvPwrPot.Rows(3).HeaderCell.Value)))
+        Assert.False([Get](Function() Main.gbStatus.Visible))
+        ' A full table: a frequency is picked, then the page is left, which puts both lists on
+        ' their empty slot.
+        Run(Sub()
+                Main.cmbPwrTblFreq.SelectedIndex = 0
+                Main.tcAlign.SelectedIndex = 0
+            End Sub)
+        Assert.Equal(5, [Get](Function() Main.cmbPwrTblFreq.SelectedIndex))
         Assert.Empty(Seen)
     End Sub
 
