@@ -36,6 +36,7 @@ Module Flashing_Firmware
         Next
 
         LastRecord = 0
+        DoFlash = True
         xByte = 0
         i = 0
         FileName = UCase(File_name)
@@ -75,6 +76,7 @@ Module Flashing_Firmware
                         CheckSum_line = (CheckSum_line + byteValue + 1) And 255
                         If CheckSum_line <> 0 Then
                             MsgBox("Failed Checksum at line =" & Str(lineNumber) & ". Address =0x" & Hex(lineAddress), MsgBoxStyle.OkOnly)
+                            DoFlash = False
                             Exit Sub
                         End If
                     ElseIf Mid(sLine, 1, 2) = "S3" Then
@@ -100,6 +102,7 @@ Module Flashing_Firmware
                             CheckSum_line = (CheckSum_line + byteValue + 1) And 255
                             If CheckSum_line <> 0 Then
                                 MsgBox("Failed Checksum at line =" & Str(lineNumber) & ". Address =0x" & Hex(lineAddress), MsgBoxStyle.OkOnly)
+                                DoFlash = False
                                 Exit Sub
                             End If
                         End If
@@ -600,6 +603,13 @@ Re_Process:
 
         UpdateStatusBarText("Programming firmware", "")
         Process_Ethernet_srec(fWareName)
+
+        ' A record that failed its checksum ends the upgrade before anything is sent to the radio.
+        If Not DoFlash Then
+            ResetStatusBar()
+            frmMain.gbStatus.Visible = False
+            Return False
+        End If
 
         If debugBoot Then
             Return True

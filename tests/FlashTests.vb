@@ -73,10 +73,14 @@ Public Class FlashTests
         Assert.False([Get](Function() Main.ProgressBar1.Visible))
         Assert.Equal("Sending Data to Radio...", [Get](Function() Main.lblStatus2.Text))
 
+        ' A bad record stops the upgrade: nothing is sent, and the image above is not flashed again.
         Seen.Clear()
+        n = RadioLog().Length
         AnswerFile(Open_FW_FileDialog, MakeSrec("bad.srec", "RADIOTYPE=DTXMNX", "S30700008040010236"))
         Run(Sub() Main.UpgradeFirmwareToolStripMenuItem.PerformClick())
-        Assert.Equal("Failed Checksum at line = 6. Address =0x8040", Seen(1))
+        Assert.Equal({"Open", "Failed Checksum at line = 6. Address =0x8040"}, Seen)
+        Assert.Equal(n, RadioLog().Length)
+        Assert.Contains("MODE app", File.ReadAllText(IO.Path.Combine(Work, "radio.state")))
     End Sub
 
     <Fact>
