@@ -323,8 +323,9 @@ Partial Public Class frmMain
 
         If comavail Then
             ' Dir returns an empty string when the file is missing, so Len is 0 and the settings
-            ' are rebuilt by FixRCPSfile.
-            If Len(Dir(MyPath & "\" & "rcps.ini")) Then
+            ' are rebuilt by FixRCPSfile. Hidden also finds the file when its name starts with a
+            ' dot, as it does under Mono (a file named ".config\...\rcps.ini" in the home folder).
+            If Len(Dir(MyPath & "\" & "rcps.ini", FileAttribute.Hidden)) Then
 
                 On Error GoTo ErrHandler
                 filetooload = FreeFile()

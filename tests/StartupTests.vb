@@ -33,6 +33,7 @@ Public Class StartupTests
 
         Restart()
         Assert.True([Get](Function() Main.cmdProgRadio.Enabled))
+        Assert.Equal("COM " & Port, [Get](Function() OBVOBEX.My.MyProject.Forms.diaProgCfg.cbComPorts.Text))
     End Sub
 
     <Fact>

@@ -26,12 +26,12 @@ Public Module Ui
     End Function
 
     ''' <summary>
-    ''' The folder the program runs in, which also stands for %APPDATA% in MyPath.
+    ''' The folder the program runs in. MyPath is the program's own, under the XDG_CONFIG_HOME that
+    ''' test.runsettings gives the test run.
     ''' </summary>
     Sub New()
         Work = IO.Path.Combine(IO.Path.GetTempPath(), "obvobex-" & Process.GetCurrentProcess().Id)
         Directory.CreateDirectory(Work)
-        MyPath = Work & "\IXVIRIO_SELLAFEN_SEAR"
         Environment.CurrentDirectory = Work
         AddHandler AppDomain.CurrentDomain.DomainUnload, AddressOf CleanUp
         AddHandler AppDomain.CurrentDomain.ProcessExit, AddressOf CleanUp
@@ -40,8 +40,8 @@ Public Module Ui
     Private Sub CleanUp(ByVal sender As Object, ByVal e As EventArgs)
         StopRadio()
         If Directory.Exists(Work) Then Directory.Delete(Work, True)
-        If Directory.Exists(MyPath) Then Directory.Delete(MyPath, True)
-        File.Delete(IniFile())
+        Dim home = IO.Path.GetDirectoryName(Environment.GetEnvironmentVariable("XDG_CONFIG_HOME"))
+        If Directory.Exists(home) Then Directory.Delete(home, True)
     End Sub
 
     Private Sub StartUiThread()
