@@ -505,8 +505,8 @@ L0:
 
 
     ''' <summary>
-    ''' Sends *08 and waits up to 19 s for 760 bytes. Echo is copied character by character into
-    ''' inBuf, and errors are ignored throughout.
+    ''' Sends *08 and waits up to 19 s for 760 bytes, returning False when they do not come. Echo
+    ''' is copied character by character into inBuf, and other errors are ignored.
     ''' </summary>
     Public Function ListenForAllData() As Boolean
         Dim cComPort As Short
@@ -514,7 +514,7 @@ L0:
         On Error Resume Next
 
         'fill the in buffer
-        SendCmd("*08" & Chr(13), 760, 19)
+        If Not SendCmd("*08" & Chr(13), 760, 19) Then Return False
         frmMain.ProgressBar1.Value = 50
         For cComPort = 0 To Len(Echo) - 1 - 0
             inBuf(cComPort) = Asc(Mid(Echo, cComPort + 1, 1))

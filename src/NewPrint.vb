@@ -275,6 +275,7 @@ Module NewPrint
         ' Mid is 1-based, so f + 1 resumes at the first unprinted character. When f is 0 the whole
         ' text is drawn.
         e.Graphics.DrawString(Mid(PBox.Text, f + 1), printFont, Brushes.Black, drawrect, drawformat)
+        printFont.Dispose() : drawformat.Dispose()
 
         'increment the Last Character Printed variable by the number of characters printed on this page
         f += lines

@@ -28,7 +28,7 @@ Partial Public Class frmMain
     Private Sub rtbTXGN_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbTXGN.Leave
         ' Text that was typed but not committed with Enter is replaced by the last committed value
         ' when the box loses focus.
-        If sender.Text <> OldValue Then sender.Text = Format(Val(OldValue), "###")
+        If sender.Text <> OldValue Then sender.Text = Format(Val(OldValue), "##0")
         rtbTXGN.SelectionAlignment = HorizontalAlignment.Center
     End Sub
 
@@ -93,7 +93,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub rtbRXGN_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbRXGN.Leave
-        If sender.Text <> OldValue Then sender.Text = Format(Val(OldValue), "###")
+        If sender.Text <> OldValue Then sender.Text = Format(Val(OldValue), "##0")
         rtbRXGN.SelectionAlignment = HorizontalAlignment.Center
     End Sub
 

@@ -671,7 +671,7 @@ Partial Public Class frmMain
             ' Echo holds only the latest burst, while the terminal view keeps appending.
             Echo = Chr(InputData(0))
 
-            For i As Integer = 1 To currentBytes
+            For i As Integer = 1 To currentBytes - 1
                 Echo &= Chr(InputData(i))
             Next
 
@@ -687,8 +687,8 @@ Partial Public Class frmMain
 
     Private Sub SerialPort1_PinChanged(ByVal sender As System.Object, ByVal e As System.IO.Ports.SerialPinChangedEventArgs) Handles SerialPort1.PinChanged
 
-        Do While e.EventType = System.IO.Ports.SerialPinChange.Break
-        Loop
+        If e.EventType = System.IO.Ports.SerialPinChange.Break Then
+        End If
 
     End Sub
 

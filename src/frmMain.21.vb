@@ -201,15 +201,15 @@ Partial Public Class frmMain
 
             LastPower = LastPower + 1
             For Index = 0 To 12
-                If PwrTblPwrLvl(Index) = sender.Text * 100 Then Exit Sub
+                If PwrTblPwrLvl(Index) = sender.Text * 100 Then LastPower = LastPower - 1 : Exit Sub
                 If PwrTblPwrLvl(Index) > sender.Text * 100 Then
-                    For Index2 = 12 To Index Step -1
+                    For Index2 = 12 To Math.Max(Index, 1) Step -1
                         PwrTblPwrLvl(Index2) = PwrTblPwrLvl(Index2 - 1)
                         For Index3 = 4 To 0 Step -1
                             PwrTblPot(Index3, Index2) = PwrTblPot(Index3, Index2 - 1)
                         Next
                     Next
-                    PwrTblPwrLvl(Index2 + 1) = sender.Text * 100
+                    PwrTblPwrLvl(Index) = sender.Text * 100
                     Exit For
                 End If
             Next Index

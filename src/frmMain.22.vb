@@ -6,7 +6,7 @@ Partial Public Class frmMain
         If e.KeyChar = Chr(13) Then
             e.KeyChar = ""
             sender.MaxLength = MyLength
-            If SendCmd("*02004F" & sender.text & vbCr, 2, 2, 1) Then
+            If SendCmd("*020053" & sender.text & vbCr, 2, 2, 1) Then
                 SendCmd("*04" & vbCr, 1, 2, 1)
                 lbl_Regulator.Visible = True
                 ' The label shows the character whose code is the typed value, so "4D" shows "M".
@@ -158,9 +158,8 @@ Partial Public Class frmMain
         ElseIf e.KeyChar = Chr(13) Then
             e.KeyChar = "" 'ignore carriage return
             ' Each of the first three characters is sent as its character code, so "1" goes out as
-            ' 49 (hex 31). Fewer than three characters leaves Mid returning "", and Asc("") raises
-            ' an error.
-            Dim nums As String = txtAFreqLow.Text
+            ' 49 (hex 31). Fewer than three characters are padded with leading zeros.
+            Dim nums As String = formattedString(txtAFreqLow.Text, 3)
             If SendCmd("*02" & formattedHexint(44, 4) & formattedHex(Asc(Mid(nums, 1, 1)), 2) & vbCr, 2, 2, 1) Then
             Else
                 MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!")
@@ -193,7 +192,7 @@ Partial Public Class frmMain
         ElseIf e.KeyChar = Chr(8) Then 'backspace character
         ElseIf e.KeyChar = Chr(13) Then
             e.KeyChar = "" 'ignore carriage return
-            Dim nums As String = txtAFreqHigh.Text
+            Dim nums As String = formattedString(txtAFreqHigh.Text, 3)
             ' Same three-character layout as the low value, written to locations 50 to 52.
             If SendCmd("*02" & formattedHexint(50, 4) & formattedHex(Asc(Mid(nums, 1, 1)), 2) & vbCr, 2, 2, 1) Then
             Else

@@ -245,15 +245,15 @@ Partial Public Class frmMain
                                         ' 255, so the min/max check must hold these boxes to byte
                                         ' range.
                                         SendCmd("*02" & formattedHexint(752 + SP * 10, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
-                                        RadioData.NXDNPrefs.TXRAN(0) = sender.Text
+                                        RadioData.NXDNPrefs.TXRAN(SP) = sender.Text
                                         lblSumTX_RAN.Text = sender.Text
                                     Case "rtbRXRAN"
                                         SendCmd("*02" & formattedHexint(751 + SP * 10, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
-                                        RadioData.NXDNPrefs.RXRAN(0) = sender.Text
+                                        RadioData.NXDNPrefs.RXRAN(SP) = sender.Text
                                         lblSumRX_RAN.Text = sender.Text
                                     Case "rtbPreambleLength"
                                         SendCmd("*02" & formattedHexint(747 + SP * 10, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
-                                        RadioData.NXDNPrefs.PreAmblelength(0) = sender.Text
+                                        RadioData.NXDNPrefs.PreAmblelength(SP) = sender.Text
                                         lblSumPreambleLength.Text = sender.Text
                                 End Select
 

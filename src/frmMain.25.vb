@@ -57,8 +57,8 @@ Partial Public Class frmMain
 
             fSize = 760
 
-            ' Each pass appends outBuf(j+1) before outBuf(j), with two hex digits per byte. Blocks
-            ' go out as "*47", a 4-digit hex address, the data, then CRLF.
+            ' Each pass appends outBuf(j+1) before outBuf(j), with two hex digits per byte, and
+            ' steps j past both. Blocks go out as "*47", a 4-digit hex address, the data, then CRLF.
             For j = 0 To fSize
 
                 DataByte = DataByte & formattedHex(outBuf(j + 1), 2)
@@ -70,7 +70,7 @@ Partial Public Class frmMain
                     ' A failed send is tried once more.
                     If Not SendCmd("*47" & value & DataByte & vbCrLf, 1, 2, 1) Then
                         If Not SendCmd("*47" & value & DataByte & vbCrLf, 1, 2, 1) Then
-                            Stop
+                            MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!") : Exit For
                         End If
                     End If
                     Label20.Text = CStr(j)
@@ -79,7 +79,7 @@ Partial Public Class frmMain
                 ElseIf j Mod 50 = 0 Then
                     If Not SendCmd("*47" & value & DataByte & vbCrLf, 1, 2, 1) Then
                         If Not SendCmd("*47" & value & DataByte & vbCrLf, 1, 2, 1) Then
-                            Stop
+                            MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!") : Exit For
                         End If
                     End If
                     ' The buffer is cleared so the next block carries only new bytes.
@@ -89,6 +89,8 @@ Partial Public Class frmMain
                     j = j + 1
                     ' Gives the 4-digit hex address of the next block.
                     value = formattedHexint(j + 1, 4)
+                Else
+                    j = j + 1
                 End If
             Next j
 
@@ -134,7 +136,6 @@ Partial Public Class frmMain
                     Else
                         Me.rtbDestID.Text = RadioData.NXDNPrefs.DestID(SP).ToString
                     End If
-                    Me.rtbDestID.Text = RadioData.NXDNPrefs.DestID(SP).ToString
                     If Me.rtbDestID.Text = "0" Then
                         Me.rtbDestID.Text = "1"
                     End If

@@ -200,7 +200,7 @@ Partial Public Class frmMain
         If Application.CompanyName = "Ralredor" Then
             Me.lblcpyrt.Text = My.Application.Info.Copyright & " " & Application.CompanyName & ", Inc. " & CompLocation
         Else
-            Me.lblcpyrt.Text = My.Application.Info.Copyright & " " & Application.CompanyName & CompLocation
+            Me.lblcpyrt.Text = My.Application.Info.Copyright & " " & Application.CompanyName & " " & CompLocation
         End If
         RadioData.Initialize()
         currAlignmentData.Initialize()

@@ -7,9 +7,9 @@ Partial Public Class frmMain
     Public Sub FixRCPSfile(ByVal sender As Object)
         Dim myItems As Object = sender.Items
         Dim fnum As Integer
-        ' Takes the single character at position 5 of the first list item; an item shorter than
-        ' five characters gives an empty string.
-        CurrComPort = Mid(myItems.Item(0), 5, 1)
+        ' Takes the characters from position 5 of the first list item, so "COM 12" gives 12; an
+        ' item shorter than five characters gives an empty string.
+        CurrComPort = Mid(myItems.Item(0), 5)
         CurrFingerCode = "ATE"
         ModelName = "DTXMNX-X60"
         ComSpeed = 38400
@@ -247,10 +247,9 @@ Partial Public Class frmMain
                 LoadMainFormData()
                 ProgressBar1.Value = 100
                 ProgressBar1.Refresh()
+                ' True means the radio answered with its model and all its data was read.
+                ReadRadio = True
             End If
-            ' True means the radio answered with its model; the form is reloaded only if all data
-            ' was also read.
-            ReadRadio = True
         End If
 
         gbStatus.SendToBack()
@@ -281,6 +280,7 @@ Partial Public Class frmMain
             tcMain.Visible = True
             TerminalModeToolStripMenuItem.Checked = False
             ReadRadioToolStripMenuItem.Enabled = True
+            ProgramRadioToolStripMenuItem.Enabled = True
             UpgradeFirmwareToolStripMenuItem.Enabled = True
             'added rev1.0.6.9
             EditToolStripMenuItem.Enabled = True
@@ -403,6 +403,7 @@ Startover:
         SendCmd("*06" & vbCr, 9, 2, 1)
         If Not SendCmd("*77" & vbCr, 0, 1, 1) Then
             MsgBox("Radio is not detected!", MsgBoxStyle.Critical, "No Radio!")
+            gbStatus.Visible = False : Me.Cursor = Cursors.Default
             GoTo Finished
         End If
         System.Threading.Thread.Sleep(10) 'pause before listening for prompt
@@ -461,8 +462,8 @@ Startover:
                     ' find out if they want to retry but stress not to power down if they do
                     Response = MsgBox("Error updating firmware. Do you want to retry? (Do not power down radio until you are finished retrying.)", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Firmware Update Error")
                     ' A failure on the last line restarts the whole procedure, including choosing
-                    ' the file again.
-                    If Response = 1 Then GoTo Startover
+                    ' the file again, from the original rate.
+                    If Response = 1 Then SerialPort1.BaudRate = OrgRate : GoTo Startover
                     If Response = 2 Then
                         BootInProcess = False
                         gbStatus.Visible = False

@@ -114,7 +114,7 @@ Partial Public Class frmMain
                 rbPwr_9.Checked = True
             Case Else 'any other special power limit
                 rbPwr_Other.Checked = True
-                rtbPower.Enabled = False
+                rtbPower.Enabled = True
                 lbl_Power.Visible = True
                 Dim PowerOther As Char
                 PowerOther = Chr(EEModelNum(4))
@@ -421,8 +421,9 @@ Partial Public Class frmMain
         'Depend on the availability of newly added data will load
         For w = 0 To 4
             ' A zero frequency ends the list, so entries after the first gap are never shown.
-            ' LastFreq ends as the index of the last frequency added.
+            ' LastFreq ends as the index of the last frequency added, -1 when there is none.
             If PwrTblFreq(w) = 0 Then
+                LastFreq = w - 1
                 Exit For
             Else
                 LastFreq = w
@@ -479,7 +480,7 @@ Partial Public Class frmMain
         dgvPwrPot.ColumnCount = 13
 
         Dim firstCol As Integer = 0
-        Dim firstRow As Integer = 0
+        Dim firstRow As Integer = 5
 
         dgvPwrPot.Focus()
         r = 0
@@ -495,7 +496,7 @@ Partial Public Class frmMain
                 If PwrTblFreq(r) <> 0 Then
                     row.HeaderCell.Value = PwrTblFreq(r)
 
-                ElseIf firstRow = 0 Then
+                ElseIf firstRow = 5 Then
                     firstRow = r
                 End If
                 r += 1
@@ -531,7 +532,8 @@ Partial Public Class frmMain
                     If PwrTblPot(r, c) = 0 Then
                         ' A zero pot value shows as "0" only inside the block before both the
                         ' first empty row and the first empty column. Elsewhere it is left blank.
-                        ' When firstRow or firstCol is 0, every zero cell is blank.
+                        ' With no empty row firstRow is 5, so every row counts; when firstCol is 0,
+                        ' every zero cell is blank.
                         If (c < firstCol) And (r < firstRow) Then
                             .Item(r).Cells(c).Value = "0"
                         Else

@@ -35,6 +35,8 @@ Partial Public Class frmMain
             Case 1
                 rbStrProt.Checked = True
                 rbStrProt2.Checked = True
+                gbStreaming.Visible = True
+                gbStreamingSum.Visible = True
 
             Case 3
                 rbRalredorProt.Checked = True

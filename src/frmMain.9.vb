@@ -49,15 +49,16 @@ Partial Public Class frmMain
                     formattedfreq = "0"
                 Else
                     'add zero's to right until length = 9
-                    While (Len(formattedfreq) <> 9)
+                    While (Len(formattedfreq) < 9)
                         ' The point is dropped, so three digits are assumed before it: "146.52"
-                        ' gives "14652", padded to "146520000" Hz, then 146.52 MHz. The loop stops
-                        ' only at exactly nine digits, so the text must not hold more.
+                        ' gives "14652", padded to "146520000" Hz, then 146.52 MHz. More than nine
+                        ' digits are kept as they are.
                         formattedfreq = formattedfreq & "0"
                     End While
                 End If
 
-                formattedfreq = CStr(CDbl(formattedfreq) / 1000000)
+                ' Str always writes a point, as Val reads it, whatever the culture.
+                formattedfreq = Str(CDbl(formattedfreq) / 1000000)
 
                 ' 1 is the OK result, so with no warning the write goes ahead. Cancel returns 2
                 ' and falls through to restoring OldValue.
@@ -84,9 +85,9 @@ Partial Public Class frmMain
                         Lowvalue = CLng(NewFreq - StepValue * 2500)
 
                         If Highvalue < Lowvalue Then
-                            sender.Text = Format(Math.Round(0.003125 * Math.Round(CDbl(formattedfreq) / 0.003125, 0), 6), "###.000000")
+                            sender.Text = Format(Math.Round(0.003125 * Math.Round(Val(formattedfreq) / 0.003125, 0), 6), "###.000000")
                         Else
-                            sender.Text = Format(Math.Round(0.0025 * Math.Round(CDbl(formattedfreq) / 0.0025, 0), 5), "###.000000")
+                            sender.Text = Format(Math.Round(0.0025 * Math.Round(Val(formattedfreq) / 0.0025, 0), 5), "###.000000")
                         End If
                     Else
                         ' Same choice for the other model. It compares remainders modulo 625 and
@@ -98,9 +99,9 @@ Partial Public Class frmMain
                         Lowvalue = CLng(NewFreq - StepValue * 500)
 
                         If Highvalue < Lowvalue Then
-                            sender.Text = Format(Math.Round(0.00625 * Math.Round(CDbl(formattedfreq) / 0.00625, 0), 5), "###.000000")
+                            sender.Text = Format(Math.Round(0.00625 * Math.Round(Val(formattedfreq) / 0.00625, 0), 5), "###.000000")
                         Else
-                            sender.Text = Format(Math.Round(0.005 * Math.Round(CDbl(formattedfreq) / 0.005, 0), 5), "###.000000")
+                            sender.Text = Format(Math.Round(0.005 * Math.Round(Val(formattedfreq) / 0.005, 0), 5), "###.000000")
                         End If
                     End If
 
@@ -152,9 +153,9 @@ Partial Public Class frmMain
                                         End If
                                     End If
 
-                                    ' Unlike the deviation test, any nonzero flag takes the write
-                                    ' path here, and the flag is then set to 128.
-                                    If (currAlignmentData.CustMODBAL(ChanIndex - 1) And -1) <> 0 Then
+                                    ' As for the deviation, bit 128 takes the write path, and the
+                                    ' flag is then set to 128.
+                                    If (currAlignmentData.CustMODBAL(ChanIndex - 1) And 128) = 128 Then
                                         If Not SendCmd19(formattedHexint(((ChanIndex - 1) * 80) + 136 + 52 + 1, 4), formattedString(currAlignmentData.MODBAL(ChanIndex - 1), 4), CByte(ChanIndex - 1)) Then
                                             GoTo EnderrFreq
                                         Else

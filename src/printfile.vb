@@ -671,9 +671,9 @@ Module printfile
             lineIx += 1
 
         End While
-        ' Only reached when every entry has been drawn. Resetting lineIx lets the next print job
-        ' start again from the first entry.
-        lineIx = 0
+        ' Only reached when every entry has been drawn. Resetting lineIx and yPos2 lets the next
+        ' print job start again from the first entry, unshifted.
+        lineIx = 0 : yPos2 = 0
     End Sub
 
 End Module

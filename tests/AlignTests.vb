@@ -107,6 +107,9 @@ Public Class AlignTests
         Assert.Equal({&H55, &HA9, 0}, ee.Skip(616).Take(3).Select(Function(b) CInt(b)))
         Assert.Equal("465000000", [Get](Function() CStr(Main.dgvPwrPot.Rows(3).HeaderCell.Value)))
         Assert.False([Get](Function() Main.gbStatus.Visible))
+        ' A level below every other goes first.
+        Run(Sub() Type(Main.cmbPwrTblPwrLvl, "0.5"))
+        Assert.Equal(New Short() {50, 100, 300, 0}, Enumerable.Range(0, 4).Select(Function(i) BitConverter.ToInt16(Memory("EE"), 538 + 2 * i)))
         ' A full table: a frequency is picked, then the page is left, which puts both lists on
         ' their empty slot.
         Run(Sub()
@@ -115,6 +118,11 @@ Public Class AlignTests
             End Sub)
         Assert.Equal(5, [Get](Function() Main.cmbPwrTblFreq.SelectedIndex))
         Assert.Empty(Seen)
+
+        ' A radio with no frequency in its table: both lists are loaded, on their empty slot.
+        File.WriteAllText(image, File.ReadAllText(IO.Path.Combine(Root, "stubs", "radio-image.txt")) & vbLf & "632: 00 00 00 00" & vbLf)
+        StartAndRead("--image " & image)
+        Assert.Equal({1, 0, 3}, [Get](Function() {Main.cmbPwrTblFreq.Items.Count, Main.cmbPwrTblFreq.SelectedIndex, Main.cmbPwrTblPwrLvl.SelectedIndex}))
     End Sub
 
     <Fact>

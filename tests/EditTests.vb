@@ -28,13 +28,26 @@ Public Class EditTests
         Assert.Equal("000000000", Text(Memory("RAM"), 225))
         Assert.Empty(Seen)
 
-        ' Out of band: Cancel puts the old value back and sends nothing.
+        ' Under a culture with a decimal comma, the grid is chosen from the whole value.
+        Run(Sub()
+                Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                Type(Main.rtbTXFreq_2, "452,5037")
+                Threading.Thread.CurrentThread.CurrentCulture = culture
+            End Sub)
+        Assert.Equal("452506250", Text(Memory("RAM"), 216))
+
+        ' Out of band, as is a value of ten digits: Cancel puts the old value back and sends nothing.
         Dim sent = RadioLog().Length
         Answer("Cancel")
-        Run(Sub() Type(Main.rtbRXFreq_1, "480"))
+        Answer("Cancel")
+        Run(Sub()
+                Type(Main.rtbRXFreq_1, "480")
+                Type(Main.rtbRXFreq_1, "4510000000")
+            End Sub)
         Assert.Equal("451.000000", [Get](Function() Main.rtbRXFreq_1.Text))
         Assert.Equal(sent, RadioLog().Length)
-        Assert.Single(Seen)
+        Assert.Equal(2, Seen.Count)
     End Sub
 
     <Fact>
