@@ -169,11 +169,7 @@ Public Class EditTests
         Assert.Equal(1, Memory("EE")(701))
         Assert.Equal(19200, [Get](Function() Main.SerialPort1.BaudRate))
         Assert.True([Get](Function() Main.SerialPort1.IsOpen))
-        Dim ini As New IniDataStructure
-        FileOpen(1, IniFile(), OpenMode.Binary)
-        FileGet(1, ini)
-        FileClose(1)
-        Assert.Equal("19200", Trim(ini.ComSpeed))
+        Assert.Equal("19200", Trim(Ini().ComSpeed))
     End Sub
 
 End Class

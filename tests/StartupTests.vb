@@ -14,7 +14,8 @@ Public Class StartupTests
         File.Delete(IniFile())
         StartRadio()
         Restart()
-        Assert.True(File.Exists(IniFile()))
+        ' A first start keeps the first port listed, the radio's.
+        Assert.Equal(Port, Ini().CurrComPort)
         Assert.False([Get](Function() Main.cmdProgRadio.Enabled))
         Dim result As String = ""
         Answer(Function(f)
@@ -24,12 +25,8 @@ Public Class StartupTests
         Run(Sub() Main.cmdProgCfg.PerformClick())
         Assert.Equal("Radio found at 38400 baud.", result)
         Assert.True([Get](Function() Main.cmdProgRadio.Enabled))
-        Dim ini As New IniDataStructure
-        FileOpen(1, IniFile(), OpenMode.Binary)
-        FileGet(1, ini)
-        FileClose(1)
-        Assert.Equal(Port, ini.CurrComPort)
-        Assert.Equal("38400", Trim(ini.ComSpeed))
+        Assert.Equal(Port, Ini().CurrComPort)
+        Assert.Equal("38400", Trim(Ini().ComSpeed))
 
         Restart()
         Assert.True([Get](Function() Main.cmdProgRadio.Enabled))

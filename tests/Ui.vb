@@ -5,12 +5,13 @@ Imports System.Threading
 
 ''' <summary>
 ''' Runs the program's main window on one UI thread, as the program does, answers its dialogs
-''' from a queue, and runs the radio stand-in on COM7 in a work folder.
+''' from a queue, and runs the radio stand-in on COM12 in a work folder.
 ''' </summary>
 Public Module Ui
     Public ReadOnly Root As String = FindRoot(AppDomain.CurrentDomain.BaseDirectory)
     Public ReadOnly Work As String
-    Public Const Port As Integer = 7
+    ''' <summary>Two digits, as a port of the program's list may have.</summary>
+    Public Const Port As Integer = 12
     Public ReadOnly Answers As New Queue(Of Func(Of Form, Boolean))
     ''' <summary>Text of each message box and caption of each dialog that came up.</summary>
     Public ReadOnly Seen As New List(Of String)
@@ -149,7 +150,7 @@ Public Module Ui
         Return False
     End Function
 
-    ''' <summary>In Programmer Configuration: picks COM7, presses Test and gives what it shows.</summary>
+    ''' <summary>In Programmer Configuration: picks COM12, presses Test and gives what it shows.</summary>
     Public Function Configure(ByVal f As Form) As String
         CType(f.Controls("cbComPorts"), ComboBox).SelectedItem = "COM " & Port
         Click(f, "Test")
@@ -175,7 +176,7 @@ Public Module Ui
         RemoveHandler CType(sender, Form).VisibleChanged, AddressOf Forget
     End Sub
 
-    ''' <summary>Starts the radio stand-in on COM7 in the work folder, from its own image or a file.</summary>
+    ''' <summary>Starts the radio stand-in on COM12 in the work folder, from its own image or a file.</summary>
     Public Sub StartRadio(Optional ByVal args As String = "")
         StopRadio()
         Directory.CreateDirectory(Work)
@@ -214,6 +215,14 @@ Public Module Ui
 
     Public Function IniFile() As String
         Return MyPath & "\rcps.ini"
+    End Function
+
+    ''' <summary>The settings the program keeps in rcps.ini.</summary>
+    Friend Function Ini() As IniDataStructure
+        Ini = New IniDataStructure
+        FileOpen(1, IniFile(), OpenMode.Binary)
+        FileGet(1, Ini)
+        FileClose(1)
     End Function
 
     ''' <summary>
