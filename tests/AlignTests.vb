@@ -12,11 +12,9 @@ Public Class AlignTests
     <Fact>
     Public Sub BandEdgesRetuneAndAskToKeepOrDropACustomDeviation()
         ' Channel 1 keeps a custom deviation (flag bit 7) and channel 2 has no frequency.
-        Dim image = IO.Path.Combine(Work, "custom.txt")
-        File.WriteAllText(image, File.ReadAllText(IO.Path.Combine(Root, "stubs", "radio-image.txt")) & vbLf & "191: 80" & vbLf & "216: ""000000000000000000""" & vbLf)
         ' A fresh program has no channel frequencies; Read Radio leaves an empty channel's as it was.
         Run(Sub() Array.Clear(FreqCh, 0, FreqCh.Length))
-        StartAndRead("--image " & image)
+        StartAndRead(ImageWith("custom.txt", "191: 80", "216: ""000000000000000000"""))
         Run(Sub() Main.tcMain.SelectedTab = Main.tpAlignment)
 
         Dim n = RadioLog().Length
@@ -76,10 +74,7 @@ Public Class AlignTests
     <Fact>
     Public Sub PowerTableIsWrittenAndReadBack()
         ' Four frequencies (450, 455, 460, 470 MHz), so an added one fills the fifth row.
-        Dim image = IO.Path.Combine(Work, "table.txt")
-        File.WriteAllText(image, File.ReadAllText(IO.Path.Combine(Root, "stubs", "radio-image.txt")) & vbLf &
-                          "632: 80 74 D2 1A C0 BF 1E 1B 00 0B 6B 1B 80 A1 03 1C" & vbLf & "577: 51 79 A1" & vbLf & "590: 52 7B A4" & vbLf & "603: 55 7F A9" & vbLf)
-        StartAndRead("--image " & image)
+        StartAndRead(ImageWith("table.txt", "632: 80 74 D2 1A C0 BF 1E 1B 00 0B 6B 1B 80 A1 03 1C", "577: 51 79 A1", "590: 52 7B A4", "603: 55 7F A9"))
         Assert.Equal("460000000:82 123 164", [Get](Function() Main.dgvPwrPot.Rows(2).HeaderCell.Value & ":" & Trim(String.Join(" ", Main.dgvPwrPot.Rows(2).Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value)))))
         Run(Sub() Main.tcMain.SelectedTab = Main.tpAlignment)
         Run(Sub() Main.tcAlign.SelectedIndex = 1)
@@ -120,8 +115,7 @@ Public Class AlignTests
         Assert.Empty(Seen)
 
         ' A radio with no frequency in its table: both lists are loaded, on their empty slot.
-        File.WriteAllText(image, File.ReadAllText(IO.Path.Combine(Root, "stubs", "radio-image.txt")) & vbLf & "632: 00 00 00 00" & vbLf)
-        StartAndRead("--image " & image)
+        StartAndRead(ImageWith("empty.txt", "632: 00 00 00 00"))
         Assert.Equal({1, 0, 3}, [Get](Function() {Main.cmbPwrTblFreq.Items.Count, Main.cmbPwrTblFreq.SelectedIndex, Main.cmbPwrTblPwrLvl.SelectedIndex}))
     End Sub
 

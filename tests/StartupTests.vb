@@ -51,9 +51,7 @@ Public Class StartupTests
         Assert.Empty(Seen)
 
         ' A radio set to the streaming protocol shows its settings.
-        Dim file = IO.Path.Combine(Work, "streaming.txt")
-        IO.File.WriteAllText(file, IO.File.ReadAllText(IO.Path.Combine(Root, "stubs", "radio-image.txt")) & vbLf & "700: 01" & vbLf)
-        StartAndRead("--image " & file)
+        StartAndRead(ImageWith("streaming.txt", "700: 01"))
         Run(Sub() Main.tcMain.SelectedTab = Main.tpModem)
         Assert.True([Get](Function() Main.rbStrProt.Checked AndAlso Main.gbStreaming.Visible))
     End Sub

@@ -226,6 +226,16 @@ Public Module Ui
     End Function
 
     ''' <summary>
+    ''' The stand-in's arguments for its own image with these lines (OFFSET: bytes) added, kept as
+    ''' a file of this name in the work folder.
+    ''' </summary>
+    Public Function ImageWith(ByVal name As String, ByVal ParamArray lines As String()) As String
+        Dim path = IO.Path.Combine(Work, name)
+        File.WriteAllLines(path, File.ReadAllLines(IO.Path.Combine(Root, "stubs", "radio-image.txt")).Concat(lines))
+        Return "--image " & path
+    End Function
+
+    ''' <summary>
     ''' The program started for the first time against a fresh stand-in, configured through
     ''' Programmer Configuration, and the radio read from the splash's Read Radio button.
     ''' </summary>
