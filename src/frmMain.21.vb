@@ -85,13 +85,13 @@ Partial Public Class frmMain
             LastFreq = LastFreq - 1
             Exit Sub
         End If
-        ' A frequency above the current last one is appended, and the new row starts with a copy
-        ' of the previous row's pot values.
-        If PwrTblFreq(LastFreq) < sender.Text Then
+        ' A frequency above the current last one, or the first in an empty table, is appended,
+        ' and the new row starts with a copy of the previous row's pot values.
+        If LastFreq < 0 OrElse PwrTblFreq(LastFreq) < sender.Text Then
             LastFreq = LastFreq + 1
             PwrTblFreq(LastFreq) = sender.Text
             For Index3 = LastPower To 0 Step -1
-                PwrTblPot(LastFreq, Index3) = PwrTblPot(LastFreq - 1, Index3)
+                PwrTblPot(LastFreq, Index3) = PwrTblPot(Math.Max(LastFreq - 1, 0), Index3)
             Next
             Exit Sub
         End If
