@@ -73,8 +73,9 @@ Partial Public Class frmMain
         Dim Index2 As Int16
         Dim Index3 As Int16
         ' A zero frequency deletes the entry at PwrTblFreqIndex. Later rows of the 5-row by
-        ' 13-column table shift up, and the last used slot is cleared.
+        ' 13-column table shift up, and the last used slot is cleared. An empty table has none.
         If Val(sender.Text) = 0 Then
+            If LastFreq < 0 Then Exit Sub
             For Index = PwrTblFreqIndex To 3
                 PwrTblFreq(Index) = PwrTblFreq(Index + 1)
                 For Index3 = 0 To 12

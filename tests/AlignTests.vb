@@ -114,13 +114,14 @@ Public Class AlignTests
         Assert.Equal(5, [Get](Function() Main.cmbPwrTblFreq.SelectedIndex))
         Assert.Empty(Seen)
 
-        ' A radio with no frequency in its table: both lists are loaded, on their empty slot, and a
-        ' first frequency can be added.
+        ' A radio with no frequency in its table: both lists are loaded, on their empty slot, there
+        ' is nothing to delete, and a first frequency can be added.
         StartAndRead(ImageWith("empty.txt", "632: 00 00 00 00"))
         Assert.Equal({1, 0, 3}, [Get](Function() {Main.cmbPwrTblFreq.Items.Count, Main.cmbPwrTblFreq.SelectedIndex, Main.cmbPwrTblPwrLvl.SelectedIndex}))
         Run(Sub()
                 Main.tcMain.SelectedTab = Main.tpAlignment
                 Main.tcAlign.SelectedIndex = 1
+                Type(Main.cmbPwrTblFreq, "0")
                 Type(Main.cmbPwrTblFreq, "455000000")
             End Sub)
         Assert.Equal(455000000, BitConverter.ToInt32(Memory("EE"), 632))
