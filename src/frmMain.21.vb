@@ -73,9 +73,10 @@ Partial Public Class frmMain
         Dim Index2 As Int16
         Dim Index3 As Int16
         ' A zero frequency deletes the entry at PwrTblFreqIndex. Later rows of the 5-row by
-        ' 13-column table shift up, and the last used slot is cleared. An empty table has none.
+        ' 13-column table shift up, and the last used slot is cleared. On the empty slot past the
+        ' last entry there is nothing to delete.
         If Val(sender.Text) = 0 Then
-            If LastFreq < 0 Then Exit Sub
+            If PwrTblFreqIndex > LastFreq Then Exit Sub
             For Index = PwrTblFreqIndex To 3
                 PwrTblFreq(Index) = PwrTblFreq(Index + 1)
                 For Index3 = 0 To 12
@@ -181,6 +182,8 @@ Partial Public Class frmMain
         Dim Index2 As Int16
         Dim Index3 As Int16
         If Val(sender.Text) = 0 Then
+            ' A zero deletes the level at PwrTblPwrLvlIndex; the empty slot has none.
+            If PwrTblPwrLvlIndex > LastPower Then Exit Sub
             LastPower = LastPower - 1
             For Index = PwrTblPwrLvlIndex To 12
                 PwrTblPwrLvl(Index) = PwrTblPwrLvl(Index + 1)

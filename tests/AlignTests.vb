@@ -112,6 +112,14 @@ Public Class AlignTests
                 Main.tcAlign.SelectedIndex = 0
             End Sub)
         Assert.Equal(5, [Get](Function() Main.cmbPwrTblFreq.SelectedIndex))
+        ' Enter on either empty slot deletes nothing.
+        ee = Memory("EE")
+        Run(Sub()
+                Main.tcAlign.SelectedIndex = 1
+                Type(Main.cmbPwrTblFreq, "Not Selected or Add")
+                Type(Main.cmbPwrTblPwrLvl, "Not Selected or Add")
+            End Sub)
+        Assert.Equal(ee.Skip(538).Take(114), Memory("EE").Skip(538).Take(114))
         Assert.Empty(Seen)
 
         ' A radio with no frequency in its table: both lists are loaded, on their empty slot, there
