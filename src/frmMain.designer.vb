@@ -1024,13 +1024,13 @@ Partial Class frmMain
         Me.Label1.AutoSize = True
         Me.Label1.Location = New System.Drawing.Point(406, 33)
         Me.Label1.Name = "Label1"
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
-        InitializeComponentPart6()
-        InitializeComponentPart7()
-        InitializeComponentPart8()
+        InitializeGeneralTab()
+        InitializeModemTab()
+        InitializeSummaryTab()
+        InitializeAlignmentTab()
+        InitializePowerTableDebugTabs()
+        InitializeAnalogUsageTabs()
+        InitializeMainButtons()
     End Sub
 
 End Class

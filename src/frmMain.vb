@@ -2,6 +2,8 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+#Region " Windows Form Designer generated code "
+
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
@@ -159,6 +161,7 @@ Partial Public Class frmMain
     Friend WithEvents flpModemTestPatterns2 As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents flpModemProtocol2 As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents cmdProgAll As System.Windows.Forms.Button
+#End Region
 
     ''' <summary>
     ''' Unlike the Friend controls, these members are Public. This one starts as Nothing, so calling

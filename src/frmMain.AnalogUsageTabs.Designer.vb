@@ -5,7 +5,7 @@ Partial Class frmMain
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart7()
+    Private Sub InitializeAnalogUsageTabs()
 
         Me.GroupBox24.Controls.Add(Me.rbCon_Other)
         Me.GroupBox24.Controls.Add(Me.rbCon_S)
