@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 Imports System.Threading.Thread
-Imports OBVOBEX.Globals
 Module Comm
     ''' <summary>
     ''' Decodes the configuration image read by ListenForAllData into module globals,

@@ -1,5 +1,3 @@
-Imports System.IO
-
 Module DiskLayer
     Public Function GetFirmwareFile() As String
         Dim theFilePathName As String = ""
