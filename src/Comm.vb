@@ -382,11 +382,11 @@ L0:
             outBuf(index + 75) = CByte(currAlignmentData.CarDetOnSet(Ch, 1))
         Next
         Ch2 = 6
-        outBuf(652) = CByte(currAlignmentData.COMNLOPWR(0))
-        outBuf(653) = CByte(currAlignmentData.COMNLOPWR(1))
+        outBuf(652) = currAlignmentData.COMNLOPWR(0)
+        outBuf(653) = currAlignmentData.COMNLOPWR(1)
 
-        outBuf(654) = CByte(currAlignmentData.COMNHIPWR(0))
-        outBuf(655) = CByte(currAlignmentData.COMNHIPWR(1))
+        outBuf(654) = currAlignmentData.COMNHIPWR(0)
+        outBuf(655) = currAlignmentData.COMNHIPWR(1)
 
 
         Ch2 = 8
