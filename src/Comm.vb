@@ -622,9 +622,7 @@ L0:
         If frmMain.SerialPort1.CtsHolding = True Then Exit Sub
 
 
-        Dim Status1 As String = "Resetting Radio"
-        Dim Status2 As String = ""
-        Flashing_Firmware.UpdateStatusBarText(Status1, Status2)
+        Flashing_Firmware.UpdateStatusBarText("Resetting Radio", "")
         frmMain.Refresh()
 
         SendChar(Chr(13), 50)
