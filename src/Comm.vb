@@ -167,26 +167,26 @@ Module Comm
         RadioData.ModemPrefs.PreambleSize = inbuf(705)
         RadioData.ModemPrefs.NumSymbolsInFSW = inbuf(712)
 
-        Dim NumBytesinFSW As Integer
+        Dim LastFSWByte As Integer
         RadioData.ModemPrefs.FSW = ""
         ' Mod binds looser than /, so this tests (NumSymbolsInFSW / 2) Mod 2 in floating point.
         ' That is true whenever the count is not a multiple of 4, e.g. 6 gives 3 Mod 2 = 1 and 16
         ' gives 8 Mod 2 = 0.
         If RadioData.ModemPrefs.NumSymbolsInFSW / 2 Mod 2 > 0 Then
             'need to take last digit from first FSW byte
-            NumBytesinFSW = (RadioData.ModemPrefs.NumSymbolsInFSW / 4) + 706 - 1
+            LastFSWByte = (RadioData.ModemPrefs.NumSymbolsInFSW / 4) + 706 - 1
             RadioData.ModemPrefs.FSW = Hex(inbuf(706))
             ' Each later byte is prepended, so the highest address ends up leftmost in FSW. The
             ' first byte goes in through Hex, which has no fixed width, so it can add a single
             ' digit.
-            For index = (706 + 1) To NumBytesinFSW
+            For index = (706 + 1) To LastFSWByte
                 RadioData.ModemPrefs.FSW = formattedHex(inbuf(index), 2) & RadioData.ModemPrefs.FSW
             Next index
         Else
             ' Last byte address is 706 + symbols / 4 - 1, e.g. 16 symbols read bytes 706 to 709,
             ' with byte 709 first in the string.
-            NumBytesinFSW = (RadioData.ModemPrefs.NumSymbolsInFSW / 4) + 706 - 1
-            For index = 706 To NumBytesinFSW
+            LastFSWByte = (RadioData.ModemPrefs.NumSymbolsInFSW / 4) + 706 - 1
+            For index = 706 To LastFSWByte
                 RadioData.ModemPrefs.FSW = formattedHex(inbuf(index), 2) & RadioData.ModemPrefs.FSW
             Next index
         End If
@@ -293,13 +293,13 @@ L0:
         Resume Next
     End Function
     ''' <summary>
-    ''' Builds outBuf from the edited data. Ch2 records which section is being written, so the error
+    ''' Builds outBuf from the edited data. Section records which section is being written, so the error
     ''' handler can name it in SaveDataErrorCheck. A failing statement is skipped, each section is
     ''' listed only once, and the result is True only when nothing failed.
     ''' </summary>
     Public Function RadioDataToOutbuf(ByVal RadioData As t_Radio, ByVal RadioType As Byte, ByVal ModelName As String, ByVal fwrev As Single, ByVal MemMapId As Integer) As Boolean
         Dim Ch As Integer
-        Dim Ch2 As Integer = 0
+        Dim Section As Integer = 0
         On Error GoTo L0
         Dim i As Integer
         Dim Num As Integer
@@ -312,18 +312,18 @@ L0:
         Next i
         ' Section markers for the error handler: 1 flags, 2 LEDs, 3 TX timeout, 4 alignment
         ' balance/deviation, 5 per channel, 6 common power, 8 modem, 9 data RX gain.
-        Ch2 = 1
+        Section = 1
         outBuf(0) = EEFlag1_0
         outBuf(1) = EEFlag1_1
-        Ch2 = 2
+        Section = 2
         outBuf(4) = RedLedCntl And &HFF
         outBuf(5) = (RedLedCntl And &HFF00) \ 255
         outBuf(6) = GreenLedCntl And &HFF
         outBuf(7) = (GreenLedCntl And &HFF00) \ 255
-        Ch2 = 3
+        Section = 3
         outBuf(23) = (TX_TimeOut And &HFF00) \ 255
         outBuf(22) = TX_TimeOut And &HFF
-        Ch2 = 4
+        Section = 4
         outBuf(54) = currAlignmentData.ABALL And &HFF
         outBuf(55) = (currAlignmentData.ABALL And &HFF00) \ 255
         outBuf(58) = currAlignmentData.ABALH And &HFF
@@ -333,7 +333,7 @@ L0:
         outBuf(64) = currAlignmentData.ADEVH And &HFF
         outBuf(65) = (currAlignmentData.ADEVH And &HFF00) \ 255
 
-        Ch2 = 5
+        Section = 5
         Dim index As Integer
         Dim ChanBase As Integer = 136
         'configure per channel values
@@ -381,7 +381,7 @@ L0:
             outBuf(index + 74) = CByte(currAlignmentData.CarDetOnSet(Ch, 0))
             outBuf(index + 75) = CByte(currAlignmentData.CarDetOnSet(Ch, 1))
         Next
-        Ch2 = 6
+        Section = 6
         outBuf(652) = currAlignmentData.COMNLOPWR(0)
         outBuf(653) = currAlignmentData.COMNLOPWR(1)
 
@@ -389,7 +389,7 @@ L0:
         outBuf(655) = currAlignmentData.COMNHIPWR(1)
 
 
-        Ch2 = 8
+        Section = 8
         outBuf(700) = RadioData.ModemPrefs.Protocol
         outBuf(701) = RadioData.ModemPrefs.ModemBaudRate
         outBuf(702) = RadioData.ModemPrefs.ProgBaudRate
@@ -417,7 +417,7 @@ L0:
         Next
 
         outBuf(717) = RadioData.ModemPrefs.FlowControl
-        Ch2 = 9
+        Section = 9
         outBuf(718) = currAlignmentData.Data_RX_Gain
         outBuf(719) = currAlignmentData.Data_RX_Offset
 
@@ -435,7 +435,7 @@ L0:
 L0:
         If SaveDataErrorCheck = "" Then SaveDataErrorCheck = "The following errors occurred while saving the form data:" & ControlChars.CrLf
 
-        Select Case Ch2
+        Select Case Section
             Case Is = 1
                 If InStr(SaveDataErrorCheck, "Setting 1") = 0 Then SaveDataErrorCheck = SaveDataErrorCheck & ControlChars.CrLf & "Setting 1"
             Case Is = 2
@@ -508,16 +508,16 @@ L0:
     ''' is copied character by character into inBuf, and other errors are ignored.
     ''' </summary>
     Public Function ListenForAllData() As Boolean
-        Dim cComPort As Short
+        Dim i As Short
 
         On Error Resume Next
 
         'fill the in buffer
         If Not SendCmd("*08" & Chr(13), 760, 19) Then Return False
         frmMain.ProgressBar1.Value = 50
-        For cComPort = 0 To Len(Echo) - 1 - 0
-            inBuf(cComPort) = Asc(Mid(Echo, cComPort + 1, 1))
-        Next cComPort
+        For i = 0 To Len(Echo) - 1 - 0
+            inBuf(i) = Asc(Mid(Echo, i + 1, 1))
+        Next i
 
         ' These defaults stay when the *89 reply is shorter than 160 characters.
         If UsageEn = True Then
