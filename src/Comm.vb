@@ -68,10 +68,10 @@ Module Comm
         Dim index As Integer
         ' Two channel blocks of 80 bytes: channel 0 at 136-215 and channel 1 at 216-295. Offsets
         ' 0-8 hold the TX frequency digits and 9-17 the RX digits.
-        Dim ChanBase As Integer = 136
+        Dim ChanBase As Integer = EEChanStart
         Dim Ch2 As Integer
         For Ch = 0 To 1
-            index = (Ch * 80) + ChanBase
+            index = (Ch * SZ_CHANNEL_STRUCT) + ChanBase
             For Ch2 = 0 To 8      'TX Frequency
                 RadioData.ChanStruct(Ch, Ch2) = inbuf(index + Ch2)
             Next
@@ -79,48 +79,48 @@ Module Comm
             For Ch2 = 9 To 17    'RX Frequency
                 RadioData.ChanStruct(Ch, Ch2) = inbuf(index + Ch2)
             Next
-            currAlignmentData.TX_FR_REF(Ch, 0) = inbuf(index + 48)
-            currAlignmentData.TX_FR_REF(Ch, 1) = inbuf(index + 49)
+            currAlignmentData.TX_FR_REF(Ch, 0) = inbuf(index + EE_TXFreqTrimOffset)
+            currAlignmentData.TX_FR_REF(Ch, 1) = inbuf(index + EE_TXFreqTrimOffset + 1)
 
-            currAlignmentData.RX_FR_REF(Ch, 0) = inbuf(index + 50)
-            currAlignmentData.RX_FR_REF(Ch, 1) = inbuf(index + 51)
+            currAlignmentData.RX_FR_REF(Ch, 0) = inbuf(index + EE_RXFreqTrimOffset)
+            currAlignmentData.RX_FR_REF(Ch, 1) = inbuf(index + EE_RXFreqTrimOffset + 1)
 
-            currAlignmentData.MODBAL(Ch) = inbuf(index + 52)
-            currAlignmentData.CustMODBAL(Ch) = inbuf(index + 53)
-            currAlignmentData.DEVIATION(Ch) = inbuf(index + 54)
-            currAlignmentData.CustDEV(Ch) = inbuf(index + 55)
-            currAlignmentData.AuxInGNArray(Ch, 0) = inbuf(index + 56)
-            currAlignmentData.AuxInGNArray(Ch, 1) = inbuf(index + 57)
+            currAlignmentData.MODBAL(Ch) = inbuf(index + EE_ModBalOffset)
+            currAlignmentData.CustMODBAL(Ch) = inbuf(index + EE_ModBalOffset + 1)
+            currAlignmentData.DEVIATION(Ch) = inbuf(index + EE_DeviationOffset)
+            currAlignmentData.CustDEV(Ch) = inbuf(index + EE_DeviationOffset + 1)
+            currAlignmentData.AuxInGNArray(Ch, 0) = inbuf(index + EE_AuxInGainOffset)
+            currAlignmentData.AuxInGNArray(Ch, 1) = inbuf(index + EE_AuxInGainOffset + 1)
             ' Elements 2 and 3 come from offsets 59 and 58, in reverse byte order. The writer in
             ' RadioDataToOutbuf uses the same swap, and the two must stay matched.
-            currAlignmentData.AuxInGNArray(Ch, 2) = inbuf(index + 59)
-            currAlignmentData.AuxInGNArray(Ch, 3) = inbuf(index + 58)
+            currAlignmentData.AuxInGNArray(Ch, 2) = inbuf(index + EE_AuxInGainOffset + 3)
+            currAlignmentData.AuxInGNArray(Ch, 3) = inbuf(index + EE_AuxInGainOffset + 2)
 
-            currAlignmentData.AuxOutGNArray(Ch, 0) = inbuf(index + 60)
-            currAlignmentData.AuxOutGNArray(Ch, 1) = inbuf(index + 61)
-            currAlignmentData.AuxOutGNArray(Ch, 2) = inbuf(index + 63)
-            currAlignmentData.AuxOutGNArray(Ch, 3) = inbuf(index + 62)
+            currAlignmentData.AuxOutGNArray(Ch, 0) = inbuf(index + EE_AuxOutGainOffset)
+            currAlignmentData.AuxOutGNArray(Ch, 1) = inbuf(index + EE_AuxOutGainOffset + 1)
+            currAlignmentData.AuxOutGNArray(Ch, 2) = inbuf(index + EE_AuxOutGainOffset + 3)
+            currAlignmentData.AuxOutGNArray(Ch, 3) = inbuf(index + EE_AuxOutGainOffset + 2)
 
-            currAlignmentData.PWRL(Ch, 0) = inbuf(index + 66)
-            currAlignmentData.PWRL(Ch, 1) = inbuf(index + 67)
+            currAlignmentData.PWRL(Ch, 0) = inbuf(index + EE_PowLowOffset)
+            currAlignmentData.PWRL(Ch, 1) = inbuf(index + EE_PowLowOffset + 1)
 
-            currAlignmentData.PWRH(Ch, 0) = inbuf(index + 68)
-            currAlignmentData.PWRH(Ch, 1) = inbuf(index + 69)
+            currAlignmentData.PWRH(Ch, 0) = inbuf(index + EE_PowHiOffset)
+            currAlignmentData.PWRH(Ch, 1) = inbuf(index + EE_PowHiOffset + 1)
 
-            currAlignmentData.PowILow(Ch, 0) = inbuf(index + 70)
-            currAlignmentData.PowILow(Ch, 1) = inbuf(index + 71)
+            currAlignmentData.PowILow(Ch, 0) = inbuf(index + EE_PowILowOffset)
+            currAlignmentData.PowILow(Ch, 1) = inbuf(index + EE_PowILowOffset + 1)
 
-            currAlignmentData.PowIHi(Ch, 0) = inbuf(index + 72)
-            currAlignmentData.PowIHi(Ch, 1) = inbuf(index + 73)
+            currAlignmentData.PowIHi(Ch, 0) = inbuf(index + EE_PowIHiOffset)
+            currAlignmentData.PowIHi(Ch, 1) = inbuf(index + EE_PowIHiOffset + 1)
 
-            currAlignmentData.CarDetOffSet(Ch, 0) = inbuf(index + 76)
-            currAlignmentData.CarDetOffSet(Ch, 1) = inbuf(index + 77)
+            currAlignmentData.CarDetOffSet(Ch, 0) = inbuf(index + EE_CarDetOffOffset)
+            currAlignmentData.CarDetOffSet(Ch, 1) = inbuf(index + EE_CarDetOffOffset + 1)
 
-            currAlignmentData.CarDetOnSet(Ch, 0) = inbuf(index + 74)
-            currAlignmentData.CarDetOnSet(Ch, 1) = inbuf(index + 75)
+            currAlignmentData.CarDetOnSet(Ch, 0) = inbuf(index + EE_CarDetOnOffset)
+            currAlignmentData.CarDetOnSet(Ch, 1) = inbuf(index + EE_CarDetOnOffset + 1)
 
-            currAlignmentData.ChanBandWidth(Ch, 0) = inbuf(index + 78)
-            currAlignmentData.ChanBandWidth(Ch, 1) = inbuf(index + 79)
+            currAlignmentData.ChanBandWidth(Ch, 0) = inbuf(index + EE_ChanBandWidthOffset)
+            currAlignmentData.ChanBandWidth(Ch, 1) = inbuf(index + EE_ChanBandWidthOffset + 1)
         Next
 
         StoredPW = ""
@@ -335,10 +335,10 @@ L0:
 
         Section = 5
         Dim index As Integer
-        Dim ChanBase As Integer = 136
+        Dim ChanBase As Integer = EEChanStart
         'configure per channel values
         For Ch = 0 To 1
-            index = (Ch * 80) + ChanBase
+            index = (Ch * SZ_CHANNEL_STRUCT) + ChanBase
             For i = 0 To 8    'TX Frequencies
                 outBuf(index + i) = RadioData.ChanStruct(Ch, i)
             Next
@@ -346,40 +346,40 @@ L0:
                 outBuf(index + i) = RadioData.ChanStruct(Ch, i)
             Next
 
-            outBuf(index + 48) = currAlignmentData.TX_FR_REF(Ch, 0)
-            outBuf(index + 49) = currAlignmentData.TX_FR_REF(Ch, 1)
+            outBuf(index + EE_TXFreqTrimOffset) = currAlignmentData.TX_FR_REF(Ch, 0)
+            outBuf(index + EE_TXFreqTrimOffset + 1) = currAlignmentData.TX_FR_REF(Ch, 1)
 
-            outBuf(index + 50) = currAlignmentData.RX_FR_REF(Ch, 0)
-            outBuf(index + 51) = currAlignmentData.RX_FR_REF(Ch, 1)
+            outBuf(index + EE_RXFreqTrimOffset) = currAlignmentData.RX_FR_REF(Ch, 0)
+            outBuf(index + EE_RXFreqTrimOffset + 1) = currAlignmentData.RX_FR_REF(Ch, 1)
 
-            outBuf(index + 52) = currAlignmentData.MODBAL(Ch)
-            outBuf(index + 54) = currAlignmentData.DEVIATION(Ch)
+            outBuf(index + EE_ModBalOffset) = currAlignmentData.MODBAL(Ch)
+            outBuf(index + EE_DeviationOffset) = currAlignmentData.DEVIATION(Ch)
 
-            outBuf(index + 56) = currAlignmentData.AuxInGNArray(Ch, 0)
-            outBuf(index + 57) = currAlignmentData.AuxInGNArray(Ch, 1)
+            outBuf(index + EE_AuxInGainOffset) = currAlignmentData.AuxInGNArray(Ch, 0)
+            outBuf(index + EE_AuxInGainOffset + 1) = currAlignmentData.AuxInGNArray(Ch, 1)
             ' Swapped offsets mirror the read in InBuftoRadioData; element 2 belongs at +59 and
             ' element 3 at +58.
-            outBuf(index + 59) = currAlignmentData.AuxInGNArray(Ch, 2)
-            outBuf(index + 58) = currAlignmentData.AuxInGNArray(Ch, 3)
+            outBuf(index + EE_AuxInGainOffset + 3) = currAlignmentData.AuxInGNArray(Ch, 2)
+            outBuf(index + EE_AuxInGainOffset + 2) = currAlignmentData.AuxInGNArray(Ch, 3)
 
-            outBuf(index + 60) = currAlignmentData.AuxOutGNArray(Ch, 0)
-            outBuf(index + 61) = currAlignmentData.AuxOutGNArray(Ch, 1)
-            outBuf(index + 63) = currAlignmentData.AuxOutGNArray(Ch, 2)
-            outBuf(index + 62) = currAlignmentData.AuxOutGNArray(Ch, 3)
+            outBuf(index + EE_AuxOutGainOffset) = currAlignmentData.AuxOutGNArray(Ch, 0)
+            outBuf(index + EE_AuxOutGainOffset + 1) = currAlignmentData.AuxOutGNArray(Ch, 1)
+            outBuf(index + EE_AuxOutGainOffset + 3) = currAlignmentData.AuxOutGNArray(Ch, 2)
+            outBuf(index + EE_AuxOutGainOffset + 2) = currAlignmentData.AuxOutGNArray(Ch, 3)
 
-            outBuf(index + 66) = currAlignmentData.PWRL(Ch, 0)
-            outBuf(index + 67) = currAlignmentData.PWRL(Ch, 1)
+            outBuf(index + EE_PowLowOffset) = currAlignmentData.PWRL(Ch, 0)
+            outBuf(index + EE_PowLowOffset + 1) = currAlignmentData.PWRL(Ch, 1)
 
-            outBuf(index + 68) = currAlignmentData.PWRH(Ch, 0)
-            outBuf(index + 69) = currAlignmentData.PWRH(Ch, 1)
+            outBuf(index + EE_PowHiOffset) = currAlignmentData.PWRH(Ch, 0)
+            outBuf(index + EE_PowHiOffset + 1) = currAlignmentData.PWRH(Ch, 1)
 
             ' CByte raises an overflow for values outside 0-255. The handler then records "Per
             ' Channel Values" and carries on with the next byte.
-            outBuf(index + 76) = CByte(currAlignmentData.CarDetOffSet(Ch, 0))
-            outBuf(index + 77) = CByte(currAlignmentData.CarDetOffSet(Ch, 1))
+            outBuf(index + EE_CarDetOffOffset) = CByte(currAlignmentData.CarDetOffSet(Ch, 0))
+            outBuf(index + EE_CarDetOffOffset + 1) = CByte(currAlignmentData.CarDetOffSet(Ch, 1))
 
-            outBuf(index + 74) = CByte(currAlignmentData.CarDetOnSet(Ch, 0))
-            outBuf(index + 75) = CByte(currAlignmentData.CarDetOnSet(Ch, 1))
+            outBuf(index + EE_CarDetOnOffset) = CByte(currAlignmentData.CarDetOnSet(Ch, 0))
+            outBuf(index + EE_CarDetOnOffset + 1) = CByte(currAlignmentData.CarDetOnSet(Ch, 1))
         Next
         Section = 6
         outBuf(652) = currAlignmentData.COMNLOPWR(0)
