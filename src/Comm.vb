@@ -29,23 +29,23 @@ Module Comm
         RX_Aud_Out_Mute_En = IIf((EEFlag1_1 And &H80) <> 0, False, True)
         ' 16-bit values are stored low byte first, e.g. bytes 4 = &H34 and 5 = &H12 give &H1234 =
         ' 4660.
-        RedLedCntl = inbuf(5) * 256 + inbuf(4)
-        GreenLedCntl = inbuf(7) * 256 + inbuf(6)
-        TX_TimeOut = inbuf(23) * 256 + inbuf(22)
+        RedLedCntl = inbuf(ROMRedLedCntl + 1) * 256 + inbuf(ROMRedLedCntl)
+        GreenLedCntl = inbuf(ROMGreenLedCntl + 1) * 256 + inbuf(ROMGreenLedCntl)
+        TX_TimeOut = inbuf(EETXTOUT + 1) * 256 + inbuf(EETXTOUT)
         On Error GoTo L0
         ' Four bytes, low first, turned into a decimal string. The ^ operator yields Double, so a
         ' high byte of 128 or more cannot overflow Integer.
-        RadioData.ReadOnlys.FREQLOWLIM = CStr(inbuf(27) * 256 ^ 3 + inbuf(26) * 256 ^ 2 + inbuf(25) * 256 + inbuf(24))
-        RadioData.ReadOnlys.FREQHILIM = CStr(inbuf(31) * 256 ^ 3 + inbuf(30) * 256 ^ 2 + inbuf(29) * 256 + inbuf(28))
+        RadioData.ReadOnlys.FREQLOWLIM = CStr(inbuf(EEFREQLOW + 3) * 256 ^ 3 + inbuf(EEFREQLOW + 2) * 256 ^ 2 + inbuf(EEFREQLOW + 1) * 256 + inbuf(EEFREQLOW))
+        RadioData.ReadOnlys.FREQHILIM = CStr(inbuf(EEFREQHI + 3) * 256 ^ 3 + inbuf(EEFREQHI + 2) * 256 ^ 2 + inbuf(EEFREQHI + 1) * 256 + inbuf(EEFREQHI))
         ' Three ASCII characters from bytes 44 to 46; the high-frequency text below uses bytes 50
         ' to 52.
-        AFreqLow = Chr(inbuf(44)) & Chr(inbuf(44 + 1)) & Chr(inbuf(44 + 2))
+        AFreqLow = Chr(inbuf(AFREQ1)) & Chr(inbuf(AFREQ1 + 1)) & Chr(inbuf(AFREQ1 + 2))
         If Mid(AFreqLow, 4) = "" Then
             RadioData.ReadOnlys.RADFRQL = Mid(AFreqLow, 1, 3)
         Else
             RadioData.ReadOnlys.RADFRQL = Mid(AFreqLow, 1, 3) & "." & Mid(AFreqLow, 4)
         End If
-        AFreqHigh = Chr(inbuf(50)) & Chr(inbuf(50 + 1)) & Chr(inbuf(50 + 2))
+        AFreqHigh = Chr(inbuf(AFREQ3)) & Chr(inbuf(AFREQ3 + 1)) & Chr(inbuf(AFREQ3 + 2))
         If Mid(AFreqHigh, 4) = "" Then
             RadioData.ReadOnlys.RADFRQH = Mid(AFreqHigh, 1, 3)
         Else
@@ -53,10 +53,10 @@ Module Comm
         End If
 
         On Error GoTo L1
-        currAlignmentData.ABALL = inbuf(55) * 256 + inbuf(54)
-        currAlignmentData.ABALH = inbuf(59) * 256 + inbuf(58)
-        currAlignmentData.ADEVL = inbuf(61) * 256 + inbuf(60)
-        currAlignmentData.ADEVH = inbuf(65) * 256 + inbuf(64)
+        currAlignmentData.ABALL = inbuf(EE_ABAL + 1) * 256 + inbuf(EE_ABAL)
+        currAlignmentData.ABALH = inbuf(EE_ABAH + 1) * 256 + inbuf(EE_ABAH)
+        currAlignmentData.ADEVL = inbuf(EE_ADEVL + 1) * 256 + inbuf(EE_ADEVL)
+        currAlignmentData.ADEVH = inbuf(EE_ADEVH + 1) * 256 + inbuf(EE_ADEVH)
         ' The serial number takes bytes 85, 84, 87, 86 in that order, high byte of each 16-bit
         ' word first.
         RadioData.ReadOnlys.SERIALN = TuningComm.formattedHex(inbuf(85), 2)
@@ -125,11 +125,11 @@ Module Comm
 
         StoredPW = ""
         Array.Clear(PwrTblPwrLvl, 0, 13)
-        PwrTblPwrLvl(0) = inbuf(539) * 256 + inbuf(538)
+        PwrTblPwrLvl(0) = inbuf(EE_PwrTblPwrLvl + 1) * 256 + inbuf(EE_PwrTblPwrLvl)
         For Ch = 1 To 12
             ' Power level entry Ch is at 538 + 2·Ch, so entry 12 is at 562-563. Zero entries keep
             ' the cleared value.
-            index = 538 + (Ch * 2)
+            index = EE_PwrTblPwrLvl + (Ch * 2)
             If inbuf(index + 1) * 256 + inbuf(index) <> 0 Then
                 PwrTblPwrLvl(Ch) = inbuf(index + 1) * 256 + inbuf(index)
             End If
@@ -137,7 +137,7 @@ Module Comm
         Array.Clear(PwrTblPot, 0, 70)
         For Ch = 0 To 4
             ' Five rows of 13 bytes, 564 to 628.
-            index = 564 + (Ch * 13)
+            index = EE_PwrTblPot + (Ch * 13)
             For i = 0 To 12
                 PwrTblPot(Ch, i) = inbuf(index + i)
             Next
@@ -145,27 +145,27 @@ Module Comm
         Array.Clear(PwrTblFreq, 0, 5)
         For Ch = 0 To 4
             ' Five 4-byte frequencies, low byte first, at 632 to 651.
-            index = 632 + (Ch * 4)
+            index = EE_PwrTblFreq + (Ch * 4)
             PwrTblFreq(Ch) = CStr(inbuf(index + 3) * &H1000000 + inbuf(index + 2) * &H10000 + inbuf(index + 1) * &H100 + inbuf(index))
         Next
 
-        currAlignmentData.COMNLOPWR(0) = inbuf(652)
-        currAlignmentData.COMNLOPWR(1) = inbuf(652 + 1)
+        currAlignmentData.COMNLOPWR(0) = inbuf(Ram_COMNLOPWR)
+        currAlignmentData.COMNLOPWR(1) = inbuf(Ram_COMNLOPWR + 1)
 
-        currAlignmentData.COMNHIPWR(0) = inbuf(654)
-        currAlignmentData.COMNHIPWR(1) = inbuf(654 + 1)
+        currAlignmentData.COMNHIPWR(0) = inbuf(Ram_COMNHIPWR)
+        currAlignmentData.COMNHIPWR(1) = inbuf(Ram_COMNHIPWR + 1)
 
 
-        CD_CAL_LOW = inbuf(688 + 1) * 256 + inbuf(688)
-        CD_CAL_HI = inbuf(688 + 5) * 256 + inbuf(688 + 4)
+        CD_CAL_LOW = inbuf(Ram_CD_CAL_LOW + 1) * 256 + inbuf(Ram_CD_CAL_LOW)
+        CD_CAL_HI = inbuf(Ram_CD_CAL_HI + 1) * 256 + inbuf(Ram_CD_CAL_HI)
 
-        RadioData.ModemPrefs.Protocol = inbuf(700)
-        RadioData.ModemPrefs.ModemBaudRate = inbuf(701)
-        RadioData.ModemPrefs.ProgBaudRate = inbuf(702)
-        RadioData.ModemPrefs.OTABaudRate = inbuf(703)
-        RadioData.ModemPrefs.PacketSize = inbuf(704)
-        RadioData.ModemPrefs.PreambleSize = inbuf(705)
-        RadioData.ModemPrefs.NumSymbolsInFSW = inbuf(712)
+        RadioData.ModemPrefs.Protocol = inbuf(Ram_protocol)
+        RadioData.ModemPrefs.ModemBaudRate = inbuf(Ram_modem_baud_rate)
+        RadioData.ModemPrefs.ProgBaudRate = inbuf(Ram_pgmr_baud_rate)
+        RadioData.ModemPrefs.OTABaudRate = inbuf(Ram_ota_baud_rate)
+        RadioData.ModemPrefs.PacketSize = inbuf(Ram_packet_total_size)
+        RadioData.ModemPrefs.PreambleSize = inbuf(Ram_preamble_size)
+        RadioData.ModemPrefs.NumSymbolsInFSW = inbuf(Ram_n_FSW_sym)
 
         Dim LastFSWByte As Integer
         RadioData.ModemPrefs.FSW = ""
@@ -174,46 +174,46 @@ Module Comm
         ' gives 8 Mod 2 = 0.
         If RadioData.ModemPrefs.NumSymbolsInFSW / 2 Mod 2 > 0 Then
             'need to take last digit from first FSW byte
-            LastFSWByte = (RadioData.ModemPrefs.NumSymbolsInFSW / 4) + 706 - 1
-            RadioData.ModemPrefs.FSW = Hex(inbuf(706))
+            LastFSWByte = (RadioData.ModemPrefs.NumSymbolsInFSW / 4) + Ram_FSW - 1
+            RadioData.ModemPrefs.FSW = Hex(inbuf(Ram_FSW))
             ' Each later byte is prepended, so the highest address ends up leftmost in FSW. The
             ' first byte goes in through Hex, which has no fixed width, so it can add a single
             ' digit.
-            For index = (706 + 1) To LastFSWByte
+            For index = (Ram_FSW + 1) To LastFSWByte
                 RadioData.ModemPrefs.FSW = formattedHex(inbuf(index), 2) & RadioData.ModemPrefs.FSW
             Next index
         Else
             ' Last byte address is 706 + symbols / 4 - 1, e.g. 16 symbols read bytes 706 to 709,
             ' with byte 709 first in the string.
-            LastFSWByte = (RadioData.ModemPrefs.NumSymbolsInFSW / 4) + 706 - 1
-            For index = 706 To LastFSWByte
+            LastFSWByte = (RadioData.ModemPrefs.NumSymbolsInFSW / 4) + Ram_FSW - 1
+            For index = Ram_FSW To LastFSWByte
                 RadioData.ModemPrefs.FSW = formattedHex(inbuf(index), 2) & RadioData.ModemPrefs.FSW
             Next index
         End If
-        RadioData.ModemPrefs.FlowControl = inbuf(717)
-        currAlignmentData.Data_RX_Gain = inbuf(718)
-        currAlignmentData.Data_RX_Offset = inbuf(719)
-        RadioData.ModemPrefs.RP_SYSTEM_ID = inbuf(720)
-        RadioData.ModemPrefs.RP_GROUP_ID = inbuf(721)
-        RadioData.ModemPrefs.RP_UNIT_ID = inbuf(722)
-        RadioData.ModemPrefs.RP_SUBUNIT_ID = inbuf(723)
-        RadioData.ModemPrefs.RP_DD_SYSTEM_ID = inbuf(726)
-        RadioData.ModemPrefs.RP_DD_GROUP_ID = inbuf(727)
-        RadioData.ModemPrefs.RP_DD_UNIT_ID = inbuf(728)
-        RadioData.ModemPrefs.RP_DD_SUBUNIT_ID = inbuf(729)
-        RadioData.ModemPrefs.RP_SYSTEM_MASK = inbuf(738)
-        RadioData.ModemPrefs.RP_GROUP_MASK = inbuf(739)
-        RadioData.ModemPrefs.RP_UNIT_MASK = inbuf(740)
-        RadioData.ModemPrefs.RP_SUBNET_MASK = inbuf(741)
-        RadioData.ModemPrefs.RP_ProtocolCfg = inbuf(742)
+        RadioData.ModemPrefs.FlowControl = inbuf(Ram_Flow_Control)
+        currAlignmentData.Data_RX_Gain = inbuf(Ram_Data_RX_gain)
+        currAlignmentData.Data_RX_Offset = inbuf(Ram_Data_RX_offset)
+        RadioData.ModemPrefs.RP_SYSTEM_ID = inbuf(Ram_RP_SYSTEM_ID)
+        RadioData.ModemPrefs.RP_GROUP_ID = inbuf(Ram_RP_GROUP_ID)
+        RadioData.ModemPrefs.RP_UNIT_ID = inbuf(Ram_RP_UNIT_ID)
+        RadioData.ModemPrefs.RP_SUBUNIT_ID = inbuf(Ram_RP_SUBUNIT_ID)
+        RadioData.ModemPrefs.RP_DD_SYSTEM_ID = inbuf(Ram_RP_DD_SYSTEM_ID)
+        RadioData.ModemPrefs.RP_DD_GROUP_ID = inbuf(Ram_RP_DD_GROUP_ID)
+        RadioData.ModemPrefs.RP_DD_UNIT_ID = inbuf(Ram_RP_DD_UNIT_ID)
+        RadioData.ModemPrefs.RP_DD_SUBUNIT_ID = inbuf(Ram_RP_DD_SUBUNIT_ID)
+        RadioData.ModemPrefs.RP_SYSTEM_MASK = inbuf(Ram_RP_SYSTEM_MASK)
+        RadioData.ModemPrefs.RP_GROUP_MASK = inbuf(Ram_RP_GROUP_MASK)
+        RadioData.ModemPrefs.RP_UNIT_MASK = inbuf(Ram_RP_UNIT_MASK)
+        RadioData.ModemPrefs.RP_SUBNET_MASK = inbuf(Ram_RP_SUBUNET_MASK)
+        RadioData.ModemPrefs.RP_ProtocolCfg = inbuf(Ram_RP_ProtocolCfg)
         ' Protocol config bit 0 is the sync method and bit 1 is ack after TX.
         SyncMethod = IIf((RadioData.ModemPrefs.RP_ProtocolCfg And &H1) <> 0, True, False)
         AckAftTX = IIf((RadioData.ModemPrefs.RP_ProtocolCfg And &H2) <> 0, True, False)
 
-        RadioData.ModemPrefs.RP_MsgRtyLim = inbuf(744)
-        RadioData.ModemPrefs.RP_TimeOutTime = inbuf(743)
-        RadioData.ModemPrefs.RP_DeadCarBefrSymSync = inbuf(745)
-        RadioData.ModemPrefs.RP_PartPacketTimeOut = inbuf(746)
+        RadioData.ModemPrefs.RP_MsgRtyLim = inbuf(Ram_RP_MsgRtyLim)
+        RadioData.ModemPrefs.RP_TimeOutTime = inbuf(Ram_RP_TimeOutTime)
+        RadioData.ModemPrefs.RP_DeadCarBefrSymSync = inbuf(Ram_RP_DeadCarBefrSymSync)
+        RadioData.ModemPrefs.RP_PartPacketTimeOut = inbuf(Ram_RP_PartPacketTimeOut)
 
         ' NXDN fields are parsed only for NXDN models.
         If NXDNmodel = True Then
@@ -316,22 +316,22 @@ L0:
         outBuf(0) = EEFlag1_0
         outBuf(1) = EEFlag1_1
         Section = 2
-        outBuf(4) = RedLedCntl And &HFF
-        outBuf(5) = (RedLedCntl And &HFF00) \ 255
-        outBuf(6) = GreenLedCntl And &HFF
-        outBuf(7) = (GreenLedCntl And &HFF00) \ 255
+        outBuf(ROMRedLedCntl) = RedLedCntl And &HFF
+        outBuf(ROMRedLedCntl + 1) = (RedLedCntl And &HFF00) \ 255
+        outBuf(ROMGreenLedCntl) = GreenLedCntl And &HFF
+        outBuf(ROMGreenLedCntl + 1) = (GreenLedCntl And &HFF00) \ 255
         Section = 3
-        outBuf(23) = (TX_TimeOut And &HFF00) \ 255
-        outBuf(22) = TX_TimeOut And &HFF
+        outBuf(EETXTOUT + 1) = (TX_TimeOut And &HFF00) \ 255
+        outBuf(EETXTOUT) = TX_TimeOut And &HFF
         Section = 4
-        outBuf(54) = currAlignmentData.ABALL And &HFF
-        outBuf(55) = (currAlignmentData.ABALL And &HFF00) \ 255
-        outBuf(58) = currAlignmentData.ABALH And &HFF
-        outBuf(59) = (currAlignmentData.ABALH And &HFF00) \ 255
-        outBuf(60) = currAlignmentData.ADEVL And &HFF
-        outBuf(61) = (currAlignmentData.ADEVL And &HFF00) \ 255
-        outBuf(64) = currAlignmentData.ADEVH And &HFF
-        outBuf(65) = (currAlignmentData.ADEVH And &HFF00) \ 255
+        outBuf(EE_ABAL) = currAlignmentData.ABALL And &HFF
+        outBuf(EE_ABAL + 1) = (currAlignmentData.ABALL And &HFF00) \ 255
+        outBuf(EE_ABAH) = currAlignmentData.ABALH And &HFF
+        outBuf(EE_ABAH + 1) = (currAlignmentData.ABALH And &HFF00) \ 255
+        outBuf(EE_ADEVL) = currAlignmentData.ADEVL And &HFF
+        outBuf(EE_ADEVL + 1) = (currAlignmentData.ADEVL And &HFF00) \ 255
+        outBuf(EE_ADEVH) = currAlignmentData.ADEVH And &HFF
+        outBuf(EE_ADEVH + 1) = (currAlignmentData.ADEVH And &HFF00) \ 255
 
         Section = 5
         Dim index As Integer
@@ -382,22 +382,22 @@ L0:
             outBuf(index + EE_CarDetOnOffset + 1) = CByte(currAlignmentData.CarDetOnSet(Ch, 1))
         Next
         Section = 6
-        outBuf(652) = currAlignmentData.COMNLOPWR(0)
-        outBuf(653) = currAlignmentData.COMNLOPWR(1)
+        outBuf(Ram_COMNLOPWR) = currAlignmentData.COMNLOPWR(0)
+        outBuf(Ram_COMNLOPWR + 1) = currAlignmentData.COMNLOPWR(1)
 
-        outBuf(654) = currAlignmentData.COMNHIPWR(0)
-        outBuf(655) = currAlignmentData.COMNHIPWR(1)
+        outBuf(Ram_COMNHIPWR) = currAlignmentData.COMNHIPWR(0)
+        outBuf(Ram_COMNHIPWR + 1) = currAlignmentData.COMNHIPWR(1)
 
 
         Section = 8
-        outBuf(700) = RadioData.ModemPrefs.Protocol
-        outBuf(701) = RadioData.ModemPrefs.ModemBaudRate
-        outBuf(702) = RadioData.ModemPrefs.ProgBaudRate
-        outBuf(703) = RadioData.ModemPrefs.OTABaudRate
-        outBuf(704) = RadioData.ModemPrefs.PacketSize
-        outBuf(705) = RadioData.ModemPrefs.PreambleSize
+        outBuf(Ram_protocol) = RadioData.ModemPrefs.Protocol
+        outBuf(Ram_modem_baud_rate) = RadioData.ModemPrefs.ModemBaudRate
+        outBuf(Ram_pgmr_baud_rate) = RadioData.ModemPrefs.ProgBaudRate
+        outBuf(Ram_ota_baud_rate) = RadioData.ModemPrefs.OTABaudRate
+        outBuf(Ram_packet_total_size) = RadioData.ModemPrefs.PacketSize
+        outBuf(Ram_preamble_size) = RadioData.ModemPrefs.PreambleSize
 
-        outBuf(712) = RadioData.ModemPrefs.NumSymbolsInFSW
+        outBuf(Ram_n_FSW_sym) = RadioData.ModemPrefs.NumSymbolsInFSW
         Dim NumBytesinFSW As Integer
         NumBytesinFSW = RadioData.ModemPrefs.NumSymbolsInFSW / 4
         If NumBytesinFSW = (Int(NumBytesinFSW)) Then
@@ -405,21 +405,21 @@ L0:
         Else
             Num = NumBytesinFSW
         End If
-        Num = Num + 706
+        Num = Num + Ram_FSW
 
         ' Walks the FSW string from the right, two characters per byte, mirroring the prepend
         ' order used when reading. Example: 16 symbols gives Num = 709 and a start at position 7,
         ' so 706 gets characters 7-8, 707 gets 5-6, 708 gets 3-4 and 709 gets 1-2.
         NumBytesinFSW = ((NumBytesinFSW * 2) - 1)
-        For index = 706 To Num
+        For index = Ram_FSW To Num
             outBuf(index) = hex2num(Mid(RadioData.ModemPrefs.FSW, NumBytesinFSW, 2))
             NumBytesinFSW = NumBytesinFSW - 2
         Next
 
-        outBuf(717) = RadioData.ModemPrefs.FlowControl
+        outBuf(Ram_Flow_Control) = RadioData.ModemPrefs.FlowControl
         Section = 9
-        outBuf(718) = currAlignmentData.Data_RX_Gain
-        outBuf(719) = currAlignmentData.Data_RX_Offset
+        outBuf(Ram_Data_RX_gain) = currAlignmentData.Data_RX_Gain
+        outBuf(Ram_Data_RX_offset) = currAlignmentData.Data_RX_Offset
 
         ' Other models keep the NXDN bytes copied from inBuf.
         If NXDNmodel = True Then
