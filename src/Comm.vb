@@ -236,30 +236,30 @@ L1:
         Dim i As Integer
         InBuftoNXDNData = True
         On Error GoTo L0
-        RadioData.NXDNPrefs.SUID = inbuf(748 + 1) * 256 + inbuf(748)
+        RadioData.NXDNPrefs.SUID = inbuf(Ram_SUID + 1) * 256 + inbuf(Ram_SUID)
         ' Runs once, so Chan_Base is always 0.
         For i = 0 To 0
             Dim Chan_Base As Integer = i * 10
-            RadioData.NXDNPrefs.PreAmblelength(i) = inbuf(747 + Chan_Base)
+            RadioData.NXDNPrefs.PreAmblelength(i) = inbuf(Ram_PreAmbleLength + Chan_Base)
             ' Byte 750 packs two nibbles. The low nibble is the call type, where only 1, 2 or 4
             ' are kept and anything else becomes 1. The high nibble is the squelch type 0-3, where
             ' larger values become 0. Example &H24 gives SQType 2 and CallType 4.
-            If Right(formattedHex(inbuf(750 + Chan_Base), 2), 1) <> "1" And Right(formattedHex(inbuf(750 + Chan_Base), 2), 1) <> "2" And Right(formattedHex(inbuf(750 + Chan_Base), 2), 1) <> "4" Then
+            If Right(formattedHex(inbuf(Ram_SQ_CallType + Chan_Base), 2), 1) <> "1" And Right(formattedHex(inbuf(Ram_SQ_CallType + Chan_Base), 2), 1) <> "2" And Right(formattedHex(inbuf(Ram_SQ_CallType + Chan_Base), 2), 1) <> "4" Then
                 RadioData.NXDNPrefs.CallType(i) = 1
             Else
-                RadioData.NXDNPrefs.CallType(i) = CByte(Right(formattedHex(inbuf(750 + Chan_Base), 2), 1))
+                RadioData.NXDNPrefs.CallType(i) = CByte(Right(formattedHex(inbuf(Ram_SQ_CallType + Chan_Base), 2), 1))
             End If
-            If hex2num(Left(formattedHex(inbuf(750 + Chan_Base), 2), 1)) > 3 Then
+            If hex2num(Left(formattedHex(inbuf(Ram_SQ_CallType + Chan_Base), 2), 1)) > 3 Then
                 RadioData.NXDNPrefs.SQType(i) = &H0
             Else
-                RadioData.NXDNPrefs.SQType(i) = CByte(Left(formattedHex(inbuf(750 + Chan_Base), 2), 1))
+                RadioData.NXDNPrefs.SQType(i) = CByte(Left(formattedHex(inbuf(Ram_SQ_CallType + Chan_Base), 2), 1))
             End If
-            RadioData.NXDNPrefs.RXRAN(i) = inbuf(751 + Chan_Base)
-            RadioData.NXDNPrefs.TXRAN(i) = inbuf(752 + Chan_Base)
-            RadioData.NXDNPrefs.DataTXDelayTime(i) = inbuf(753 + Chan_Base)
+            RadioData.NXDNPrefs.RXRAN(i) = inbuf(Ram_RXRAN + Chan_Base)
+            RadioData.NXDNPrefs.TXRAN(i) = inbuf(Ram_TXRAN + Chan_Base)
+            RadioData.NXDNPrefs.DataTXDelayTime(i) = inbuf(Ram_DataTXDelayTime + Chan_Base)
             ' 16-bit values, low byte first: group at 754-755, destination at 756-757.
-            RadioData.NXDNPrefs.RXGroupVoice(i) = inbuf(755 + Chan_Base) * 256 + inbuf(754 + Chan_Base)
-            RadioData.NXDNPrefs.DestID(i) = inbuf(757 + Chan_Base) * 256 + inbuf(756 + Chan_Base)
+            RadioData.NXDNPrefs.RXGroupVoice(i) = inbuf(Ram_RXGroupVoice + 1 + Chan_Base) * 256 + inbuf(Ram_RXGroupVoice + Chan_Base)
+            RadioData.NXDNPrefs.DestID(i) = inbuf(Ram_DestID + 1 + Chan_Base) * 256 + inbuf(Ram_DestID + Chan_Base)
         Next
         On Error GoTo 0
         Exit Function
@@ -272,18 +272,18 @@ L0:
         Dim i As Integer
         NXDNDataToOutbuf = True
         On Error GoTo L0
-        outBuf(748) = RadioData.NXDNPrefs.SUID And &HFF
-        outBuf(748 + 1) = (RadioData.NXDNPrefs.SUID And &HFF00) \ 256
+        outBuf(Ram_SUID) = RadioData.NXDNPrefs.SUID And &HFF
+        outBuf(Ram_SUID + 1) = (RadioData.NXDNPrefs.SUID And &HFF00) \ 256
 
         For i = 0 To 0
             Dim Chan_Base As Integer = i * 10
-            outBuf(747 + Chan_Base) = RadioData.NXDNPrefs.PreAmblelength(i)
-            outBuf(750 + Chan_Base) = hex2num(formattedHex(RadioData.NXDNPrefs.SQType(SP), 1) & formattedHex(RadioData.NXDNPrefs.CallType(SP), 1))
-            outBuf(751 + Chan_Base) = RadioData.NXDNPrefs.RXRAN(i)
-            outBuf(752 + Chan_Base) = RadioData.NXDNPrefs.TXRAN(i)
-            outBuf(753 + Chan_Base) = RadioData.NXDNPrefs.DataTXDelayTime(i)
-            outBuf(756) = RadioData.NXDNPrefs.DestID(SP) Mod 256
-            outBuf(757) = RadioData.NXDNPrefs.DestID(SP) \ 256
+            outBuf(Ram_PreAmbleLength + Chan_Base) = RadioData.NXDNPrefs.PreAmblelength(i)
+            outBuf(Ram_SQ_CallType + Chan_Base) = hex2num(formattedHex(RadioData.NXDNPrefs.SQType(SP), 1) & formattedHex(RadioData.NXDNPrefs.CallType(SP), 1))
+            outBuf(Ram_RXRAN + Chan_Base) = RadioData.NXDNPrefs.RXRAN(i)
+            outBuf(Ram_TXRAN + Chan_Base) = RadioData.NXDNPrefs.TXRAN(i)
+            outBuf(Ram_DataTXDelayTime + Chan_Base) = RadioData.NXDNPrefs.DataTXDelayTime(i)
+            outBuf(Ram_DestID) = RadioData.NXDNPrefs.DestID(SP) Mod 256
+            outBuf(Ram_DestID + 1) = RadioData.NXDNPrefs.DestID(SP) \ 256
         Next
         On Error GoTo 0
         Exit Function
