@@ -307,7 +307,7 @@ L0:
         SaveDataErrorCheck = ""
         ' outBuf starts as a copy of inBuf, so every byte this routine does not write goes back to
         ' the radio unchanged. Both buffers must reach index &H1800, which is 6145 bytes.
-        For i = 0 To &H1800
+        For i = 0 To END_OF_DATA
             outBuf(i) = inBuf(i)
         Next i
         ' Section markers for the error handler: 1 flags, 2 LEDs, 3 TX timeout, 4 alignment
@@ -513,7 +513,7 @@ L0:
         On Error Resume Next
 
         'fill the in buffer
-        If Not SendCmd("*08" & Chr(13), 760, 19) Then Return False
+        If Not SendCmd("*08" & Chr(13), SZ_MODEM_DATA_STRUCT, 19) Then Return False
         frmMain.ProgressBar1.Value = 50
         For i = 0 To Len(Echo) - 1 - 0
             inBuf(i) = Asc(Mid(Echo, i + 1, 1))
