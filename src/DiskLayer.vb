@@ -1,6 +1,5 @@
 Module DiskLayer
     Public Function GetFirmwareFile() As String
-        Dim theFilePathName As String = ""
         Dim FileNameString As String = ""
 
 
@@ -11,9 +10,8 @@ Module DiskLayer
             ' Trims the file name and its separator so the next dialog opens in the same folder,
             ' e.g. "C:\fw\a.srec" (12) minus "a.srec" (6) minus 1 keeps 5 chars: "C:\fw".
             Open_FW_FileDialog.InitialDirectory = Mid(Open_FW_FileDialog.FileName, 1, Len(Open_FW_FileDialog.FileName) - Len(Open_FW_FileDialog.SafeFileName) - 1)
-            theFilePathName = Open_FW_FileDialog.FileName
             Dim objReader As StreamReader
-            objReader = My.Computer.FileSystem.OpenTextFileReader(theFilePathName)
+            objReader = My.Computer.FileSystem.OpenTextFileReader(Open_FW_FileDialog.FileName)
             Dim FirmwareInfo As String = objReader.ReadLine()
             objReader.Close()
             ' Exact, case-sensitive match on the first line only; an empty file fails too.
