@@ -1,6 +1,4 @@
 Imports System.Drawing.Printing
-Imports System.Drawing.Font
-Imports System.Drawing
 Module printfile
 
     ''' <summary>
