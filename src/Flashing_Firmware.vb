@@ -370,7 +370,7 @@ Module Flashing_Firmware
         Catch ex As Exception
         End Try
 
-        Using sw As StreamWriter = New StreamWriter(MyPath & Convert.ToString("\Srec_image.txt"))
+        Using sw As StreamWriter = New StreamWriter(MyPath & "\Srec_image.txt")
             xByte = 0
             Srec_image_string = ""
             ' Runs on to the end of the block that holds LastRecord (FF-filled), so the CRC patch is sent.
