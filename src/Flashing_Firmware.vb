@@ -761,19 +761,19 @@ Re_Process:
 
         Select Case NewBaudRate
             Case Is = "38400"
-                boudParameter = 0
+                boudParameter = Modem_Baud_Rate.BR_38400
             Case Is = "19200"
-                boudParameter = 1
+                boudParameter = Modem_Baud_Rate.BR_19200
             Case Is = "9600"
-                boudParameter = 2
+                boudParameter = Modem_Baud_Rate.BR_9600
             Case Is = "4800"
-                boudParameter = 3
+                boudParameter = Modem_Baud_Rate.BR_4800
             Case Is = "2400"
-                boudParameter = 4
+                boudParameter = Modem_Baud_Rate.BR_2400
 
         End Select
 
-        SendCmd("*02" & formattedHexint(701, 4) & formattedHex(boudParameter, 2) & vbCr, 1, 2, 1)
+        SendCmd("*02" & formattedHexint(Ram_modem_baud_rate, 4) & formattedHex(boudParameter, 2) & vbCr, 1, 2, 1)
         frmMain.SerialPort1.BaudRate = CInt(NewBaudRate)
 
         ' UPDATED TO ADDRESS CABLE INHERENT DELAYS WITH USB BASED VIRTUAL COM PORTS:
