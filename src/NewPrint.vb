@@ -25,7 +25,7 @@ Module NewPrint
     ''' Offset into PBox.Text of the characters already printed. It carries over between PrintPage
     ''' calls and goes back to 0 after the last page.
     ''' </summary>
-    Private f As Integer
+    Private LastCharPrinted As Integer
 
     Sub Page_Setup(ByVal sender As Object, ByVal e As EventArgs)
 
@@ -234,7 +234,7 @@ Module NewPrint
         ' on paper. A proportional font would break that alignment.
         Dim printFont As New Font("Courier New", 8)
         Dim lineheight As Integer
-        Dim lines As Integer
+        Dim charsOnPage As Integer
         Dim linesFilled As Integer
         Dim Hght, Wdth, LeftMargin, TopMargin As Integer
         Dim z As Integer
@@ -270,23 +270,23 @@ Module NewPrint
         drawformat = New StringFormat(StringFormatFlags.LineLimit)
 
         'MeasureString calculates how many characters can fit in the drawrect
-        e.Graphics.MeasureString(Mid(PBox.Text, f + 1), printFont, New SizeF(Wdth, Hght), drawformat, lines, linesFilled)
+        e.Graphics.MeasureString(Mid(PBox.Text, LastCharPrinted + 1), printFont, New SizeF(Wdth, Hght), drawformat, charsOnPage, linesFilled)
 
-        ' Mid is 1-based, so f + 1 resumes at the first unprinted character. When f is 0 the whole
+        ' Mid is 1-based, so LastCharPrinted + 1 resumes at the first unprinted character. When LastCharPrinted is 0 the whole
         ' text is drawn.
-        e.Graphics.DrawString(Mid(PBox.Text, f + 1), printFont, Brushes.Black, drawrect, drawformat)
+        e.Graphics.DrawString(Mid(PBox.Text, LastCharPrinted + 1), printFont, Brushes.Black, drawrect, drawformat)
         printFont.Dispose() : drawformat.Dispose()
 
         'increment the Last Character Printed variable by the number of characters printed on this page
-        f += lines
+        LastCharPrinted += charsOnPage
 
-        If f < PBox.Text.Length Then
+        If LastCharPrinted < PBox.Text.Length Then
             ' True makes PrintDocument raise PrintPage again for the next page.
             e.HasMorePages = True
         Else
             e.HasMorePages = False
             ' Reset so the next preview or print starts from the top of the text.
-            f = 0
+            LastCharPrinted = 0
         End If
     End Sub
 
