@@ -1,4 +1,4 @@
-''' <summary>Job 15 (Alignment tab) and job 23 (transmit button) against the stand-in.</summary>
+''' <summary>The Alignment tab and the transmit button against the stand-in.</summary>
 Public Class AlignTests
 
     Private Function Sent(ByVal from As Integer) As String()
