@@ -1,6 +1,3 @@
-Imports System.Runtime.InteropServices
-Imports System.IO
-Imports System.IO.Ports
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

@@ -1,7 +1,3 @@
-Imports System
-Imports System.Security.Cryptography
-Imports System.Drawing
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,3 @@
-Imports OBVOBEX.Structures
-Imports System.Xml.Serialization
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
