@@ -515,7 +515,7 @@ Finished:
         Dim x As Integer
         If ReadEEFile() Then
             ' Copies 6145 bytes, indexes 0 to 6144 inclusive, matching the range SaveCFG writes.
-            For x = 0 To 6144
+            For x = 0 To END_OF_DATA
                 inBuf(x) = outBuf(x)
             Next
             InBuftoRadioData(RadioData, inBuf)
@@ -578,7 +578,7 @@ Finished:
             ' Nine characters starting at position 8 of the model label.
             filewriter1.WriteLine(Mid(lblModel.Text, 8, 9))
 
-            For x = 0 To 6144
+            For x = 0 To END_OF_DATA
                 filewriter1.Write(formattedHexint(outBuf(x), 2))
             Next x
             filewriter1.Close()

@@ -153,7 +153,7 @@ Partial Public Class frmMain
                     Dim i As Integer = 0
                     ' Copies indices 0 through 6144 inclusive (6145 entries), so both buffers need
                     ' at least that many.
-                    Do Until i > 6144
+                    Do Until i > END_OF_DATA
                         inBuf(i) = outBuf(i)
                         i += 1
                     Loop
