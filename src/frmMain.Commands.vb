@@ -5,11 +5,10 @@ Partial Public Class frmMain
     'Added rev 1.6.1.0
     '*******************
     Public Sub FixRCPSfile(ByVal sender As Object)
-        Dim myItems As Object = sender.Items
         Dim fnum As Integer
         ' Takes the characters from position 5 of the first list item, so "COM 12" gives 12; an
         ' item shorter than five characters gives an empty string.
-        CurrComPort = Mid(myItems.Item(0), 5)
+        CurrComPort = Mid(sender.Items.Item(0), 5)
         CurrFingerCode = "ATE"
         ModelName = "DTXMNX-X60"
         ComSpeed = 38400

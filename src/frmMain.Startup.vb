@@ -318,7 +318,6 @@ Partial Public Class frmMain
     ''' </summary>
     Public Function OpenINI(ByVal sender As Object) As Boolean
         Dim filetooload As Integer
-        Dim DataIn As Structures.IniDataStructure
         Dim temp As Boolean = True
 
         If comavail Then
@@ -334,9 +333,6 @@ Partial Public Class frmMain
                 ' file must match that layout. RTrim below strips the padding from the
                 ' fixed-length text fields.
                 FileGet(filetooload, IniData)
-                DataIn = IniData
-
-                IniData = DataIn
                 CurrComPort = IniData.CurrComPort
                 CurrFingerCode = RTrim(IniData.CurrFingerCode)
                 ModelName = RTrim(IniData.ModelName)
