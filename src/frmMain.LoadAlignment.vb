@@ -56,9 +56,7 @@ Partial Public Class frmMain
                 rbSBOther.Checked = True
                 rtbSubBand.Enabled = True
                 lbl_SubBand.Visible = True
-                Dim SubBandOther As Char
-                SubBandOther = Chr(EEModelNum(1))
-                lbl_SubBand.Text = SubBandOther
+                lbl_SubBand.Text = Chr(EEModelNum(1))
         End Select
 
         rtbSubBand.Text = formattedHex(EEModelNum(1), 2)
@@ -76,9 +74,7 @@ Partial Public Class frmMain
                 rbBW_Other.Checked = True
                 rtbBandwidth.Enabled = True
                 lbl_Bandwidth.Visible = True
-                Dim BandwidthOther As Char
-                BandwidthOther = Chr(EEModelNum(3))
-                lbl_Bandwidth.Text = BandwidthOther
+                lbl_Bandwidth.Text = Chr(EEModelNum(3))
         End Select
 
         rtbBandwidth.Text = formattedHex(EEModelNum(3), 2)
@@ -97,9 +93,7 @@ Partial Public Class frmMain
                 rbCon_Other.Checked = True
                 rtbConnector.Enabled = True
                 lbl_Connector.Visible = True
-                Dim ConnectorOther As Char
-                ConnectorOther = Chr(EEModelNum(2))
-                lbl_Connector.Text = ConnectorOther
+                lbl_Connector.Text = Chr(EEModelNum(2))
         End Select
         rtbConnector.Text = formattedHex(EEModelNum(2), 2)
         rtbConnector.SelectionAlignment = HorizontalAlignment.Center
@@ -116,9 +110,7 @@ Partial Public Class frmMain
                 rbPwr_Other.Checked = True
                 rtbPower.Enabled = True
                 lbl_Power.Visible = True
-                Dim PowerOther As Char
-                PowerOther = Chr(EEModelNum(4))
-                lbl_Power.Text = PowerOther
+                lbl_Power.Text = Chr(EEModelNum(4))
         End Select
         rtbPower.Text = formattedHex(EEModelNum(4), 2)
         rtbPower.SelectionAlignment = HorizontalAlignment.Center
@@ -137,9 +129,7 @@ Partial Public Class frmMain
                 rbReg_Other.Checked = True
                 rtbRegulator.Enabled = True
                 lbl_Regulator.Visible = True
-                Dim RegulatorOther As Char
-                RegulatorOther = Chr(EEModelNum(5))
-                lbl_Regulator.Text = RegulatorOther
+                lbl_Regulator.Text = Chr(EEModelNum(5))
         End Select
 
         rtbRegulator.Text = formattedHex(EEModelNum(5), 2)
