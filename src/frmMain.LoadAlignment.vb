@@ -265,7 +265,7 @@ Partial Public Class frmMain
         ' two's complement, so F6 FF gives 0xFFF6, Not gives 0x0009, plus 1 gives 10, and the
         ' result is -10. Otherwise only the low byte is used, so positive values run 0 to 127.
         If (currAlignmentData.TX_FR_REF(0, 0) And &H80) <> 0 Then
-            IntegerV = CInt(currAlignmentData.TX_FR_REF(0, 1) * 256 + currAlignmentData.TX_FR_REF(0, 0))
+            IntegerV = currAlignmentData.TX_FR_REF(0, 1) * 256 + currAlignmentData.TX_FR_REF(0, 0)
             ' Not binds tighter than And, so this is (Not IntegerV) And &HFFFF, which keeps the
             ' result within 16 bits.
             I = ((Not IntegerV And &HFFFF) + 1) * -1
@@ -278,7 +278,7 @@ Partial Public Class frmMain
         rtbTXFreq.SelectionAlignment = HorizontalAlignment.Center
 
         If (currAlignmentData.RX_FR_REF(0, 0) And &H80) <> 0 Then
-            IntegerV = CInt(currAlignmentData.RX_FR_REF(0, 1) * 256 + currAlignmentData.RX_FR_REF(0, 0))
+            IntegerV = currAlignmentData.RX_FR_REF(0, 1) * 256 + currAlignmentData.RX_FR_REF(0, 0)
             I = ((Not IntegerV And &HFFFF) + 1) * -1
         Else
             I = currAlignmentData.RX_FR_REF(0, 0)

@@ -133,7 +133,7 @@ Partial Public Class frmMain
             sender.MaxLength = MyLength
             ' Val returns 0 for empty or non-numeric text, so zero and empty both switch the timer
             ' off. The off handler then sends the command.
-            If CType(Val(rtbTXTimeOut.Text), Double) = 0.0 Or rtbTXTimeOut.Text = "" Then
+            If Val(rtbTXTimeOut.Text) = 0.0 Or rtbTXTimeOut.Text = "" Then
                 rbTXTimerOff.Checked = True
                 ' The text is cleared again here because the off handler does not run if
                 ' rbTXTimerOff was already checked.
