@@ -24,22 +24,22 @@ Partial Public Class frmMain
         'Select the correct default Protocol and test pattern
         Select Case RadioData.ModemPrefs.Protocol
             ' Codes 0, 1, 3 and 11 are protocols; every other code is treated as a test pattern.
-            Case 0
+            Case ModeProtocols.MODE_LOWLATPRO
                 rbLowLatPro.Checked = True
                 rbLowLatPro2.Checked = True
 
-            Case 1
+            Case ModeProtocols.MODE_VSP
                 rbStrProt.Checked = True
                 rbStrProt2.Checked = True
                 gbStreaming.Visible = True
                 gbStreamingSum.Visible = True
 
-            Case 3
+            Case ModeProtocols.MODE_RALREDOR_2_00
                 rbRalredorProt.Checked = True
                 gbRalredorProt.Visible = True
                 gbProtocol2.Visible = True
 
-            Case 11
+            Case ModeProtocols.MODE_NXDN
                 rbNXDN_Prot.Checked = True
                 rbNXDN_Prot2.Checked = True
                 gbNXDN.Visible = True
@@ -52,27 +52,27 @@ Partial Public Class frmMain
                 ' Only codes 2, 4, 5, 6, 12 and 13 pick a pattern button. Any other code leaves
                 ' the test pattern option checked with no pattern selected.
                 Select Case RadioData.ModemPrefs.Protocol
-                    Case 2
+                    Case ModeProtocols.MODE_BER
                         rbBER.Checked = True
                         rbBER2.Checked = True
 
-                    Case 4
+                    Case ModeProtocols.MODE_TX_PACKET_GEN
                         rbTestPinModePacket.Checked = True
                         rbTestPinModePacket2.Checked = True
 
-                    Case 5
+                    Case ModeProtocols.MODE_SQUARE_GEN
                         rbSQUARE_GEN.Checked = True
                         rbSQUARE_GEN2.Checked = True
 
-                    Case 6
+                    Case ModeProtocols.MODE_TX_CARRIER
                         rbTXCarrierMode.Checked = True
                         rbTXCarrierMode2.Checked = True
 
-                    Case 12
+                    Case ModeProtocols.MODE_1200Hz
                         rbP3_P3_M3_M3.Checked = True
                         rbP3_P3_M3_M3_2.Checked = True
 
-                    Case 13
+                    Case ModeProtocols.MODE_2400Hz
                         rbP3_M3_P3_M3.Checked = True
                         rbP3_M3_P3_M3_2.Checked = True
                 End Select
@@ -273,7 +273,7 @@ Partial Public Class frmMain
 
         ' The stored delay is scaled by 23.4 and rounded to whole milliseconds for display. For
         ' example, a stored 10 gives 234, and a stored 2 gives 46.8, which is shown as 47.
-        holder = CInt((RadioData.NXDNPrefs.DataTXDelayTime(topicHolder) * 23.4F))
+        holder = CInt((RadioData.NXDNPrefs.DataTXDelayTime(topicHolder) * DataTXDelayTimeConst))
 
         ' Only the shown value is clamped: anything from 5767 up shows as 6000, and anything at or
         ' below 24, such as a stored 0 or 1, shows as 24. The stored delay itself is left
@@ -285,7 +285,7 @@ Partial Public Class frmMain
         Else
             ' This is the same rounded value as holder, so here it always lies between 25 and
             ' 5766.
-            rtbDataTXDelay.Text = CInt((RadioData.NXDNPrefs.DataTXDelayTime(topicHolder) * 23.4F)).ToString
+            rtbDataTXDelay.Text = CInt((RadioData.NXDNPrefs.DataTXDelayTime(topicHolder) * DataTXDelayTimeConst)).ToString
         End If
 
         rtbDataTXDelay.SelectionAlignment = HorizontalAlignment.Center
