@@ -578,21 +578,21 @@ BadData:
                     ' the old index at this point because it is only updated on Yes.
                     Reading = True
                     Select Case Structures.RadioData.ModemPrefs.ModemBaudRate
-                        Case 0
+                        Case Modem_Baud_Rate.BR_38400
                             rbUart38400.Checked = True
-                        Case 1
+                        Case Modem_Baud_Rate.BR_19200
                             rbUart19200.Checked = True
-                        Case 2
+                        Case Modem_Baud_Rate.BR_9600
                             rbUart9600.Checked = True
-                        Case 3
+                        Case Modem_Baud_Rate.BR_4800
                             rbUart4800.Checked = True
-                        Case 4
+                        Case Modem_Baud_Rate.BR_2400
                             rbUart2400.Checked = True
                     End Select
                     Reading = False
                 Else
                     ' The index is set before SaveBaudRate, which sends this value to the modem.
-                    Structures.RadioData.ModemPrefs.ModemBaudRate = 0
+                    Structures.RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_38400
                     SaveBaudRate(sender)
                 End If
 
@@ -611,20 +611,20 @@ BadData:
                 If Result = vbNo Then
                     Reading = True
                     Select Case Structures.RadioData.ModemPrefs.ModemBaudRate
-                        Case 0
+                        Case Modem_Baud_Rate.BR_38400
                             rbUart38400.Checked = True
-                        Case 1
+                        Case Modem_Baud_Rate.BR_19200
                             rbUart19200.Checked = True
-                        Case 2
+                        Case Modem_Baud_Rate.BR_9600
                             rbUart9600.Checked = True
-                        Case 3
+                        Case Modem_Baud_Rate.BR_4800
                             rbUart4800.Checked = True
-                        Case 4
+                        Case Modem_Baud_Rate.BR_2400
                             rbUart2400.Checked = True
                     End Select
                     Reading = False
                 Else
-                    Structures.RadioData.ModemPrefs.ModemBaudRate = 1
+                    Structures.RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_19200
                     SaveBaudRate(sender)
                 End If
             End If
@@ -642,20 +642,20 @@ BadData:
                 If Result = vbNo Then
                     Reading = True
                     Select Case Structures.RadioData.ModemPrefs.ModemBaudRate
-                        Case 0
+                        Case Modem_Baud_Rate.BR_38400
                             rbUart38400.Checked = True
-                        Case 1
+                        Case Modem_Baud_Rate.BR_19200
                             rbUart19200.Checked = True
-                        Case 2
+                        Case Modem_Baud_Rate.BR_9600
                             rbUart9600.Checked = True
-                        Case 3
+                        Case Modem_Baud_Rate.BR_4800
                             rbUart4800.Checked = True
-                        Case 4
+                        Case Modem_Baud_Rate.BR_2400
                             rbUart2400.Checked = True
                     End Select
                     Reading = False
                 Else
-                    Structures.RadioData.ModemPrefs.ModemBaudRate = 2
+                    Structures.RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_9600
                     SaveBaudRate(sender)
                 End If
 
@@ -678,20 +678,20 @@ BadData:
                     Reading = True
 
                     Select Case Structures.RadioData.ModemPrefs.ModemBaudRate
-                        Case 0
+                        Case Modem_Baud_Rate.BR_38400
                             rbUart38400.Checked = True
-                        Case 1
+                        Case Modem_Baud_Rate.BR_19200
                             rbUart19200.Checked = True
-                        Case 2
+                        Case Modem_Baud_Rate.BR_9600
                             rbUart9600.Checked = True
-                        Case 3
+                        Case Modem_Baud_Rate.BR_4800
                             rbUart4800.Checked = True
-                        Case 4
+                        Case Modem_Baud_Rate.BR_2400
                             rbUart2400.Checked = True
                     End Select
                     Reading = False
                 Else
-                    Structures.RadioData.ModemPrefs.ModemBaudRate = 3
+                    Structures.RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_4800
                     SaveBaudRate(sender)
                 End If
 

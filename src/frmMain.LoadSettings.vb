@@ -418,19 +418,19 @@ Partial Public Class frmMain
         ' Code 0 is the fastest rate and each step halves it, down to 2400 at code 4. A code
         ' outside 0-4 leaves the previous selection and label.
         Select Case RadioData.ModemPrefs.ModemBaudRate
-            Case 0
+            Case Modem_Baud_Rate.BR_38400
                 rbUart38400.Checked = True
                 lblUart.Text = rbUart38400.Text
-            Case 1
+            Case Modem_Baud_Rate.BR_19200
                 rbUart19200.Checked = True
                 lblUart.Text = rbUart19200.Text
-            Case 2
+            Case Modem_Baud_Rate.BR_9600
                 rbUart9600.Checked = True
                 lblUart.Text = rbUart9600.Text
-            Case 3
+            Case Modem_Baud_Rate.BR_4800
                 rbUart4800.Checked = True
                 lblUart.Text = rbUart4800.Text
-            Case 4
+            Case Modem_Baud_Rate.BR_2400
                 rbUart2400.Checked = True
                 lblUart.Text = rbUart2400.Text
         End Select

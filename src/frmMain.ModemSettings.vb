@@ -12,22 +12,22 @@ Partial Public Class frmMain
                 ' 3=4800 and 4=2400.
                 Reading = True
                 Select Case RadioData.ModemPrefs.ModemBaudRate
-                    Case 0
+                    Case Modem_Baud_Rate.BR_38400
                         rbUart38400.Checked = True
-                    Case 1
+                    Case Modem_Baud_Rate.BR_19200
                         rbUart19200.Checked = True
-                    Case 2
+                    Case Modem_Baud_Rate.BR_9600
                         rbUart9600.Checked = True
-                    Case 3
+                    Case Modem_Baud_Rate.BR_4800
                         rbUart4800.Checked = True
-                    Case 4
+                    Case Modem_Baud_Rate.BR_2400
                         rbUart2400.Checked = True
                 End Select
                 Reading = False
                 Exit Sub
             End If
             ' Index 4 is 2400, following the same mapping used above.
-            RadioData.ModemPrefs.ModemBaudRate = 4
+            RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_2400
             Call SaveBaudRate(sender)
         End If
     End Sub
