@@ -438,13 +438,13 @@ Partial Public Class frmMain
         ' Code 0 is no flow control, 1 is hardware and 2 is XON/XOFF. Other codes leave the
         ' previous selection and label.
         Select Case RadioData.ModemPrefs.FlowControl
-            Case 0
+            Case FlowCntlModes.MODE_FC_NONE
                 rbFloCntlNone.Checked = True
                 lblFloCntl.Text = rbFloCntlNone.Text
-            Case 1
+            Case FlowCntlModes.MODE_CTS_RTS
                 rbFloCntlHw.Checked = True
                 lblFloCntl.Text = rbFloCntlHw.Text
-            Case 2
+            Case FlowCntlModes.MODE_XON_XOFF
                 rbFloCntlXonXoff.Checked = True
                 lblFloCntl.Text = rbFloCntlXonXoff.Text
         End Select

@@ -37,34 +37,34 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.WaitCursor
             ' All three flow control handlers write to address 717. The value byte (0, 1 or 2)
             ' always matches the FlowControl field set below.
-            Call SendCmd("*02" & formattedHexint(717, 4) & formattedHex(0, 2) & vbCr, 1, 2, 1)
+            Call SendCmd("*02" & formattedHexint(717, 4) & formattedHex(FlowCntlModes.MODE_FC_NONE, 2) & vbCr, 1, 2, 1)
             ' Bit &H800 is shared by all flow control changes.
             ChangesMade = ChangesMade Or &H800S
             Me.Cursor = Cursors.Default
             lblFloCntl.Text = rbFloCntlNone.Text
-            RadioData.ModemPrefs.FlowControl = 0
+            RadioData.ModemPrefs.FlowControl = FlowCntlModes.MODE_FC_NONE
         End If
     End Sub
 
     Private Sub rbFloCntlHw_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbFloCntlHw.CheckedChanged
         If Reading = False AndAlso rbFloCntlHw.Checked = True Then
             Me.Cursor = Cursors.WaitCursor
-            Call SendCmd("*02" & formattedHexint(717, 4) & formattedHex(1, 2) & vbCr, 1, 2, 1)
+            Call SendCmd("*02" & formattedHexint(717, 4) & formattedHex(FlowCntlModes.MODE_CTS_RTS, 2) & vbCr, 1, 2, 1)
             ChangesMade = ChangesMade Or &H800S
             Me.Cursor = Cursors.Default
             lblFloCntl.Text = rbFloCntlHw.Text
-            RadioData.ModemPrefs.FlowControl = 1
+            RadioData.ModemPrefs.FlowControl = FlowCntlModes.MODE_CTS_RTS
         End If
     End Sub
 
     Private Sub rbFloCntlXonXoff_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbFloCntlXonXoff.CheckedChanged
         If Reading = False AndAlso rbFloCntlXonXoff.Checked = True Then
             Me.Cursor = Cursors.WaitCursor
-            Call SendCmd("*02" & formattedHexint(717, 4) & formattedHex(2, 2) & vbCr, 1, 2, 1)
+            Call SendCmd("*02" & formattedHexint(717, 4) & formattedHex(FlowCntlModes.MODE_XON_XOFF, 2) & vbCr, 1, 2, 1)
             ChangesMade = ChangesMade Or &H800S
             Me.Cursor = Cursors.Default
             lblFloCntl.Text = rbFloCntlXonXoff.Text
-            RadioData.ModemPrefs.FlowControl = 2
+            RadioData.ModemPrefs.FlowControl = FlowCntlModes.MODE_XON_XOFF
         End If
 
     End Sub
