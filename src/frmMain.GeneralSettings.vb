@@ -536,9 +536,9 @@ BadData:
             ' 2400), not the rate itself. The caller must set ModemBaudRate before calling.
             ' SendCmd's result is ignored here, so the PC port changes even if the modem never got
             ' the command.
-            Call SendCmd("*47" + formattedHexint(701, 4) + formattedHex(Structures.RadioData.ModemPrefs.ModemBaudRate, 2) + vbCr, 1, 2, 1)
+            Call SendCmd("*47" + formattedHexint(Ram_modem_baud_rate, 4) + formattedHex(Structures.RadioData.ModemPrefs.ModemBaudRate, 2) + vbCr, 1, 2, 1)
         Else
-            Call SendCmd("*02" + formattedHexint(701, 4) + formattedHex(Structures.RadioData.ModemPrefs.ModemBaudRate, 2) + vbCr, 1, 2, 1)
+            Call SendCmd("*02" + formattedHexint(Ram_modem_baud_rate, 4) + formattedHex(Structures.RadioData.ModemPrefs.ModemBaudRate, 2) + vbCr, 1, 2, 1)
         End If
 
         ' The port switches only after the rate command above has gone out, because the modem is

@@ -37,7 +37,7 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.WaitCursor
             ' All three flow control handlers write to address 717. The value byte (0, 1 or 2)
             ' always matches the FlowControl field set below.
-            Call SendCmd("*02" & formattedHexint(717, 4) & formattedHex(FlowCntlModes.MODE_FC_NONE, 2) & vbCr, 1, 2, 1)
+            Call SendCmd("*02" & formattedHexint(Ram_Flow_Control, 4) & formattedHex(FlowCntlModes.MODE_FC_NONE, 2) & vbCr, 1, 2, 1)
             ' Bit &H800 is shared by all flow control changes.
             ChangesMade = ChangesMade Or &H800S
             Me.Cursor = Cursors.Default
@@ -49,7 +49,7 @@ Partial Public Class frmMain
     Private Sub rbFloCntlHw_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbFloCntlHw.CheckedChanged
         If Reading = False AndAlso rbFloCntlHw.Checked = True Then
             Me.Cursor = Cursors.WaitCursor
-            Call SendCmd("*02" & formattedHexint(717, 4) & formattedHex(FlowCntlModes.MODE_CTS_RTS, 2) & vbCr, 1, 2, 1)
+            Call SendCmd("*02" & formattedHexint(Ram_Flow_Control, 4) & formattedHex(FlowCntlModes.MODE_CTS_RTS, 2) & vbCr, 1, 2, 1)
             ChangesMade = ChangesMade Or &H800S
             Me.Cursor = Cursors.Default
             lblFloCntl.Text = rbFloCntlHw.Text
@@ -60,7 +60,7 @@ Partial Public Class frmMain
     Private Sub rbFloCntlXonXoff_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbFloCntlXonXoff.CheckedChanged
         If Reading = False AndAlso rbFloCntlXonXoff.Checked = True Then
             Me.Cursor = Cursors.WaitCursor
-            Call SendCmd("*02" & formattedHexint(717, 4) & formattedHex(FlowCntlModes.MODE_XON_XOFF, 2) & vbCr, 1, 2, 1)
+            Call SendCmd("*02" & formattedHexint(Ram_Flow_Control, 4) & formattedHex(FlowCntlModes.MODE_XON_XOFF, 2) & vbCr, 1, 2, 1)
             ChangesMade = ChangesMade Or &H800S
             Me.Cursor = Cursors.Default
             lblFloCntl.Text = rbFloCntlXonXoff.Text
@@ -81,7 +81,7 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.WaitCursor
             ' Turning the timer off writes two zero bytes. The on path writes the timeout byte
             ' followed by "00".
-            Call SendCmd("*02" & formattedHex(22, 4) & "0000" & vbCr, 1, 2, 1)
+            Call SendCmd("*02" & formattedHex(EETXTOUT, 4) & "0000" & vbCr, 1, 2, 1)
             Me.Cursor = Cursors.Default
             ' Bit &H4 records timer changes, both on and off.
             ChangesMade = ChangesMade Or &H4S
@@ -105,7 +105,7 @@ Partial Public Class frmMain
             lblTXTimer.Text = rtbTXTimeOut.Text & " s"
             Me.Cursor = Cursors.WaitCursor
             ' The text must convert to a Byte from 0 to 255, or CByte throws.
-            Call SendCmd("*02" & formattedHex(22, 4) & formattedHex(CByte(rtbTXTimeOut.Text), 2) & "00" & vbCr, 1, 2, 1)
+            Call SendCmd("*02" & formattedHex(EETXTOUT, 4) & formattedHex(CByte(rtbTXTimeOut.Text), 2) & "00" & vbCr, 1, 2, 1)
             Me.Cursor = Cursors.Default
             ChangesMade = ChangesMade Or &H4S
         End If
@@ -155,7 +155,7 @@ Partial Public Class frmMain
 
                 Me.Cursor = Cursors.WaitCursor
                 ' The value must fit in a Byte here, even though TX_TimeOut is a UInt16.
-                Call SendCmd("*02" & formattedHex(22, 4) & formattedHex(CType(rtbTXTimeOut.Text, Byte), 2) & "00" & vbCr, 1, 2, 1)
+                Call SendCmd("*02" & formattedHex(EETXTOUT, 4) & formattedHex(CType(rtbTXTimeOut.Text, Byte), 2) & "00" & vbCr, 1, 2, 1)
                 Me.Cursor = Cursors.Default
                 ChangesMade = ChangesMade Or &H4S
             End If
@@ -273,7 +273,7 @@ rtbRXRAN.KeyDown, rtbRXGroup.KeyDown, rtbGenUnitID.KeyDown, rtbDataTXDelay.KeyDo
         ' sent first. For example, "04E2" becomes "E204".
         maskStr = Mid(origval, Len(origval) - 1, 2)
         maskStr = maskStr & Mid(origval, Len(origval) - 3, 2)
-        Call SendCmd("*02" & formattedHexint(652, 4) & maskStr & vbCr, 1, 2, 1)
+        Call SendCmd("*02" & formattedHexint(Ram_COMNLOPWR, 4) & maskStr & vbCr, 1, 2, 1)
         'Load low power value
         maskStr = formattedString(rtbCOMNLOPWR.Text * 100, 4)
         ' The value is sent once for each index 0 and 1, then once more without an index. The
@@ -344,7 +344,7 @@ rtbRXRAN.KeyDown, rtbRXGroup.KeyDown, rtbGenUnitID.KeyDown, rtbDataTXDelay.KeyDo
         maskStr = Mid(origval, Len(origval) - 1, 2)
         maskStr = maskStr & Mid(origval, Len(origval) - 3, 2)
         ' This uses the same byte swap as the low power path, here written to address 654.
-        Call SendCmd("*02" & formattedHexint(654, 4) & maskStr & vbCr, 1, 2, 1)
+        Call SendCmd("*02" & formattedHexint(Ram_COMNHIPWR, 4) & maskStr & vbCr, 1, 2, 1)
         'Load Hi Power value
         maskStr = formattedString(rtbCOMNHIPWR.Text * 100, 4)
         For myint As Short = 0 To 1
@@ -410,7 +410,7 @@ rtbRXRAN.KeyDown, rtbRXGroup.KeyDown, rtbGenUnitID.KeyDown, rtbDataTXDelay.KeyDo
     Private Sub UpdateData_RX_Gain()
         ' The gain is written as a single byte to address 718. The text must convert to 0 to 255,
         ' or CType throws.
-        Call SendCmd("*02" & formattedHexint(718, 4) & formattedHex(CType(rtbData_RX_Gain.Text, Byte), 2) & vbCr, 1, 2, 1)
+        Call SendCmd("*02" & formattedHexint(Ram_Data_RX_gain, 4) & formattedHex(CType(rtbData_RX_Gain.Text, Byte), 2) & vbCr, 1, 2, 1)
         currAlignmentData.Data_RX_Gain = rtbData_RX_Gain.Text
     End Sub
 
@@ -461,7 +461,7 @@ rtbRXRAN.KeyDown, rtbRXGroup.KeyDown, rtbGenUnitID.KeyDown, rtbDataTXDelay.KeyDo
     Private Sub UpdateData_RX_Offset()
         ' The offset is written as a single byte to address 719, with the same 0 to 255 rule as
         ' the gain.
-        Call SendCmd("*02" & formattedHexint(719, 4) & formattedHex(CType(rtbData_RX_Offset.Text, Byte), 2) & vbCr, 1, 2, 1)
+        Call SendCmd("*02" & formattedHexint(Ram_Data_RX_offset, 4) & formattedHex(CType(rtbData_RX_Offset.Text, Byte), 2) & vbCr, 1, 2, 1)
         currAlignmentData.Data_RX_Offset = rtbData_RX_Offset.Text
     End Sub
 
