@@ -122,7 +122,7 @@ Partial Public Class frmMain
                         OldValue = sender.Text
 
                         ' Alignment data is refreshed only when TxOrRx is -1.
-                        If (TxOrRx = -1) Then
+                        If (TxOrRx = TX) Then
                             ' Bit 128 of the flag byte marks custom data. Channel records are 80
                             ' bytes apart from 136, with balance at +52 and deviation at +54. For
                             ' channel 3, balance is at 160+136+52 = 348.

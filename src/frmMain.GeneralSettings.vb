@@ -113,7 +113,7 @@ Partial Public Class frmMain
     Private Sub rtbTXFreq_1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbTXFreq_1.KeyPress
         ' TX fields pass -1 and RX fields pass 0 to EnterFreq. The label is refreshed after every
         ' key so that it tracks the edit.
-        EnterFreq(e, -1, sender)
+        EnterFreq(e, TX, sender)
         rtbTXFreq_1.SelectionAlignment = HorizontalAlignment.Center
         lblTXFreq_1.Text = rtbTXFreq_1.Text
     End Sub
@@ -132,7 +132,7 @@ Partial Public Class frmMain
 
 
     Private Sub rtbRXFreq_1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbRXFreq_1.KeyPress
-        EnterFreq(e, 0, sender)
+        EnterFreq(e, RX, sender)
         rtbRXFreq_1.SelectionAlignment = HorizontalAlignment.Center
         lblRXFreq_1.Text = rtbRXFreq_1.Text
     End Sub
@@ -148,7 +148,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub rtbTXFreq_2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbTXFreq_2.KeyPress
-        EnterFreq(e, -1, sender)
+        EnterFreq(e, TX, sender)
         rtbTXFreq_2.SelectionAlignment = HorizontalAlignment.Center
         lblTXFreq_2.Text = rtbTXFreq_2.Text
     End Sub
@@ -164,7 +164,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub rtbRXFreq_2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbRXFreq_2.KeyPress
-        EnterFreq(e, 0, sender)
+        EnterFreq(e, RX, sender)
         rtbRXFreq_2.SelectionAlignment = HorizontalAlignment.Center
         lblRXFreq_2.Text = rtbRXFreq_2.Text
     End Sub
