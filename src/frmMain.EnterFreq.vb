@@ -141,9 +141,9 @@ Partial Public Class frmMain
                                     If (currAlignmentData.CustDEV(ChanIndex - 1) And 128) = 128 Then
                                         ' Writes go to offset +1, the value byte that follows the
                                         ' flag byte.
-                                        If Not SendCmd20(formattedHexint(((ChanIndex - 1) * 80) + 136 + 54 + 1, 4), formattedString(currAlignmentData.DEVIATION(ChanIndex - 1), 4), CByte(ChanIndex - 1)) Then GoTo EnderrFreq
+                                        If Not SendCmd20(formattedHexint(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_DeviationOffset + 1, 4), formattedString(currAlignmentData.DEVIATION(ChanIndex - 1), 4), CByte(ChanIndex - 1)) Then GoTo EnderrFreq
                                     Else
-                                        If SendCmd("*05" & formattedHexint(((ChanIndex - 1) * 80) + 136 + 54, 4) & Chr(13), 7, 1, 1) Then
+                                        If SendCmd("*05" & formattedHexint(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_DeviationOffset, 4) & Chr(13), 7, 1, 1) Then
                                             ' In a "*05" reply, characters 5-6 hold the value byte
                                             ' and characters 3-4 the flag byte.
                                             currAlignmentData.DEVIATION(ChanIndex - 1) = CByte(hex2num(Mid(Echo, 5, 2)))
@@ -156,13 +156,13 @@ Partial Public Class frmMain
                                     ' As for the deviation, bit 128 takes the write path, and the
                                     ' flag is then set to 128.
                                     If (currAlignmentData.CustMODBAL(ChanIndex - 1) And 128) = 128 Then
-                                        If Not SendCmd19(formattedHexint(((ChanIndex - 1) * 80) + 136 + 52 + 1, 4), formattedString(currAlignmentData.MODBAL(ChanIndex - 1), 4), CByte(ChanIndex - 1)) Then
+                                        If Not SendCmd19(formattedHexint(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_ModBalOffset + 1, 4), formattedString(currAlignmentData.MODBAL(ChanIndex - 1), 4), CByte(ChanIndex - 1)) Then
                                             GoTo EnderrFreq
                                         Else
                                             currAlignmentData.CustMODBAL(ChanIndex - 1) = 128
                                         End If
                                     Else
-                                        If SendCmd("*05" & formattedHexint(((ChanIndex - 1) * 80) + 136 + 52, 4) & Chr(13), 7, 1, 1) Then
+                                        If SendCmd("*05" & formattedHexint(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_ModBalOffset, 4) & Chr(13), 7, 1, 1) Then
                                             currAlignmentData.MODBAL(ChanIndex - 1) = CByte(hex2num(Mid(Echo, 5, 2)))
                                             currAlignmentData.CustMODBAL(ChanIndex - 1) = CByte(hex2num(Mid(Echo, 3, 2)))
                                         Else
@@ -172,13 +172,13 @@ Partial Public Class frmMain
                                 Else 'not customized
                                     ' User declined: reread both values from the radio, dropping
                                     ' the custom ones.
-                                    If SendCmd("*05" & formattedHexint(((ChanIndex - 1) * 80) + 136 + 52, 4) & Chr(13), 7, 1, 1) Then
+                                    If SendCmd("*05" & formattedHexint(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_ModBalOffset, 4) & Chr(13), 7, 1, 1) Then
                                         currAlignmentData.MODBAL(ChanIndex - 1) = CByte(hex2num(Mid(Echo, 5, 2)))
                                         currAlignmentData.CustMODBAL(ChanIndex - 1) = CByte(hex2num(Mid(Echo, 3, 2)))
                                     Else
                                         GoTo EnderrFreq
                                     End If
-                                    If SendCmd("*05" & formattedHexint(((ChanIndex - 1) * 80) + 136 + 54, 4) & Chr(13), 7, 1, 1) Then
+                                    If SendCmd("*05" & formattedHexint(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_DeviationOffset, 4) & Chr(13), 7, 1, 1) Then
                                         currAlignmentData.DEVIATION(ChanIndex - 1) = CByte(hex2num(Mid(Echo, 5, 2)))
                                         currAlignmentData.CustDEV(ChanIndex - 1) = CByte(hex2num(Mid(Echo, 3, 2)))
                                     Else
@@ -186,14 +186,14 @@ Partial Public Class frmMain
                                     End If
                                 End If
                             Else 'No customizations
-                                If SendCmd("*05" & formattedHexint(((ChanIndex - 1) * 80) + 136 + 52, 4) & Chr(13), 7, 1, 1) Then
+                                If SendCmd("*05" & formattedHexint(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_ModBalOffset, 4) & Chr(13), 7, 1, 1) Then
                                     currAlignmentData.MODBAL(ChanIndex - 1) = CByte(hex2num(Mid(Echo, 5, 2)))
                                     currAlignmentData.CustMODBAL(ChanIndex - 1) = CByte(hex2num(Mid(Echo, 3, 2)))
                                 Else
                                     GoTo EnderrFreq
                                 End If
 
-                                If SendCmd("*05" & formattedHexint(((ChanIndex - 1) * 80) + 136 + 54, 4) & Chr(13), 7, 1, 1) Then
+                                If SendCmd("*05" & formattedHexint(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_DeviationOffset, 4) & Chr(13), 7, 1, 1) Then
                                     currAlignmentData.DEVIATION(ChanIndex - 1) = CByte(hex2num(Mid(Echo, 5, 2)))
                                     currAlignmentData.CustDEV(ChanIndex - 1) = CByte(hex2num(Mid(Echo, 3, 2)))
                                 Else
