@@ -1,19 +1,3 @@
-Imports System.Drawing.SystemIcons
-Imports System.ComponentModel.ComponentResourceManager
-Imports System.IO.File
-Imports System.IO.Ports
-
-Imports System.Drawing.Drawing2D
-
-Imports OBVOBEX.Defaults
-Imports OBVOBEX.ArrayIndexConstants
-Imports OBVOBEX.Structures.FilterMasks
-Imports OBVOBEX.Structures.Flags
-Imports OBVOBEX.IXVIRIOColors
-Imports OBVOBEX.Structures
-Imports OBVOBEX.PerformanceGraphics
-Imports OBVOBEX.ScopeForm
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
