@@ -1,5 +1,4 @@
 Option Explicit On
-Imports System.IO.Ports
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

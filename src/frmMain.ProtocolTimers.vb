@@ -1,6 +1,3 @@
-Imports System.IO.Ports
-Imports OBVOBEX.Structures
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
