@@ -4,7 +4,6 @@ Partial Public Class frmMain
 
     Private Sub rtbRXFreq_Enter(sender As System.Object, e As System.EventArgs) Handles rtbRXFreq.Enter
         Dim index As Byte
-        Dim x As UShort
         ' The guard keeps OldValue and the caption from being reset when the slider moves focus
         ' back here during an adjustment already under way.
         If AdjRXFreq = False Then
