@@ -448,9 +448,7 @@ Partial Public Class frmMain
            TestPinMode = TestModes.MDCTestPatternTransmit Or
            TestPinMode = TestModes.QuikTXPOCSAGTestPatternRX Or
            TestPinMode = TestModes.QuikTXPOCSAGTestPatternTransmit Then
-            Dim tmp As MsgBoxResult
-            tmp = MsgBox("Modem Protocol is set to a Test Pattern. Do you want to Update Radio with a test pattern?", vbQuestion + vbYesNo, "Modem Protocol")
-            If tmp = MsgBoxResult.No Then
+            If MsgBox("Modem Protocol is set to a Test Pattern. Do you want to Update Radio with a test pattern?", vbQuestion + vbYesNo, "Modem Protocol") = MsgBoxResult.No Then
                 Exit Sub
             End If
         End If
@@ -499,10 +497,8 @@ Partial Public Class frmMain
 
     Private Sub WritePwrTblPots()
         Dim Freq_i, Power_i As Int16
-        Dim my_Status_Var As String
 
-        my_Status_Var = "Write Power Table"
-        UpdateStatusBarText(my_Status_Var, "")
+        UpdateStatusBarText("Write Power Table", "")
 
         Freq_i = 0
         Do While Freq_i <= 5 - 1

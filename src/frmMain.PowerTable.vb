@@ -257,7 +257,6 @@ Partial Public Class frmMain
 #Region "Power Table Power Level Scroll Bar"
 
     Private Sub hsPwrTblPot_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles hsPwrTblPot.Scroll
-        Dim PwrTblCmd As String
         ' A scroll event that ends on the same value sends nothing.
         If e.NewValue = e.OldValue Then Exit Sub
         rtbPwrTblPot.Text = e.NewValue
@@ -265,8 +264,7 @@ Partial Public Class frmMain
         PwrTblPot(cmbPwrTblFreq.SelectedIndex, cmbPwrTblPwrLvl.SelectedIndex) = rtbPwrTblPot.Text
         Cursor = Cursors.WaitCursor
         ' The pot value goes out formatted as two hex digits.
-        PwrTblCmd = "*46" & formattedHexint(rtbPwrTblPot.Text, 2) & vbCr
-        SendCmd(PwrTblCmd, 1, 2, 1)
+        SendCmd("*46" & formattedHexint(rtbPwrTblPot.Text, 2) & vbCr, 1, 2, 1)
         dgvPwrPot.Rows(cmbPwrTblFreq.SelectedIndex).Cells(cmbPwrTblPwrLvl.SelectedIndex).Value = PwrTblPot(cmbPwrTblFreq.SelectedIndex, cmbPwrTblPwrLvl.SelectedIndex)
         Cursor = Cursors.Default
     End Sub
