@@ -62,15 +62,15 @@ Partial Public Class frmMain
                     ' reverts any text that differs from OldValue. Without this line an accepted
                     ' value would be undone as soon as focus moves.
                     Globals.OldValue = sender.Text
-                    lblSStationID.Text = CType(rtbRP_SYSTEM_ID.Text & "." & rtbRP_GROUP_ID.Text & "." & rtbRP_UNIT_ID.Text & "." & rtbRP_SUBUNIT_ID.Text, String)
+                    lblSStationID.Text = rtbRP_SYSTEM_ID.Text & "." & rtbRP_GROUP_ID.Text & "." & rtbRP_UNIT_ID.Text & "." & rtbRP_SUBUNIT_ID.Text
                     'F25
                     Me.Cursor = Cursors.WaitCursor
                     ' CType(sender.Text, Byte) throws for empty text or anything above 255, so
                     ' Range.CompareMinMaxRTB must keep accepted entries within 0 to 255. The
                     ' number passed to formattedHexint selects the setting written, so each field
                     ' needs its own.
-                    Comm.SendCmd("*02" + CType(TuningComm.formattedHexint(723, 4), String) + CType(TuningComm.formattedHex(CType(sender.Text, Byte), 2), String) + vbCr, 2, 2, 1)
-                    Me.Cursor = Cursors.[Default]
+                    Comm.SendCmd("*02" + TuningComm.formattedHexint(723, 4) + TuningComm.formattedHex(CType(sender.Text, Byte), 2) + vbCr, 2, 2, 1)
+                    Me.Cursor = Cursors.Default
                     ' The device is written before ModemPrefs. If SendCmd throws, the stored
                     ' preference keeps its old value.
                     Structures.RadioData.ModemPrefs.RP_SUBUNIT_ID = CType(sender.Text, Byte)
@@ -125,12 +125,12 @@ Partial Public Class frmMain
                     sender.SelectAll()
                 Else
                     Globals.OldValue = sender.Text
-                    lblDDStationID.Text = CType(rtbRP_DD_SYSTEM_ID.Text & "." & rtbRP_DD_GROUP_ID.Text & "." & rtbRP_DD_UNIT_ID.Text & "." & rtbRP_DD_SUBUNIT_ID.Text, String)
+                    lblDDStationID.Text = rtbRP_DD_SYSTEM_ID.Text & "." & rtbRP_DD_GROUP_ID.Text & "." & rtbRP_DD_UNIT_ID.Text & "." & rtbRP_DD_SUBUNIT_ID.Text
                     Me.Cursor = Cursors.WaitCursor
                     ' This field writes with 726; the group and unit handlers use 727 and 728. A
                     ' copied handler must change it.
-                    Comm.SendCmd("*02" + CType(TuningComm.formattedHexint(726, 4), String) + CType(TuningComm.formattedHex(CType(sender.Text, Byte), 2), String) + vbCr, 2, 2, 1)
-                    Me.Cursor = Cursors.[Default]
+                    Comm.SendCmd("*02" + TuningComm.formattedHexint(726, 4) + TuningComm.formattedHex(CType(sender.Text, Byte), 2) + vbCr, 2, 2, 1)
+                    Me.Cursor = Cursors.Default
                     Structures.RadioData.ModemPrefs.RP_DD_SYSTEM_ID = CType(sender.Text, Byte)
                     Globals.ChangesMade = Globals.ChangesMade Or 2048
                 End If
@@ -179,10 +179,10 @@ Partial Public Class frmMain
                     sender.SelectAll()
                 Else
                     Globals.OldValue = sender.Text
-                    lblDDStationID.Text = CType(rtbRP_DD_SYSTEM_ID.Text & "." & rtbRP_DD_GROUP_ID.Text & "." & rtbRP_DD_UNIT_ID.Text & "." & rtbRP_DD_SUBUNIT_ID.Text, String)
+                    lblDDStationID.Text = rtbRP_DD_SYSTEM_ID.Text & "." & rtbRP_DD_GROUP_ID.Text & "." & rtbRP_DD_UNIT_ID.Text & "." & rtbRP_DD_SUBUNIT_ID.Text
                     Me.Cursor = Cursors.WaitCursor
-                    Comm.SendCmd("*02" + CType(TuningComm.formattedHexint(727, 4), String) + CType(TuningComm.formattedHex(CType(sender.Text, Byte), 2), String) + vbCr, 2, 2, 1)
-                    Me.Cursor = Cursors.[Default]
+                    Comm.SendCmd("*02" + TuningComm.formattedHexint(727, 4) + TuningComm.formattedHex(CType(sender.Text, Byte), 2) + vbCr, 2, 2, 1)
+                    Me.Cursor = Cursors.Default
                     Structures.RadioData.ModemPrefs.RP_DD_GROUP_ID = CType(sender.Text, Byte)
                     Globals.ChangesMade = Globals.ChangesMade Or 2048
                 End If
@@ -236,10 +236,10 @@ Partial Public Class frmMain
                     sender.SelectAll()
                 Else
                     Globals.OldValue = sender.Text
-                    lblDDStationID.Text = CType(rtbRP_DD_SYSTEM_ID.Text & "." & rtbRP_DD_GROUP_ID.Text & "." & rtbRP_DD_UNIT_ID.Text & "." & rtbRP_DD_SUBUNIT_ID.Text, String)
+                    lblDDStationID.Text = rtbRP_DD_SYSTEM_ID.Text & "." & rtbRP_DD_GROUP_ID.Text & "." & rtbRP_DD_UNIT_ID.Text & "." & rtbRP_DD_SUBUNIT_ID.Text
                     Me.Cursor = Cursors.WaitCursor
-                    Comm.SendCmd("*02" + CType(TuningComm.formattedHexint(728, 4), String) + CType(TuningComm.formattedHex(CType(sender.Text, Byte), 2), String) + vbCr, 2, 2, 1)
-                    Me.Cursor = Cursors.[Default]
+                    Comm.SendCmd("*02" + TuningComm.formattedHexint(728, 4) + TuningComm.formattedHex(CType(sender.Text, Byte), 2) + vbCr, 2, 2, 1)
+                    Me.Cursor = Cursors.Default
                     Structures.RadioData.ModemPrefs.RP_DD_UNIT_ID = CType(sender.Text, Byte)
                     Globals.ChangesMade = Globals.ChangesMade Or 2048
                 End If
