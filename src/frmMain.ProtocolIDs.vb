@@ -8,7 +8,6 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub rtbRP_UNIT_ID_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
         rtbRP_UNIT_ID.Leave
-        'F27
         If Not (Globals.OldValue = sender.Text) Then sender.Text = Globals.OldValue
         sender.SelectionAlignment = HorizontalAlignment.Center
     End Sub
@@ -17,18 +16,15 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub rtbRP_SUBUNIT_ID_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
         rtbRP_SUBUNIT_ID.Enter
-        'F27
         Globals.OldValue = sender.Text
     End Sub
     Private Sub rtbRP_SUBUNIT_ID_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
         rtbRP_SUBUNIT_ID.Leave
-        'F27
         If Not (Globals.OldValue = sender.Text) Then sender.Text = Globals.OldValue
         sender.SelectionAlignment = HorizontalAlignment.Center
     End Sub
     Private Sub rtbRP_SUBUNIT_ID_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) _
         Handles rtbRP_SUBUNIT_ID.KeyPress
-        'F27
         If e.KeyChar = " "c Then
             e.KeyChar = ControlChars.NullChar
         ElseIf e.KeyChar = Chr(27) Then
@@ -63,7 +59,6 @@ Partial Public Class frmMain
                     ' value would be undone as soon as focus moves.
                     Globals.OldValue = sender.Text
                     lblSStationID.Text = rtbRP_SYSTEM_ID.Text & "." & rtbRP_GROUP_ID.Text & "." & rtbRP_UNIT_ID.Text & "." & rtbRP_SUBUNIT_ID.Text
-                    'F25
                     Me.Cursor = Cursors.WaitCursor
                     ' CType(sender.Text, Byte) throws for empty text or anything above 255, so
                     ' Range.CompareMinMaxRTB must keep accepted entries within 0 to 255. The
@@ -77,7 +72,6 @@ Partial Public Class frmMain
                     ' Or sets only the 2048 bit (bit 11) and keeps any other change flags. Every
                     ' station ID field sets this same bit.
                     Globals.ChangesMade = Globals.ChangesMade Or 2048
-                    '...End of F25
                 End If
             Else
                 ' InStr returns 0 when the character is not in the list, so every key other than
@@ -88,12 +82,10 @@ Partial Public Class frmMain
     End Sub
     Private Sub rtbRP_DD_SYSTEM_ID_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles rtbRP_DD_SYSTEM_ID.Leave
-        'F26
         If Not (Globals.OldValue = sender.Text) Then sender.Text = Globals.OldValue
         sender.SelectionAlignment = HorizontalAlignment.Center
     End Sub
     Private Sub rtbRP_DD_SYSTEM_ID_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbRP_DD_SYSTEM_ID.Enter
-        'F26
         Globals.OldValue = sender.Text
     End Sub
     ''' <summary>
@@ -102,7 +94,6 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub rtbRP_DD_SYSTEM_ID_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) _
         Handles rtbRP_DD_SYSTEM_ID.KeyPress
-        'F26
         If e.KeyChar = " "c Then
             e.KeyChar = ControlChars.NullChar
         ElseIf e.KeyChar = Chr(27) Then
@@ -140,23 +131,19 @@ Partial Public Class frmMain
                 End If
             End If
         End If
-        '...End of F26
     End Sub
     Private Sub rtbRP_DD_GROUP_ID_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles rtbRP_DD_GROUP_ID.Leave
-        'F26
         If Not (Globals.OldValue = sender.Text) Then sender.Text = Globals.OldValue
         sender.SelectionAlignment = HorizontalAlignment.Center
     End Sub
 
     Private Sub rtbRP_DD_GROUP_ID_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbRP_DD_GROUP_ID.Enter
-        'F26
         Globals.OldValue = sender.Text
     End Sub
 
     Private Sub rtbRP_DD_GROUP_ID_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) _
         Handles rtbRP_DD_GROUP_ID.KeyPress
-        'F26
         If e.KeyChar = " "c Then
             e.KeyChar = ControlChars.NullChar
         ElseIf e.KeyChar = Chr(27) Then
@@ -196,24 +183,20 @@ Partial Public Class frmMain
 
     Private Sub rtbRP_DD_UNIT_ID_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
       Handles rtbRP_DD_UNIT_ID.Leave
-        'F26
         If Not (Globals.OldValue = sender.Text) Then sender.Text = Globals.OldValue
         sender.SelectionAlignment = HorizontalAlignment.Center
     End Sub
 
     Private Sub rtbRP_DD_UNIT_ID_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbRP_DD_UNIT_ID.Enter
-        'F26
         Globals.OldValue = sender.Text
     End Sub
 
     Private Sub rtbRP_DD_SUBUNIT_ID_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbRP_DD_SUBUNIT_ID.Enter
-        'F26
         Globals.OldValue = sender.Text
     End Sub
 
     Private Sub rtbRP_DD_UNIT_ID_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) _
             Handles rtbRP_DD_UNIT_ID.KeyPress
-        'F26
         If e.KeyChar = " "c Then
             e.KeyChar = ControlChars.NullChar
         ElseIf e.KeyChar = Chr(27) Then
