@@ -714,7 +714,7 @@ Partial Public Class frmMain
             rbLowLatPro2.Checked = True
 
             'Low Latency Protcol
-            TestPinMode = 0
+            TestPinMode = ModeProtocols.MODE_LOWLATPRO
             rbTXCarrierMode.Checked = False
 
             ' The label shows only the first 21 characters of the button text.
@@ -748,7 +748,7 @@ Partial Public Class frmMain
             rbStrProt2.Checked = True
 
             'Set Standard Protcol
-            TestPinMode = 1
+            TestPinMode = ModeProtocols.MODE_VSP
             rbTXCarrierMode.Checked = False
 
             lblModemProtocol.Text = rbStrProt.Text

@@ -22,7 +22,7 @@ Partial Public Class frmMain
             flpSumProtInfo.Visible = False
 
             rbBER2.Checked = True
-            TestPinMode = 2
+            TestPinMode = ModeProtocols.MODE_BER
             ' Clears carrier mode so it is not left checked beside the newly chosen mode.
             rbTXCarrierMode.Checked = False
             lblModemProtocol.Text = rbBER.Text
@@ -47,7 +47,7 @@ Partial Public Class frmMain
             flpSumProtInfo.Visible = True
 
             rbRalredorProt2.Checked = True
-            TestPinMode = 3
+            TestPinMode = ModeProtocols.MODE_RALREDOR_2_00
             rbTXCarrierMode.Checked = False
             lblModemProtocol.Text = rbRalredorProt.Text
             If Not Reading Then UpdateRamProtocol()
@@ -70,7 +70,7 @@ Partial Public Class frmMain
             flpSumProtInfo.Visible = True
 
             rbNXDN_Prot2.Checked = True
-            TestPinMode = 11
+            TestPinMode = ModeProtocols.MODE_NXDN
             rbTXCarrierMode.Checked = False
             lblModemProtocol.Text = rbNXDN_Prot.Text
             If Not Reading Then UpdateRamProtocol()
@@ -85,7 +85,7 @@ Partial Public Class frmMain
         Handles rbTestPinModePacket.CheckedChanged
 
         If rbTestPinModePacket.Checked Then
-            TestPinMode = 4
+            TestPinMode = ModeProtocols.MODE_TX_PACKET_GEN
             gbNXDN.Visible = False
             gbRalredorProt.Visible = False
             gbProtocol2.Visible = False
@@ -107,7 +107,7 @@ Partial Public Class frmMain
         Handles rbSQUARE_GEN.CheckedChanged
 
         If rbSQUARE_GEN.Checked Then
-            TestPinMode = 5
+            TestPinMode = ModeProtocols.MODE_SQUARE_GEN
             gbNXDN.Visible = False
             gbRalredorProt.Visible = False
             gbProtocol2.Visible = False
@@ -126,7 +126,7 @@ Partial Public Class frmMain
         Handles rbTXCarrierMode.CheckedChanged
 
         If rbTXCarrierMode.Checked Then
-            TestPinMode = 6
+            TestPinMode = ModeProtocols.MODE_TX_CARRIER
             lblModemProtocol.Text = rbTXCarrierMode.Text
 
             rbTXCarrierMode2.Checked = True
@@ -146,7 +146,7 @@ Partial Public Class frmMain
         Handles rbP3_P3_M3_M3.CheckedChanged
 
         If rbP3_P3_M3_M3.Checked Then
-            TestPinMode = 12
+            TestPinMode = ModeProtocols.MODE_1200Hz
             lblModemProtocol.Text = rbP3_P3_M3_M3.Text
 
             rbP3_P3_M3_M3_2.Checked = True
@@ -161,7 +161,7 @@ Partial Public Class frmMain
     Private Sub rbP3_P3_M3_M3_2_CheckedChanged _
         (ByVal sender As Object, ByVal e As EventArgs) Handles rbP3_P3_M3_M3_2.CheckedChanged
         If rbP3_P3_M3_M3_2.Checked Then
-            TestPinMode = 12
+            TestPinMode = ModeProtocols.MODE_1200Hz
             lblModemProtocol.Text = rbP3_P3_M3_M3.Text
 
             rbP3_P3_M3_M3.Checked = True
@@ -179,7 +179,7 @@ Partial Public Class frmMain
         Handles rbP3_M3_P3_M3.CheckedChanged
 
         If rbP3_M3_P3_M3.Checked Then
-            TestPinMode = 13
+            TestPinMode = ModeProtocols.MODE_2400Hz
             lblModemProtocol.Text = rbP3_M3_P3_M3.Text
 
             rbP3_M3_P3_M3_2.Checked = True
@@ -195,7 +195,7 @@ Partial Public Class frmMain
         (ByVal sender As Object, ByVal e As EventArgs) Handles rbP3_M3_P3_M3_2.CheckedChanged
 
         If rbP3_M3_P3_M3_2.Checked Then
-            TestPinMode = 13
+            TestPinMode = ModeProtocols.MODE_2400Hz
             lblModemProtocol.Text = rbP3_M3_P3_M3.Text
 
             rbP3_M3_P3_M3.Checked = True
