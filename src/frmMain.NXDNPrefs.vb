@@ -160,7 +160,7 @@ Partial Public Class frmMain
                                 ' Converts milliseconds to device steps of 23.4 ms, rounded to the
                                 ' nearest step. For example, 1000 / 23.4 = 42.7, which stores 43
                                 ' and later shows 1006 ms.
-                                i = Val(sender.text) / 23.4F
+                                i = Val(sender.text) / DataTXDelayTimeConst
                                 ' A single byte is written to the device, so anything above 255
                                 ' steps (about 5967 ms) is capped at 255.
                                 If i > 255 Then
@@ -176,7 +176,7 @@ Partial Public Class frmMain
                                     Case 0, 1
                                         sender.text = "24"
                                     Case Else
-                                        sender.Text = (CInt(RadioData.NXDNPrefs.DataTXDelayTime(SP) * 23.4F)).ToString
+                                        sender.Text = (CInt(RadioData.NXDNPrefs.DataTXDelayTime(SP) * DataTXDelayTimeConst)).ToString
                                 End Select
                                 OldValue = sender.text
                                 sender.SelectionAlignment = HorizontalAlignment.Center

@@ -55,7 +55,7 @@ Partial Public Class frmMain
 
         If ReadEEFile() Then
 
-            fSize = 760
+            fSize = SZ_MODEM_DATA_STRUCT
 
             ' Each pass appends outBuf(j+1) before outBuf(j), with two hex digits per byte, and
             ' steps j past both. Blocks go out as "*47", a 4-digit hex address, the data, then CRLF.
