@@ -231,7 +231,7 @@ Partial Public Class frmMain
             If (CustDev And (2 ^ index)) Then
                 ' Per-channel deviation address: index 0 gives 191 and index 1 gives 271. A failed
                 ' write leaves the loop before ADEVH is stored, so ADEVH keeps its previous value.
-                If Not SendCmd20(formattedHexint(index * 80 + 136 + 54 + 1, 4), formattedString(currAlignmentData.DEVIATION(index), 4), index) Then
+                If Not SendCmd20(formattedHexint(index * SZ_CHANNEL_STRUCT + EEChanStart + EE_DeviationOffset + 1, 4), formattedString(currAlignmentData.DEVIATION(index), 4), index) Then
                     BadWrite()
                     Exit Sub
                 End If
@@ -285,7 +285,7 @@ Partial Public Class frmMain
         Echo2 = Echo
         For index = 0 To 1
             If (CustDev And (2 ^ index)) Then
-                If Not SendCmd20(formattedHexint(index * 80 + 136 + 54 + 1, 4), formattedString(currAlignmentData.DEVIATION(index), 4), index) Then
+                If Not SendCmd20(formattedHexint(index * SZ_CHANNEL_STRUCT + EEChanStart + EE_DeviationOffset + 1, 4), formattedString(currAlignmentData.DEVIATION(index), 4), index) Then
                     BadWrite()
                     Exit Sub
                 End If
@@ -356,7 +356,7 @@ Partial Public Class frmMain
             If (CustModBAL And (2 ^ index)) Then
                 ' Balance address: 189 for index 0 and 269 for index 1. A failed write here does
                 ' not leave the loop, so ABALH is still stored.
-                If Not SendCmd19(formattedHexint(index * 80 + 136 + 52 + 1, 4), formattedString(currAlignmentData.MODBAL(index), 4), index) Then
+                If Not SendCmd19(formattedHexint(index * SZ_CHANNEL_STRUCT + EEChanStart + EE_ModBalOffset + 1, 4), formattedString(currAlignmentData.MODBAL(index), 4), index) Then
                     BadWrite()
                 End If
                 currAlignmentData.CustMODBAL(index) = 128
@@ -417,7 +417,7 @@ Partial Public Class frmMain
         Echo2 = Echo
         For index = 0 To 1
             If CustModBAL And (2 ^ index) Then
-                If Not SendCmd19(formattedHexint(index * 80 + 136 + 52 + 1, 4), formattedString(currAlignmentData.MODBAL(index), 4), index) Then
+                If Not SendCmd19(formattedHexint(index * SZ_CHANNEL_STRUCT + EEChanStart + EE_ModBalOffset + 1, 4), formattedString(currAlignmentData.MODBAL(index), 4), index) Then
                     BadWrite()
                 End If
                 currAlignmentData.CustMODBAL(index) = 128
