@@ -261,7 +261,7 @@ Partial Public Class frmMain
 
             ' The nine bytes are taken as ASCII digits, so "450125000" becomes 450.125; CDbl
             ' throws if they are not numeric.
-            FreqStr = Chr(outBuf(Chnl_i * 80 + 136 + 0)) + Chr(outBuf(Chnl_i * 80 + 136 + 1)) + Chr(outBuf(Chnl_i * 80 + 136 + 2)) + Chr(outBuf(Chnl_i * 80 + 136 + 3)) + Chr(outBuf(Chnl_i * 80 + 136 + 4)) + Chr(outBuf(Chnl_i * 80 + 136 + 5)) + Chr(outBuf(Chnl_i * 80 + 136 + 6)) + Chr(outBuf(Chnl_i * 80 + 136 + 7)) + Chr(outBuf(Chnl_i * 80 + 136 + 8))
+            FreqStr = Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 0)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 1)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 2)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 3)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 4)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 5)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 6)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 7)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 8))
 
             FreqSetting(-1, CStr(CDbl(FreqStr) / 1000000.0))
             Thread.Sleep(10)
@@ -275,7 +275,7 @@ Partial Public Class frmMain
 
             ' The second frequency of each record sits at record bytes 9 to 17, e.g. 145 to 153
             ' for channel 0.
-            FreqStr = Chr(outBuf(Chnl_i * 80 + 136 + 9)) + Chr(outBuf(Chnl_i * 80 + 136 + 10)) + Chr(outBuf(Chnl_i * 80 + 136 + 11)) + Chr(outBuf(Chnl_i * 80 + 136 + 12)) + Chr(outBuf(Chnl_i * 80 + 136 + 13)) + Chr(outBuf(Chnl_i * 80 + 136 + 14)) + Chr(outBuf(Chnl_i * 80 + 136 + 15)) + Chr(outBuf(Chnl_i * 80 + 136 + 16)) + Chr(outBuf(Chnl_i * 80 + 136 + 17))
+            FreqStr = Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 9)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 10)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 11)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 12)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 13)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 14)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 15)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 16)) + Chr(outBuf(Chnl_i * SZ_CHANNEL_STRUCT + EEChanStart + 17))
 
             FreqSetting(0, CStr(CDbl(FreqStr) / 1000000.0))
             Thread.Sleep(10)
@@ -333,25 +333,25 @@ Partial Public Class frmMain
         ProgressBar1.Value += ProgBar1Num
         ProgressBar1.Refresh()
 
-        SendChar("*0" + "2" + formattedHexint(700, 4) + formattedHex(outBuf(700), 2) + vbCr, 300)
+        SendChar("*0" + "2" + formattedHexint(Ram_protocol, 4) + formattedHex(outBuf(Ram_protocol), 2) + vbCr, 300)
 
         ProgressBar1.Value += ProgBar1Num
         ProgressBar1.Refresh()
 
-        SendChar("*0" + "2" + formattedHexint(717, 4) + formattedHex(outBuf(717), 2) + vbCr, 300)
+        SendChar("*0" + "2" + formattedHexint(Ram_Flow_Control, 4) + formattedHex(outBuf(Ram_Flow_Control), 2) + vbCr, 300)
 
         ProgressBar1.Value += ProgBar1Num
         ProgressBar1.Refresh()
 
         Dim i As Integer
         For i = 0 To 5
-            SendChar("*0" + "2" + formattedHexint(706 + i, 4) + formattedHex(outBuf(706 + i), 2) + vbCr, 300)
+            SendChar("*0" + "2" + formattedHexint(Ram_FSW + i, 4) + formattedHex(outBuf(Ram_FSW + i), 2) + vbCr, 300)
 
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
         Next i
 
-        SendChar("*0" + "2" + formattedHexint(712, 4) + formattedHex(outBuf(712), 2) + vbCr, 300)
+        SendChar("*0" + "2" + formattedHexint(Ram_n_FSW_sym, 4) + formattedHex(outBuf(Ram_n_FSW_sym), 2) + vbCr, 300)
 
         ProgressBar1.Value += ProgBar1Num
         ProgressBar1.Refresh()
@@ -359,21 +359,21 @@ Partial Public Class frmMain
         rb2 = New Windows.Forms.RadioButton
         ' Only values 0 to 4 pick a baud label; any other value leaves rb2.Text empty, yet the raw
         ' value is still stored in ModemBaudRate.
-        Select Case outBuf(701)
-            Case 0
+        Select Case outBuf(Ram_modem_baud_rate)
+            Case Modem_Baud_Rate.BR_38400
                 rb2.Text = rbUart38400.Text
-            Case 1
+            Case Modem_Baud_Rate.BR_19200
                 rb2.Text = rbUart19200.Text
-            Case 2
+            Case Modem_Baud_Rate.BR_9600
                 rb2.Text = rbUart9600.Text
-            Case 3
+            Case Modem_Baud_Rate.BR_4800
                 rb2.Text = rbUart4800.Text
-            Case 4
+            Case Modem_Baud_Rate.BR_2400
                 rb2.Text = rbUart2400.Text
         End Select
 
         'SetBaudRate
-        RadioData.ModemPrefs.ModemBaudRate = outBuf(701)
+        RadioData.ModemPrefs.ModemBaudRate = outBuf(Ram_modem_baud_rate)
         SaveBaudRate(rb2)
 
         ProgressBar1.Value += ProgBar1Num
@@ -396,27 +396,27 @@ Partial Public Class frmMain
             For i = 0 To 1
                 ' Record bytes 68 (low) and 69 (high) are joined high first, e.g. 0xF4 and 0x01 give
                 ' "01F4", which is 500.
-                tmpStr = CStr(hex2num(formattedHex(outBuf(i * 80 + 136 + 68 + 1), 2) + formattedHex(outBuf(i * 80 + 136 + 68), 2)))
+                tmpStr = CStr(hex2num(formattedHex(outBuf(i * SZ_CHANNEL_STRUCT + EEChanStart + EE_PowHiOffset + 1), 2) + formattedHex(outBuf(i * SZ_CHANNEL_STRUCT + EEChanStart + EE_PowHiOffset), 2)))
                 SendCmd("*17" + formattedString(tmpStr, 4) + CStr(i) + vbCr, 2, 2, 1)
                 ProgressBar1.Value += ProgBar1Num
                 ProgressBar1.Refresh()
             Next i
 
-            tmpStr = formattedHex(outBuf(654), 2) + formattedHex(outBuf(655), 2)
-            SendCmd("*02" + formattedHexint(654, 4) + tmpStr + vbCr, 1, 2, 1)
+            tmpStr = formattedHex(outBuf(Ram_COMNHIPWR), 2) + formattedHex(outBuf(Ram_COMNHIPWR + 1), 2)
+            SendCmd("*02" + formattedHexint(Ram_COMNHIPWR, 4) + tmpStr + vbCr, 1, 2, 1)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
 
             ' ****** Tx Scan Time ****************************************************
             For i = 0 To 1
-                tmpStr = CStr(hex2num(formattedHex(outBuf(i * 80 + 136 + 66 + 1), 2) + formattedHex(outBuf(i * 80 + 136 + 66), 2)))
+                tmpStr = CStr(hex2num(formattedHex(outBuf(i * SZ_CHANNEL_STRUCT + EEChanStart + EE_PowLowOffset + 1), 2) + formattedHex(outBuf(i * SZ_CHANNEL_STRUCT + EEChanStart + EE_PowLowOffset), 2)))
                 SendCmd("*18" + formattedString(tmpStr, 4) + CStr(i) + vbCr, 2, 2, 1)
                 ProgressBar1.Value += ProgBar1Num
                 ProgressBar1.Refresh()
             Next i
 
-            tmpStr = formattedHex(outBuf(652), 2) + formattedHex(outBuf(653), 2)
-            SendCmd("*02" + formattedHexint(652, 4) + tmpStr + vbCr, 1, 2, 1)
+            tmpStr = formattedHex(outBuf(Ram_COMNLOPWR), 2) + formattedHex(outBuf(Ram_COMNLOPWR + 1), 2)
+            SendCmd("*02" + formattedHexint(Ram_COMNLOPWR, 4) + tmpStr + vbCr, 1, 2, 1)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
         End If
