@@ -64,7 +64,7 @@ Partial Public Class frmMain
                     ' Range.CompareMinMaxRTB must keep accepted entries within 0 to 255. The
                     ' number passed to formattedHexint selects the setting written, so each field
                     ' needs its own.
-                    Comm.SendCmd("*02" + TuningComm.formattedHexint(723, 4) + TuningComm.formattedHex(CType(sender.Text, Byte), 2) + vbCr, 2, 2, 1)
+                    Comm.SendCmd("*02" + TuningComm.formattedHexint(Ram_RP_SUBUNIT_ID, 4) + TuningComm.formattedHex(CType(sender.Text, Byte), 2) + vbCr, 2, 2, 1)
                     Me.Cursor = Cursors.Default
                     ' The device is written before ModemPrefs. If SendCmd throws, the stored
                     ' preference keeps its old value.
@@ -120,7 +120,7 @@ Partial Public Class frmMain
                     Me.Cursor = Cursors.WaitCursor
                     ' This field writes with 726; the group and unit handlers use 727 and 728. A
                     ' copied handler must change it.
-                    Comm.SendCmd("*02" + TuningComm.formattedHexint(726, 4) + TuningComm.formattedHex(CType(sender.Text, Byte), 2) + vbCr, 2, 2, 1)
+                    Comm.SendCmd("*02" + TuningComm.formattedHexint(Ram_RP_DD_SYSTEM_ID, 4) + TuningComm.formattedHex(CType(sender.Text, Byte), 2) + vbCr, 2, 2, 1)
                     Me.Cursor = Cursors.Default
                     Structures.RadioData.ModemPrefs.RP_DD_SYSTEM_ID = CType(sender.Text, Byte)
                     Globals.ChangesMade = Globals.ChangesMade Or 2048
@@ -168,7 +168,7 @@ Partial Public Class frmMain
                     Globals.OldValue = sender.Text
                     lblDDStationID.Text = rtbRP_DD_SYSTEM_ID.Text & "." & rtbRP_DD_GROUP_ID.Text & "." & rtbRP_DD_UNIT_ID.Text & "." & rtbRP_DD_SUBUNIT_ID.Text
                     Me.Cursor = Cursors.WaitCursor
-                    Comm.SendCmd("*02" + TuningComm.formattedHexint(727, 4) + TuningComm.formattedHex(CType(sender.Text, Byte), 2) + vbCr, 2, 2, 1)
+                    Comm.SendCmd("*02" + TuningComm.formattedHexint(Ram_RP_DD_GROUP_ID, 4) + TuningComm.formattedHex(CType(sender.Text, Byte), 2) + vbCr, 2, 2, 1)
                     Me.Cursor = Cursors.Default
                     Structures.RadioData.ModemPrefs.RP_DD_GROUP_ID = CType(sender.Text, Byte)
                     Globals.ChangesMade = Globals.ChangesMade Or 2048
@@ -221,7 +221,7 @@ Partial Public Class frmMain
                     Globals.OldValue = sender.Text
                     lblDDStationID.Text = rtbRP_DD_SYSTEM_ID.Text & "." & rtbRP_DD_GROUP_ID.Text & "." & rtbRP_DD_UNIT_ID.Text & "." & rtbRP_DD_SUBUNIT_ID.Text
                     Me.Cursor = Cursors.WaitCursor
-                    Comm.SendCmd("*02" + TuningComm.formattedHexint(728, 4) + TuningComm.formattedHex(CType(sender.Text, Byte), 2) + vbCr, 2, 2, 1)
+                    Comm.SendCmd("*02" + TuningComm.formattedHexint(Ram_RP_DD_UNIT_ID, 4) + TuningComm.formattedHex(CType(sender.Text, Byte), 2) + vbCr, 2, 2, 1)
                     Me.Cursor = Cursors.Default
                     Structures.RadioData.ModemPrefs.RP_DD_UNIT_ID = CType(sender.Text, Byte)
                     Globals.ChangesMade = Globals.ChangesMade Or 2048
