@@ -46,7 +46,7 @@ Partial Public Class frmMain
                     ' Each field sends its own number to formattedHexint (729 here; 738, 739 and
                     ' 740 for the system, group and unit masks). Copying a handler without
                     ' changing it writes to the wrong field.
-                    SendCmd("*02" & formattedHexint(729, 4) & formattedHex(sender.Text, 2) & Chr(13), 2, 2, 1) 'output to radios
+                    SendCmd("*02" & formattedHexint(Ram_RP_DD_SUBUNIT_ID, 4) & formattedHex(sender.Text, 2) & Chr(13), 2, 2, 1) 'output to radios
                     Cursor = Cursors.Default
                     ' The stored preference is updated only after SendCmd returns, so it follows
                     ' what was sent.
@@ -113,7 +113,7 @@ Partial Public Class frmMain
                     OldValue = sender.Text
                     lblMask.Text = rtbRP_SYSTEM_MASK.Text & "." & rtbRP_GROUP_MASK.Text & "." & rtbRP_UNIT_MASK.Text & "." & rtbRP_SUBUNIT_MASK.Text
                     Cursor = Cursors.WaitCursor
-                    SendCmd("*02" & formattedHexint(738, 4) & formattedHex(sender.Text, 2) & Chr(13), 2, 2, 1) 'output to radios
+                    SendCmd("*02" & formattedHexint(Ram_RP_SYSTEM_MASK, 4) & formattedHex(sender.Text, 2) & Chr(13), 2, 2, 1) 'output to radios
                     Cursor = Cursors.Default
                     RadioData.ModemPrefs.RP_SYSTEM_MASK = sender.Text
                     ChangesMade = ChangesMade Or &H800  'bit 11, RP and spanner - Receive
@@ -168,7 +168,7 @@ Partial Public Class frmMain
                     OldValue = sender.Text
                     lblMask.Text = rtbRP_SYSTEM_MASK.Text & "." & rtbRP_GROUP_MASK.Text & "." & rtbRP_UNIT_MASK.Text & "." & rtbRP_SUBUNIT_MASK.Text
                     Cursor = Cursors.WaitCursor
-                    SendCmd("*02" & formattedHexint(739, 4) & formattedHex(sender.Text, 2) & Chr(13), 2, 2, 1) 'output to radios
+                    SendCmd("*02" & formattedHexint(Ram_RP_GROUP_MASK, 4) & formattedHex(sender.Text, 2) & Chr(13), 2, 2, 1) 'output to radios
                     Cursor = Cursors.Default
                     RadioData.ModemPrefs.RP_GROUP_MASK = sender.Text
                     ChangesMade = ChangesMade Or &H800  'bit 11, RP and spanner - Receive
@@ -222,7 +222,7 @@ Partial Public Class frmMain
                     OldValue = sender.Text
                     lblMask.Text = rtbRP_SYSTEM_MASK.Text & "." & rtbRP_GROUP_MASK.Text & "." & rtbRP_UNIT_MASK.Text & "." & rtbRP_SUBUNIT_MASK.Text
                     Cursor = Cursors.WaitCursor
-                    SendCmd("*02" & formattedHexint(740, 4) & formattedHex(sender.Text, 2) & Chr(13), 2, 2, 1) 'output to radios
+                    SendCmd("*02" & formattedHexint(Ram_RP_UNIT_MASK, 4) & formattedHex(sender.Text, 2) & Chr(13), 2, 2, 1) 'output to radios
                     Cursor = Cursors.Default
                     RadioData.ModemPrefs.RP_UNIT_MASK = sender.Text
                     ChangesMade = ChangesMade Or &H800  'bit 11, RP and spanner - Receive
