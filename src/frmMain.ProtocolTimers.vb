@@ -41,7 +41,7 @@ Partial Public Class frmMain
             Cursor = Cursors.WaitCursor
             ' CByte throws for empty text or a value above 255, and that happens before SendCmd is
             ' called. 741 is 0x2E5, the address in the comment below.
-            SendCmd("*02" & formattedHexint(741, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
+            SendCmd("*02" & formattedHexint(Ram_RP_SUBUNET_MASK, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
             '*02 02e5 xx: Set subnet mask (1 byte in hex).
             Cursor = Cursors.Default
             Structures.RadioData.ModemPrefs.RP_SUBNET_MASK = CByte(sender.Text)
@@ -111,8 +111,8 @@ Partial Public Class frmMain
         Cursor = Cursors.WaitCursor
         ' The word and its symbol count go out as two separate commands, each passing 300 to
         ' SendChar. The count comes from the typed length, not the padded form.
-        SendChar("*02" & formattedHexint(706, 4) & tstr2 & vbCr, 300)
-        SendChar("*02" & formattedHexint(712, 4) & formattedHex(CByte(tstr), 2) & vbCr, 300)
+        SendChar("*02" & formattedHexint(Ram_FSW, 4) & tstr2 & vbCr, 300)
+        SendChar("*02" & formattedHexint(Ram_n_FSW_sym, 4) & formattedHex(CByte(tstr), 2) & vbCr, 300)
         Cursor = Cursors.Default
     End Sub
     ''' <summary>
@@ -163,7 +163,7 @@ Partial Public Class frmMain
             OldValue = sender.Text
             lblRP_MsgRtyLim.Text = rtbRP_MsgRtyLim.Text
             Cursor = Cursors.WaitCursor
-            SendCmd("*02" & formattedHexint(744, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
+            SendCmd("*02" & formattedHexint(Ram_RP_MsgRtyLim, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
             '*02 02e8 xx: Set message retry limit (1 byte in hex).
             Cursor = Cursors.Default
             RadioData.ModemPrefs.RP_MsgRtyLim = CByte(sender.Text)
@@ -200,7 +200,7 @@ Partial Public Class frmMain
             OldValue = sender.Text
             lblRP_TimeOutTime.Text = rtbRP_TimeOutTime.Text
             Cursor = Cursors.WaitCursor
-            SendCmd("*02" & formattedHexint(743, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
+            SendCmd("*02" & formattedHexint(Ram_RP_TimeOutTime, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
             '*02 02e7 xx: Set time-out time (1 byte in hex).
             Cursor = Cursors.Default
             RadioData.ModemPrefs.RP_TimeOutTime = CByte(sender.Text)
@@ -239,7 +239,7 @@ Partial Public Class frmMain
             OldValue = sender.Text
             lblRP_DeadCarBefrSymSync.Text = rtbRP_DeadCarBefrSymSync.Text
             Cursor = Cursors.WaitCursor
-            SendCmd("*02" & formattedHexint(745, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
+            SendCmd("*02" & formattedHexint(Ram_RP_DeadCarBefrSymSync, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
             '*02 02e9 xx: Set dead carrier time before symbol synchronization (1 byte in hex).
             Cursor = Cursors.Default
             RadioData.ModemPrefs.RP_DeadCarBefrSymSync = CByte(sender.Text)
