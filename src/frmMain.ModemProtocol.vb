@@ -241,7 +241,7 @@ Partial Public Class frmMain
         ' Repaints first, so the new selection is on screen before the send starts.
         Refresh()
         Cursor = Cursors.WaitCursor
-        SendCmd("*02" & formattedHexint(700, 4) & formattedHex(TestPinMode, 2) & CR, &H2, &H2, &H1)
+        SendCmd("*02" & formattedHexint(Ram_protocol, 4) & formattedHex(TestPinMode, 2) & CR, &H2, &H2, &H1)
         ChangesMade = ChangesMade Or &H800
         RadioData.ModemPrefs.Protocol = TestPinMode
         Cursor = Cursors.Default
@@ -280,8 +280,8 @@ Partial Public Class frmMain
         If SyncMethod = True Then RadioData.ModemPrefs.RP_ProtocolCfg = RadioData.ModemPrefs.RP_ProtocolCfg Or &H1
         If AckAftTX = True Then RadioData.ModemPrefs.RP_ProtocolCfg = RadioData.ModemPrefs.RP_ProtocolCfg Or &H2
         ' Both commands write the same value to the same field. Only the prefix changes with Init.
-        If Init Then SendCmd("*47" & formattedHexint(742, 4) & formattedHex(RadioData.ModemPrefs.RP_ProtocolCfg, 2) & CR, &H1, &H2, &H1) Else _
-            SendCmd("*02" & formattedHexint(742, 4) & formattedHex(RadioData.ModemPrefs.RP_ProtocolCfg, 2) & CR, &H1, &H2, &H1)
+        If Init Then SendCmd("*47" & formattedHexint(Ram_RP_ProtocolCfg, 4) & formattedHex(RadioData.ModemPrefs.RP_ProtocolCfg, 2) & CR, &H1, &H2, &H1) Else _
+            SendCmd("*02" & formattedHexint(Ram_RP_ProtocolCfg, 4) & formattedHex(RadioData.ModemPrefs.RP_ProtocolCfg, 2) & CR, &H1, &H2, &H1)
         ChangesMade = ChangesMade Or &H800
         Cursor = Cursors.Default
     End Sub
@@ -331,7 +331,7 @@ Partial Public Class frmMain
                 Cursor = Cursors.WaitCursor
                 ' The value is sent as two hex digits, so CompareMinMaxRTB must keep it within 0
                 ' to 255.
-                SendCmd("*02" & formattedHexint(720, 4) & formattedHex(sender.Text, 2) & CR, &H2, &H2, &H1)
+                SendCmd("*02" & formattedHexint(Ram_RP_SYSTEM_ID, 4) & formattedHex(sender.Text, 2) & CR, &H2, &H2, &H1)
                 Cursor = Cursors.Default
                 RadioData.ModemPrefs.RP_SYSTEM_ID = sender.Text
                 ChangesMade = ChangesMade Or &H800
@@ -379,7 +379,7 @@ EscapeCarriageReturn:
                 OldValue = sender.Text
                 lblSStationID.Text = rtbRP_SYSTEM_ID.Text & "." & rtbRP_GROUP_ID.Text & "." & rtbRP_UNIT_ID.Text & "." & rtbRP_SUBUNIT_ID.Text
                 Cursor = Cursors.WaitCursor
-                SendCmd("*02" & formattedHexint(721, 4) & formattedHex(sender.Text, 2) & CR, &H2, &H2, &H1)
+                SendCmd("*02" & formattedHexint(Ram_RP_GROUP_ID, 4) & formattedHex(sender.Text, 2) & CR, &H2, &H2, &H1)
                 Cursor = Cursors.Default
                 RadioData.ModemPrefs.RP_GROUP_ID = sender.Text
                 ChangesMade = ChangesMade Or &H800
@@ -424,7 +424,7 @@ EscapeCarriageReturn:
                 OldValue = sender.Text
                 lblSStationID.Text = rtbRP_SYSTEM_ID.Text & "." & rtbRP_GROUP_ID.Text & "." & rtbRP_UNIT_ID.Text & "." & rtbRP_SUBUNIT_ID.Text
                 Cursor = Cursors.WaitCursor
-                SendCmd("*02" & formattedHexint(722, 4) & formattedHex(sender.Text, 2) & CR, &H2, &H2, &H1)
+                SendCmd("*02" & formattedHexint(Ram_RP_UNIT_ID, 4) & formattedHex(sender.Text, 2) & CR, &H2, &H2, &H1)
                 Cursor = Cursors.Default
                 RadioData.ModemPrefs.RP_UNIT_ID = sender.Text
                 ChangesMade = ChangesMade Or &H800
