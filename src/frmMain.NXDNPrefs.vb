@@ -42,8 +42,8 @@ Partial Public Class frmMain
                                 ' The 16-bit ID is sent high byte to 757, then low byte to 756.
                                 ' For example, 1234 gives 4 and 210, and 65535 gives 255 and 255.
                                 ' An ID above 65535 would make CByte overflow on the high byte.
-                                SendCmd("*02" & formattedHexint(757, 4) & formattedHex(CByte(RadioData.NXDNPrefs.DestID(SP) \ 256), 2) & vbCr, 2, 2, 1)
-                                SendCmd("*02" & formattedHexint(756, 4) & formattedHex(CByte(RadioData.NXDNPrefs.DestID(SP) Mod 256), 2) & vbCr, 2, 2, 1)
+                                SendCmd("*02" & formattedHexint(Ram_DestID + 1, 4) & formattedHex(CByte(RadioData.NXDNPrefs.DestID(SP) \ 256), 2) & vbCr, 2, 2, 1)
+                                SendCmd("*02" & formattedHexint(Ram_DestID, 4) & formattedHex(CByte(RadioData.NXDNPrefs.DestID(SP) Mod 256), 2) & vbCr, 2, 2, 1)
                                 Me.Cursor = Cursors.Default
                                 ' Bit 2048 of ChangesMade records that the NXDN preferences were
                                 ' changed.
@@ -68,8 +68,8 @@ Partial Public Class frmMain
                                     lblSumDestID.Text = sender.Text
                                     Me.Cursor = Cursors.WaitCursor
                                     RadioData.NXDNPrefs.DestID(SP) = Val(sender.Text)
-                                    SendCmd("*02" & formattedHexint(757, 4) & formattedHex(CByte(RadioData.NXDNPrefs.DestID(SP) \ 256), 2) & vbCr, 2, 2, 1)
-                                    SendCmd("*02" & formattedHexint(756, 4) & formattedHex(CByte(RadioData.NXDNPrefs.DestID(SP) Mod 256), 2) & vbCr, 2, 2, 1)
+                                    SendCmd("*02" & formattedHexint(Ram_DestID + 1, 4) & formattedHex(CByte(RadioData.NXDNPrefs.DestID(SP) \ 256), 2) & vbCr, 2, 2, 1)
+                                    SendCmd("*02" & formattedHexint(Ram_DestID, 4) & formattedHex(CByte(RadioData.NXDNPrefs.DestID(SP) Mod 256), 2) & vbCr, 2, 2, 1)
                                     Me.Cursor = Cursors.Default
                                     ChangesMade = ChangesMade Or 2048
                                 End If
@@ -121,8 +121,8 @@ Partial Public Class frmMain
                                 RadioData.NXDNPrefs.SUID = rtbGenUnitID.Text
                                 ' The unit ID is written the same way as the destination ID: high
                                 ' byte to 749, then low byte to 748.
-                                SendCmd("*02" & formattedHexint(749, 4) & formattedHex(CByte(RadioData.NXDNPrefs.SUID \ 256), 2) & vbCr, 2, 2, 1)
-                                SendCmd("*02" & formattedHexint(748, 4) & formattedHex(CByte(RadioData.NXDNPrefs.SUID Mod 256), 2) & vbCr, 2, 2, 1)
+                                SendCmd("*02" & formattedHexint(Ram_SUID + 1, 4) & formattedHex(CByte(RadioData.NXDNPrefs.SUID \ 256), 2) & vbCr, 2, 2, 1)
+                                SendCmd("*02" & formattedHexint(Ram_SUID, 4) & formattedHex(CByte(RadioData.NXDNPrefs.SUID Mod 256), 2) & vbCr, 2, 2, 1)
                                 Me.Cursor = Cursors.Default
                                 ChangesMade = ChangesMade Or 2048
                             End If
@@ -183,7 +183,7 @@ Partial Public Class frmMain
                                 lblSumDataTXDelay.Text = sender.Text & " ms"
                                 Me.Cursor = Cursors.WaitCursor
                                 ' The delay is a single byte written to address 753.
-                                SendCmd("*02" & formattedHexint(753, 4) & formattedHex(RadioData.NXDNPrefs.DataTXDelayTime(SP), 2) & vbCr, 2, 2, 1)
+                                SendCmd("*02" & formattedHexint(Ram_DataTXDelayTime, 4) & formattedHex(RadioData.NXDNPrefs.DataTXDelayTime(SP), 2) & vbCr, 2, 2, 1)
                                 Me.Cursor = Cursors.Default
                                 ChangesMade = ChangesMade Or 2048
                             End If
@@ -228,15 +228,15 @@ Partial Public Class frmMain
                                         ' example, SP = 1 writes TX RAN to 762. CByte fails above
                                         ' 255, so the min/max check must hold these boxes to byte
                                         ' range.
-                                        SendCmd("*02" & formattedHexint(752 + SP * 10, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
+                                        SendCmd("*02" & formattedHexint(Ram_TXRAN + SP * 10, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
                                         RadioData.NXDNPrefs.TXRAN(SP) = sender.Text
                                         lblSumTX_RAN.Text = sender.Text
                                     Case "rtbRXRAN"
-                                        SendCmd("*02" & formattedHexint(751 + SP * 10, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
+                                        SendCmd("*02" & formattedHexint(Ram_RXRAN + SP * 10, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
                                         RadioData.NXDNPrefs.RXRAN(SP) = sender.Text
                                         lblSumRX_RAN.Text = sender.Text
                                     Case "rtbPreambleLength"
-                                        SendCmd("*02" & formattedHexint(747 + SP * 10, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
+                                        SendCmd("*02" & formattedHexint(Ram_PreAmbleLength + SP * 10, 4) & formattedHex(CByte(sender.Text), 2) & vbCr, 2, 2, 1)
                                         RadioData.NXDNPrefs.PreAmblelength(SP) = sender.Text
                                         lblSumPreambleLength.Text = sender.Text
                                 End Select
