@@ -17,7 +17,7 @@ Partial Public Class frmMain
             If Range.CompareMinMaxRTB(sender) = False Then sender.Text = OldValue : sender.Focus() : sender.SelectionAlignment = HorizontalAlignment.Center : sender.SelectAll() : Exit Sub
             OldValue = sender.Text : lblRP_PartPacketTimeOut.Text = rtbRP_PartPacketTimeOut.Text
             Cursor = Cursors.WaitCursor
-            SendCmd("*02" & formattedHexint(746, 4) & formattedHex(sender.Text, 2) & vbCr, 2, 2, 1)
+            SendCmd("*02" & formattedHexint(Ram_RP_PartPacketTimeOut, 4) & formattedHex(sender.Text, 2) & vbCr, 2, 2, 1)
             Cursor = Cursors.Default
             ' Bit 11 (2048) of ChangesMade marks the package structure as needing a write; OR
             ' keeps any other pending bits.
