@@ -149,7 +149,7 @@ Partial Public Class frmMain
 
             ' Squelch and call type always travel together. Address 750 is "02EE", so SQType 1
             ' with CallType 4 gives "*0202EE14" and CR.
-            SendCmd("*02" & formattedHexint(750, 4) & formattedHex(RadioData.NXDNPrefs.SQType(SP), 1) & formattedHex(RadioData.NXDNPrefs.CallType(SP), 1) & vbCr, 2, 2, 1)
+            SendCmd("*02" & formattedHexint(Ram_SQ_CallType, 4) & formattedHex(RadioData.NXDNPrefs.SQType(SP), 1) & formattedHex(RadioData.NXDNPrefs.CallType(SP), 1) & vbCr, 2, 2, 1)
 
             Me.Cursor = Cursors.Default
 
@@ -181,7 +181,7 @@ Partial Public Class frmMain
 
             lblSumSQ_Type.Text = cmbSQType.Text
 
-            SendCmd("*02" & formattedHexint(750, 4) & formattedHex(RadioData.NXDNPrefs.SQType(SP), 1) & formattedHex(RadioData.NXDNPrefs.CallType(SP), 1) & vbCr, 2, 2, 1)
+            SendCmd("*02" & formattedHexint(Ram_SQ_CallType, 4) & formattedHex(RadioData.NXDNPrefs.SQType(SP), 1) & formattedHex(RadioData.NXDNPrefs.CallType(SP), 1) & vbCr, 2, 2, 1)
 
             Me.Cursor = Cursors.Default
 
