@@ -59,7 +59,7 @@ Partial Public Class frmMain
             ' that is "8" (made two characters by formattedString), then "F0", "D1" and "80". Any
             ' failed write returns at once, so bytes already written stay in place and *04 is not
             ' sent.
-            If SendCmd("*02" & formattedHexint(27, 4) & formattedString(Mid(tempstring, 1, en), 2) & vbCr, 2, 2, 1) Then
+            If SendCmd("*02" & formattedHexint(EEFREQLOW + 3, 4) & formattedString(Mid(tempstring, 1, en), 2) & vbCr, 2, 2, 1) Then
             Else
                 MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!")
                 Return
@@ -67,19 +67,19 @@ Partial Public Class frmMain
             ' Each later byte starts two digits on from the last: positions 2, 4, 6 for seven
             ' digits, or 3, 5, 7 for eight.
             start = start + 2
-            If SendCmd("*02" & formattedHexint(26, 4) & Mid(tempstring, start, 2) & vbCr, 2, 2, 1) Then
+            If SendCmd("*02" & formattedHexint(EEFREQLOW + 2, 4) & Mid(tempstring, start, 2) & vbCr, 2, 2, 1) Then
             Else
                 MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!")
                 Return
             End If
             start = start + 2
-            If SendCmd("*02" & formattedHexint(25, 4) & Mid(tempstring, start, 2) & vbCr, 2, 2, 1) Then
+            If SendCmd("*02" & formattedHexint(EEFREQLOW + 1, 4) & Mid(tempstring, start, 2) & vbCr, 2, 2, 1) Then
             Else
                 MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!")
                 Return
             End If
             start = start + 2
-            If SendCmd("*02" & formattedHexint(24, 4) & Mid(tempstring, start, 2) & vbCr, 2, 2, 1) Then
+            If SendCmd("*02" & formattedHexint(EEFREQLOW, 4) & Mid(tempstring, start, 2) & vbCr, 2, 2, 1) Then
             Else
                 MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!")
                 Return
@@ -117,25 +117,25 @@ Partial Public Class frmMain
             End If
             ' This uses the same split as the low limit, written to locations 31 down to 28, with
             ' the least significant byte at 28.
-            If SendCmd("*02" & formattedHexint(31, 4) & formattedString(Mid(tempstring, 1, en), 2) & vbCr, 2, 2, 1) Then
+            If SendCmd("*02" & formattedHexint(EEFREQHI + 3, 4) & formattedString(Mid(tempstring, 1, en), 2) & vbCr, 2, 2, 1) Then
             Else
                 MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!")
                 Return
             End If
             start = start + 2
-            If SendCmd("*02" & formattedHexint(30, 4) & Mid(tempstring, start, 2) & vbCr, 2, 2, 1) Then
+            If SendCmd("*02" & formattedHexint(EEFREQHI + 2, 4) & Mid(tempstring, start, 2) & vbCr, 2, 2, 1) Then
             Else
                 MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!")
                 Return
             End If
             start = start + 2
-            If SendCmd("*02" & formattedHexint(29, 4) & Mid(tempstring, start, 2) & vbCr, 2, 2, 1) Then
+            If SendCmd("*02" & formattedHexint(EEFREQHI + 1, 4) & Mid(tempstring, start, 2) & vbCr, 2, 2, 1) Then
             Else
                 MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!")
                 Return
             End If
             start = start + 2
-            If SendCmd("*02" & formattedHexint(28, 4) & Mid(tempstring, start, 2) & vbCr, 2, 2, 1) Then
+            If SendCmd("*02" & formattedHexint(EEFREQHI, 4) & Mid(tempstring, start, 2) & vbCr, 2, 2, 1) Then
             Else
                 MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!")
                 Return
@@ -160,17 +160,17 @@ Partial Public Class frmMain
             ' Each of the first three characters is sent as its character code, so "1" goes out as
             ' 49 (hex 31). Fewer than three characters are padded with leading zeros.
             Dim nums As String = formattedString(txtAFreqLow.Text, 3)
-            If SendCmd("*02" & formattedHexint(44, 4) & formattedHex(Asc(Mid(nums, 1, 1)), 2) & vbCr, 2, 2, 1) Then
+            If SendCmd("*02" & formattedHexint(AFREQ1, 4) & formattedHex(Asc(Mid(nums, 1, 1)), 2) & vbCr, 2, 2, 1) Then
             Else
                 MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!")
                 Return
             End If
-            If SendCmd("*02" & formattedHexint(45, 4) & formattedHex(Asc(Mid(nums, 2, 1)), 2) & vbCr, 2, 2, 1) Then
+            If SendCmd("*02" & formattedHexint(AFREQ1 + 1, 4) & formattedHex(Asc(Mid(nums, 2, 1)), 2) & vbCr, 2, 2, 1) Then
             Else
                 MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!")
                 Return
             End If
-            If SendCmd("*02" & formattedHexint(46, 4) & formattedHex(Asc(Mid(nums, 3, 1)), 2) & vbCr, 2, 2, 1) Then
+            If SendCmd("*02" & formattedHexint(AFREQ1 + 2, 4) & formattedHex(Asc(Mid(nums, 3, 1)), 2) & vbCr, 2, 2, 1) Then
             Else
                 MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!")
                 Return
@@ -194,17 +194,17 @@ Partial Public Class frmMain
             e.KeyChar = "" 'ignore carriage return
             Dim nums As String = formattedString(txtAFreqHigh.Text, 3)
             ' Same three-character layout as the low value, written to locations 50 to 52.
-            If SendCmd("*02" & formattedHexint(50, 4) & formattedHex(Asc(Mid(nums, 1, 1)), 2) & vbCr, 2, 2, 1) Then
+            If SendCmd("*02" & formattedHexint(AFREQ3, 4) & formattedHex(Asc(Mid(nums, 1, 1)), 2) & vbCr, 2, 2, 1) Then
             Else
                 MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!")
                 Return
             End If
-            If SendCmd("*02" & formattedHexint(51, 4) & formattedHex(Asc(Mid(nums, 2, 1)), 2) & vbCr, 2, 2, 1) Then
+            If SendCmd("*02" & formattedHexint(AFREQ3 + 1, 4) & formattedHex(Asc(Mid(nums, 2, 1)), 2) & vbCr, 2, 2, 1) Then
             Else
                 MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!")
                 Return
             End If
-            If SendCmd("*02" & formattedHexint(52, 4) & formattedHex(Asc(Mid(nums, 3, 1)), 2) & vbCr, 2, 2, 1) Then
+            If SendCmd("*02" & formattedHexint(AFREQ3 + 2, 4) & formattedHex(Asc(Mid(nums, 3, 1)), 2) & vbCr, 2, 2, 1) Then
             Else
                 MsgBox("Error Writing Data!", vbOKOnly + vbCritical, "Data Write Error!")
                 Return
