@@ -3,7 +3,7 @@
 
 The pty slave is linked as DIR/COM<N>. The radio has a 1 KiB RAM and EEPROM image,
 answers the *NN commands and the bootloader (*77, '?', S-records), never echoes and
-never sends unsolicited bytes. Protocol: the notes on the radio protocol..
+never sends unsolicited bytes.
 
 usage: radio.py N [--dir DIR] [--image FILE] [--cfg FILE] [--state FILE] [--log FILE]
 """
