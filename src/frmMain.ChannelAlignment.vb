@@ -96,7 +96,6 @@ Partial Public Class frmMain
             e.KeyChar = Chr(0)
             ' Power boxes get their MaxLength reset from MyLength each time a value is committed.
             sender.MaxLength = MyLength
-            e.KeyChar = Chr(0)
             OldValue = sender.Text
             ' The command is "*18", then a four-character value of the text times 100, then the
             ' channel digit ("0" here, "1" for channel 2), then CR. The stored bytes below are

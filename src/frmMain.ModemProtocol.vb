@@ -265,7 +265,6 @@ Partial Public Class frmMain
             lblRetLim.Enabled = False
             rtbRP_TimeOutTime.Enabled = False
             lblTimeOutTime.Enabled = False
-            lblAckReqd.Text = "Yes"
             lblAckReqd.Text = "No"
         End If
         ' The send is skipped while Reading, as with the protocol buttons.

@@ -1,8 +1,6 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private d As Integer
-
     Private Sub rbUart2400_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbUart2400.CheckedChanged
         If Reading = False AndAlso rbUart2400.Checked = True Then
             Dim answer As Integer = MsgBox("This will change the baud rate that the PC communicates with " & vbCr & "the modem. It will also update any programming changed since " & vbCr & "the last time the modem was read. Do you wish to continue?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Modem Protocol")

@@ -317,9 +317,8 @@ Partial Public Class frmMain
 
 #Region "Program Serial Number"
     Private Sub cmdProgSerNumb_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdProgSerNumb.Click
-        Dim Len1 As Integer
         Dim SerNumb1 As String = ""
-        SerNumb1 = rtbSerNumb.Text : Len1 = Len(SerNumb1)
+        SerNumb1 = rtbSerNumb.Text
 
         rtbSerNumb.SelectionAlignment = HorizontalAlignment.Center
         ' Characters 3 to 10 of the serial number go out as four 2-character writes to 0x55, 0x54,
