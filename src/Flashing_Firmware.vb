@@ -512,21 +512,21 @@ Re_Process:
 
             If Right(Echo, 1) <> "g" And Left(flashline, 2) <> "S7" Then
                 response = MsgBox("Error updating firmware. Do you want to retry? (Do not power down radio until you are finished retrying.)", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Firmware Update Error")
-                If response = 1 Then
+                If response = MsgBoxResult.Ok Then
                     ' Retry
                     lineCount = 0
                     Continue While
-                ElseIf response = 2 Then
+                ElseIf response = MsgBoxResult.Cancel Then
                     FileClose(fileNumber)
                     Exit Function
                 End If
             ElseIf Right(Echo, 1) <> "G" And Left(flashline, 2) = "S7" Then
                 response = MsgBox("Error updating firmware. Do you want to retry? (Do not power down radio until you are finished retrying.)", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Firmware Update Error")
-                If response = 1 Then
+                If response = MsgBoxResult.Ok Then
                     ' Retry
                     FileClose(fileNumber)
                     GoTo Re_Process
-                ElseIf response = 2 Then
+                ElseIf response = MsgBoxResult.Cancel Then
                     FileClose(fileNumber)
                     Exit Function
                 End If
@@ -701,21 +701,21 @@ Re_Process:
             Thread.Sleep(20)
             If Right(Echo, 1) <> "g" And Left(flashline, 2) <> "S7" Then
                 response = MsgBox("Error updating firmware. Do you want to retry? (Do not power down radio until you are finished retrying.)", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Firmware Update Error")
-                If response = 1 Then
+                If response = MsgBoxResult.Ok Then
                     ' Retry
                     lineCount = 0
                     Continue While
-                ElseIf response = 2 Then
+                ElseIf response = MsgBoxResult.Cancel Then
                     FileClose(fileNumber)
                     Exit Function
                 End If
             ElseIf Right(Echo, 1) <> "G" And Left(flashline, 2) = "S7" Then
                 response = MsgBox("Error updating firmware. Do you want to retry? (Do not power down radio until you are finished retrying.)", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Firmware Update Error")
-                If response = 1 Then
+                If response = MsgBoxResult.Ok Then
                     ' Retry
                     FileClose(fileNumber)
                     GoTo Re_Process
-                ElseIf response = 2 Then
+                ElseIf response = MsgBoxResult.Cancel Then
                     FileClose(fileNumber)
                     BootInProcess = False
                     Exit Function

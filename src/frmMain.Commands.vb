@@ -445,11 +445,11 @@ Startover:
                 If Mid(Echo, 1, 1) <> "g" And tempstr <> "S7" Then
                     'ask if you want to reprogram with correct data or quit
                     Response = MsgBox("Error updating firmware. Do you want to retry? (Do not power down radio until you are finished retrying.)", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Firmware Update Error")
-                    If Response = 1 Then
+                    If Response = MsgBoxResult.Ok Then
                         Done = False
                         index = 1
                     End If
-                    If Response = 2 Then
+                    If Response = MsgBoxResult.Cancel Then
                         BootInProcess = False
                         gbStatus.Visible = False
                         SerialPort1.BaudRate = OrgRate
@@ -462,8 +462,8 @@ Startover:
                     Response = MsgBox("Error updating firmware. Do you want to retry? (Do not power down radio until you are finished retrying.)", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Firmware Update Error")
                     ' A failure on the last line restarts the whole procedure, including choosing
                     ' the file again, from the original rate.
-                    If Response = 1 Then SerialPort1.BaudRate = OrgRate : GoTo Startover
-                    If Response = 2 Then
+                    If Response = MsgBoxResult.Ok Then SerialPort1.BaudRate = OrgRate : GoTo Startover
+                    If Response = MsgBoxResult.Cancel Then
                         BootInProcess = False
                         gbStatus.Visible = False
                         SerialPort1.BaudRate = OrgRate
@@ -539,7 +539,7 @@ Finished:
             Beep()
             Response = MsgBox(SaveDataErrorCheck, MsgBoxStyle.OkCancel, "Form System Error")
 
-            If Response = 2 Then
+            If Response = MsgBoxResult.Cancel Then
                 'Cancel Saving. Break out of sub
                 EnableMenus()
                 Exit Sub
@@ -606,7 +606,7 @@ Finished:
             If alignwarn Then
                 Warnformtxt = "Warning! Changing the radio parameters from the factory preset" & vbCr & "defaults may reduce the radio's performance or render it inoperative."
                 Response = MsgBox(Warnformtxt, MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Warning!")
-                If Response = 2 Then
+                If Response = MsgBoxResult.Cancel Then
                     tcMain.SelectedIndex = tcMainIndex
                     Exit Sub
                 Else
