@@ -515,7 +515,7 @@ L0:
         'fill the in buffer
         If Not SendCmd("*08" & Chr(13), SZ_MODEM_DATA_STRUCT, 19) Then Return False
         frmMain.ProgressBar1.Value = 50
-        For i = 0 To Len(Echo) - 1 - 0
+        For i = 0 To Len(Echo) - 1
             inBuf(i) = Asc(Mid(Echo, i + 1, 1))
         Next i
 
@@ -531,7 +531,7 @@ L0:
             TOT_Act = "15"
             RXSynthOOL = "0"
             TXSynthOOL = "0"
-            SendCmd("*89" & Chr(13) & "", 160, 3)
+            SendCmd("*89" & Chr(13), 160, 3)
             If Len(Echo) >= 160 Then
                 ' Counters are 8 characters each, starting every 13 characters: 7, 20, 33 and so
                 ' on up to 124. Time counters are in seconds, e.g. 3600 is shown as "1 hours".
