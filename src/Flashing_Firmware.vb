@@ -363,10 +363,10 @@ Module Flashing_Firmware
         Dim One_FF As String
         One_FF = "FFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFF"
 
-        Dim DebugDir As String
-        DebugDir = MyPath & "\Srec_image.txt"
+        Dim SrecImageFile As String
+        SrecImageFile = MyPath & "\Srec_image.txt"
         Try
-            Kill(DebugDir)
+            Kill(SrecImageFile)
         Catch ex As Exception
         End Try
 

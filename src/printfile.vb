@@ -56,9 +56,9 @@ Module printfile
     Private Sub Load_P_Data()
         ' All three fonts are 9 pt Courier New and differ only in style. The fixed width is what
         ' lets Space padding line the value columns up.
-        Dim Font12 As Font = New Font("Courier New", 9, FontStyle.Underline),
-            Font14 As Font = New Font("Courier New", 9, FontStyle.Bold),
-            Font10 As Font = New Font("Courier New", 9, FontStyle.Regular)
+        Dim UnderlineFont As Font = New Font("Courier New", 9, FontStyle.Underline),
+            BoldFont As Font = New Font("Courier New", 9, FontStyle.Bold),
+            RegularFont As Font = New Font("Courier New", 9, FontStyle.Regular)
         ' Y position of the next row in page units. Each row adds 13, and adding 26 leaves one
         ' blank row.
         Dim ln As Integer = 30
@@ -73,7 +73,7 @@ Module printfile
 
         'Print heading
         P_Data.P_data(i) = UCase(frmMain.gbSumRadioID.Text)
-        P_Data.P_font(i) = Font14
+        P_Data.P_font(i) = BoldFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -84,7 +84,7 @@ Module printfile
         ' Pads the label to 32 characters so the value starts in the same column on every row.
         ' Labels must stay at 32 characters or fewer, because Space rejects a negative count.
         P_Data.P_data(i) = "Model" & Space(32 - Len("Model")) & Model
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -93,7 +93,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = "Serial Number" & Space(32 - Len("Serial Number")) & frmMain.lblSN2.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -102,7 +102,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblFreqRange2.Text & Space(32 - Len(frmMain.lblFreqRange2.Text)) & frmMain.lblFreqRange.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -111,7 +111,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblConnector2.Text & Space(32 - Len(frmMain.lblConnector2.Text)) & frmMain.lblConnector.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -120,7 +120,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblMaxPow2.Text & Space(32 - Len(frmMain.lblMaxPow2.Text)) & frmMain.lblMaxPow.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -129,7 +129,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblSupplyVolts2.Text & Space(32 - Len(frmMain.lblSupplyVolts2.Text)) & frmMain.lblSupplyVolts.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -138,7 +138,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblFirmware2.Text & Space(32 - Len(frmMain.lblFirmware2.Text)) & frmMain.lblFirmware.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -147,7 +147,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = "Date Printed:" & Space(32 - Len("Date Printed:")) & CStr(Today)
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -157,7 +157,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = UCase("Frequencies:")
-        P_Data.P_font(i) = Font14
+        P_Data.P_font(i) = BoldFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -168,21 +168,21 @@ Module printfile
         ' Channel, TX and RX share this y. ln only advances after the last of the three, so they
         ' print on one row at different x positions.
         P_Data.P_data(i) = "Channel"
-        P_Data.P_font(i) = Font12
+        P_Data.P_font(i) = UnderlineFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
 
         i += 1
         P_Data.P_data(i) = "TX"
-        P_Data.P_font(i) = Font12
+        P_Data.P_font(i) = UnderlineFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 150
 
         i += 1
         P_Data.P_data(i) = "RX"
-        P_Data.P_font(i) = Font12
+        P_Data.P_font(i) = UnderlineFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 260
@@ -194,7 +194,7 @@ Module printfile
         ' Columns here are 14 characters wide. For example, a 9-character channel label gets 5
         ' spaces, so the TX value starts at character 14.
         P_Data.P_data(i) = frmMain.lblFrCh1a.Text & Space(14 - Len(frmMain.lblFrCh1a.Text)) & frmMain.lblTXFreq_1.Text & Space(14 - Len(frmMain.lblTXFreq_1.Text)) & frmMain.lblRXFreq_1.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -206,7 +206,7 @@ Module printfile
         ' The last channel row skips the plain 13-step advance, because the heading below adds 26
         ' instead.
         P_Data.P_data(i) = frmMain.lblFrCh2a.Text & Space(14 - Len(frmMain.lblFrCh2a.Text)) & frmMain.lblTXFreq_2.Text & Space(14 - Len(frmMain.lblTXFreq_2.Text)) & frmMain.lblRXFreq_2.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -217,7 +217,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = UCase("Modem Settings:")
-        P_Data.P_font(i) = Font14
+        P_Data.P_font(i) = BoldFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -228,7 +228,7 @@ Module printfile
         ' This protocol row always prints. The branches below only add rows for the protocol that
         ' is selected.
         P_Data.P_data(i) = frmMain.lblModemProtocol2.Text & Space(32 - Len(frmMain.lblModemProtocol2.Text)) & frmMain.lblModemProtocol.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -243,7 +243,7 @@ Module printfile
             i += 1
 
             P_Data.P_data(i) = frmMain.lblSStationID2.Text & Space(32 - Len(frmMain.lblSStationID2.Text)) & frmMain.lblSStationID.Text
-            P_Data.P_font(i) = Font10
+            P_Data.P_font(i) = RegularFont
             P_Data.P_brush(i) = Brushes.Black
             P_Data.P_y(i) = ln   ' places string on current line
             P_Data.P_x(i) = 10
@@ -253,7 +253,7 @@ Module printfile
             i += 1
 
             P_Data.P_data(i) = frmMain.lblDDStationID2.Text & Space(32 - Len(frmMain.lblDDStationID2.Text)) & frmMain.lblDDStationID.Text
-            P_Data.P_font(i) = Font10
+            P_Data.P_font(i) = RegularFont
             P_Data.P_brush(i) = Brushes.Black
             P_Data.P_y(i) = ln   ' places string on current line
             P_Data.P_x(i) = 10
@@ -263,7 +263,7 @@ Module printfile
             i += 1
 
             P_Data.P_data(i) = frmMain.lblMask2.Text & Space(32 - Len(frmMain.lblMask2.Text)) & frmMain.lblMask.Text
-            P_Data.P_font(i) = Font10
+            P_Data.P_font(i) = RegularFont
             P_Data.P_brush(i) = Brushes.Black
             P_Data.P_y(i) = ln   ' places string on current line
             P_Data.P_x(i) = 10
@@ -275,7 +275,7 @@ Module printfile
                 ic += 1
                 i += 1
                 P_Data.P_data(i) = frmMain.lblRP_MsgRtyLim2.Text & Space(32 - Len(frmMain.lblRP_MsgRtyLim2.Text)) & frmMain.lblRP_MsgRtyLim.Text
-                P_Data.P_font(i) = Font10
+                P_Data.P_font(i) = RegularFont
                 P_Data.P_brush(i) = Brushes.Black
                 P_Data.P_y(i) = ln   ' places string on current line
                 P_Data.P_x(i) = 10
@@ -284,7 +284,7 @@ Module printfile
                 ic += 1
                 i += 1
                 P_Data.P_data(i) = frmMain.lblRP_TimeOutTime2.Text & Space(32 - Len(frmMain.lblRP_TimeOutTime2.Text)) & frmMain.lblRP_TimeOutTime.Text
-                P_Data.P_font(i) = Font10
+                P_Data.P_font(i) = RegularFont
                 P_Data.P_brush(i) = Brushes.Black
                 P_Data.P_y(i) = ln   ' places string on current line
                 P_Data.P_x(i) = 10
@@ -295,7 +295,7 @@ Module printfile
             i += 1
 
             P_Data.P_data(i) = frmMain.lblRP_DeadCarBefrSymSync2.Text & Space(32 - Len(frmMain.lblRP_DeadCarBefrSymSync2.Text)) & frmMain.lblRP_DeadCarBefrSymSync.Text
-            P_Data.P_font(i) = Font10
+            P_Data.P_font(i) = RegularFont
             P_Data.P_brush(i) = Brushes.Black
             P_Data.P_y(i) = ln   ' places string on current line
             P_Data.P_x(i) = 10
@@ -305,7 +305,7 @@ Module printfile
             i += 1
 
             P_Data.P_data(i) = frmMain.lblRP_PartPacketTimeOut2.Text & Space(32 - Len(frmMain.lblRP_PartPacketTimeOut2.Text)) & frmMain.lblRP_PartPacketTimeOut.Text
-            P_Data.P_font(i) = Font10
+            P_Data.P_font(i) = RegularFont
             P_Data.P_brush(i) = Brushes.Black
             P_Data.P_y(i) = ln   ' places string on current line
             P_Data.P_x(i) = 10
@@ -317,7 +317,7 @@ Module printfile
             i += 1
 
             P_Data.P_data(i) = frmMain.lblSumGenUnitID2.Text & Space(32 - Len(frmMain.lblSumGenUnitID2.Text)) & frmMain.lblSumGenUnitID.Text
-            P_Data.P_font(i) = Font10
+            P_Data.P_font(i) = RegularFont
             P_Data.P_brush(i) = Brushes.Black
             P_Data.P_y(i) = ln   ' places string on current line
             P_Data.P_x(i) = 10
@@ -327,7 +327,7 @@ Module printfile
             i += 1
 
             P_Data.P_data(i) = frmMain.lblSumDestID2.Text & Space(32 - Len(frmMain.lblSumDestID2.Text)) & frmMain.lblSumDestID.Text
-            P_Data.P_font(i) = Font10
+            P_Data.P_font(i) = RegularFont
             P_Data.P_brush(i) = Brushes.Black
             P_Data.P_y(i) = ln   ' places string on current line
             P_Data.P_x(i) = 10
@@ -337,7 +337,7 @@ Module printfile
             i += 1
 
             P_Data.P_data(i) = frmMain.lblSumCallType2.Text & Space(32 - Len(frmMain.lblSumCallType2.Text)) & frmMain.lblSumCallType.Text
-            P_Data.P_font(i) = Font10
+            P_Data.P_font(i) = RegularFont
             P_Data.P_brush(i) = Brushes.Black
             P_Data.P_y(i) = ln   ' places string on current line
             P_Data.P_x(i) = 10
@@ -347,7 +347,7 @@ Module printfile
             i += 1
 
             P_Data.P_data(i) = frmMain.lblSumDataTXDelay2.Text & Space(32 - Len(frmMain.lblSumDataTXDelay2.Text)) & frmMain.lblSumDataTXDelay.Text
-            P_Data.P_font(i) = Font10
+            P_Data.P_font(i) = RegularFont
             P_Data.P_brush(i) = Brushes.Black
             P_Data.P_y(i) = ln   ' places string on current line
             P_Data.P_x(i) = 10
@@ -360,7 +360,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = UCase(frmMain.gbSumGenSet.Text)
-        P_Data.P_font(i) = Font14
+        P_Data.P_font(i) = BoldFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -370,7 +370,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblFloCntl2.Text & Space(32 - Len(frmMain.lblFloCntl2.Text)) & frmMain.lblFloCntl.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -380,7 +380,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblUart2.Text & Space(32 - Len(frmMain.lblUart2.Text)) & frmMain.lblUart.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -390,7 +390,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.BCLO_2.Text & Space(32 - Len(frmMain.BCLO_2.Text)) & frmMain.BCLO_.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -400,7 +400,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblTXTimer2.Text & Space(32 - Len(frmMain.lblTXTimer2.Text)) & frmMain.lblTXTimer.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -410,7 +410,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblRNET2.Text & Space(32 - Len(frmMain.lblRNET2.Text)) & frmMain.lblRNET.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -420,7 +420,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblPTT_Pol2.Text & Space(32 - Len(frmMain.lblPTT_Pol2.Text)) & frmMain.lblPTT_Pol.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -430,7 +430,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblGreenLed2.Text & Space(32 - Len(frmMain.lblGreenLed2.Text)) & frmMain.lblGreenLed.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -440,7 +440,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblRedLed2.Text & Space(32 - Len(frmMain.lblRedLed2.Text)) & frmMain.lblRedLed.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -451,7 +451,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = UCase(frmMain.gbAlignment.Text)
-        P_Data.P_font(i) = Font14
+        P_Data.P_font(i) = BoldFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -461,7 +461,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblTXFreq3.Text & Space(32 - Len(frmMain.lblTXFreq3.Text)) & frmMain.lblTXFreq2.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -471,7 +471,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblRXFreq3.Text & Space(32 - Len(frmMain.lblRXFreq3.Text)) & frmMain.lblRXFreq2.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -481,7 +481,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblData_RX_Gain3.Text & Space(32 - Len(frmMain.lblData_RX_Gain3.Text)) & frmMain.lblData_RX_Gain2.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -492,7 +492,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblData_RX_Offset3.Text & Space(32 - Len(frmMain.lblData_RX_Offset3.Text)) & frmMain.lblData_RX_Offset2.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -503,7 +503,7 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.gbSumPerChVal.Text & " "
-        P_Data.P_font(i) = Font14
+        P_Data.P_font(i) = BoldFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
@@ -515,14 +515,14 @@ Module printfile
         ' Column headers sit at x 120 and 240. The values below sit at 145 and 265, slightly to
         ' their right.
         P_Data.P_data(i) = frmMain.lblSumPerChVal1.Text
-        P_Data.P_font(i) = Font12
+        P_Data.P_font(i) = UnderlineFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 120
 
         i += 1
         P_Data.P_data(i) = frmMain.lblSumPerChVal2.Text
-        P_Data.P_font(i) = Font12
+        P_Data.P_font(i) = UnderlineFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 240
@@ -533,21 +533,21 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblDevCh.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
 
         i += 1
         P_Data.P_data(i) = frmMain.lblDevCh1.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 145
 
         i += 1
         P_Data.P_data(i) = frmMain.lblDevCh2.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 265
@@ -557,21 +557,21 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblMODBALCh.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
 
         i += 1
         P_Data.P_data(i) = frmMain.lblMODBALCh1.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 145
 
         i += 1
         P_Data.P_data(i) = frmMain.lblMODBALCh2.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 265
@@ -581,21 +581,21 @@ Module printfile
         i += 1
 
         P_Data.P_data(i) = frmMain.lblPWRLCh0.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
 
         i += 1
         P_Data.P_data(i) = frmMain.lblPWRLCh1.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 145
 
         i += 1
         P_Data.P_data(i) = frmMain.lblPWRLCh2.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 265
@@ -606,21 +606,21 @@ Module printfile
 
 
         P_Data.P_data(i) = frmMain.lblPWRHCh.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 10
 
         i += 1
         P_Data.P_data(i) = frmMain.lblPWRHCh1.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 145
 
         i += 1
         P_Data.P_data(i) = frmMain.lblPWRHCh2.Text
-        P_Data.P_font(i) = Font10
+        P_Data.P_font(i) = RegularFont
         P_Data.P_brush(i) = Brushes.Black
         P_Data.P_y(i) = ln   ' places string on current line
         P_Data.P_x(i) = 265
