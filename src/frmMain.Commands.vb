@@ -189,9 +189,9 @@ Partial Public Class frmMain
     ''' <returns>true if successful</returns>
     ''' <remarks></remarks>
     Private Function ReadRadio() As Boolean
-        Dim fw As String
-        Dim MapId As Single
-        Dim HardwareRev As Byte
+        Dim tmpModelName As String
+        Dim tmpModelRev As Single
+        Dim tmpModelType As Byte
         ReadRadio = False
         Reading = True
 
@@ -219,13 +219,13 @@ Partial Public Class frmMain
         ProgressBar1.Visible = True
         gbStatus.Visible = True
         gbStatus.Refresh()
-        fw = ""
+        tmpModelName = ""
         Reset()
         UpdateStatusBarText("Reading Radio", "")
         Me.Refresh()
 
         ' listen for model before reading radio data
-        If Not ListenForModel(HardwareRev, fw, MapId, MemMapId) Then
+        If Not ListenForModel(tmpModelType, tmpModelName, tmpModelRev, MemMapId) Then
             ' This path exits before the shared cleanup at the end, so it must undo the status
             ' panel, cursor and Reading flag itself.
             Beep()

@@ -23,11 +23,11 @@ Partial Public Class frmMain
     Private Sub ProgAll_Click(sender As System.Object, e As System.EventArgs) Handles cmdProgAll.Click
 
         Dim DataByte As String = ""
-        Dim MdlNum As Single
+        Dim ModelRev As Single
         Dim value As String
         Dim j As Integer
         Dim Model As String = ""
-        Dim VerNum As Byte
+        Dim ModelType As Byte
 
 
         Dim fSize As Integer
@@ -38,7 +38,7 @@ Partial Public Class frmMain
 
         ' If the model is not recognised, nothing is sent. Reading is cleared so the combo
         ' handlers work again.
-        If Not ListenForModel(VerNum, Model, MdlNum, MemMapId) Then
+        If Not ListenForModel(ModelType, Model, ModelRev, MemMapId) Then
 
             Beep()
             MsgBox("Model not recognized!", MsgBoxStyle.Critical, "Model Error!")
